@@ -10,7 +10,6 @@ Partial Friend Module Module1
     '往復制御用TCP変数
 
     'シリアル設定
-    Public Property stGIVMachineName As String
 
     Public Sub mCloseRS()
         If frmMainPanel.SerialPort1.IsOpen Then
@@ -410,7 +409,7 @@ Partial Friend Module Module1
 
         Dim pCnt As Integer
 
-        mSendMessageBackup = 0
+        mSendMessageBackup = ""
 
         Try
 
@@ -491,7 +490,7 @@ Partial Friend Module Module1
                     System.Windows.Forms.Application.DoEvents()
                     If (DateTime.Now() > TempTime) Then Exit Do
                     If frmMainPanel.SerialPort1.BytesToRead <> 0 Then
-                        pBuffer = frmMainPanel.SerialPort1.BytesToRead - 1
+                        pBuffer = frmMainPanel.SerialPort1.BytesToRead
                         ReDim pByte(pBuffer - 1)
                         frmMainPanel.SerialPort1.Read(pByte, 0, pBuffer)
                     End If
@@ -587,8 +586,8 @@ Partial Friend Module Module1
                     pResults = stns.Read(pByte, 0, pByte.Length)
                     pRecvMsg = pRecvMsg & System.Text.Encoding.Default.GetString(pByte, 0, pResults)
                     If pRecvMsg <> "" Then
-                        If InStr(pRecvMsg, vbCrLf) <> 0 And InStr(pRecvMsg, "@") <> 0 Then
-                            pRecvMsg = Mid(pRecvMsg, InStr(pRecvMsg, "@"), InStr(pRecvMsg, vbCr) - InStr(pRecvMsg, "@"))
+                        If InStr(pRecvMsg, "@") <> 0 AndAlso InStr(InStr(pRecvMsg, "@"), pRecvMsg, vbCrLf) <> 0 Then
+                            pRecvMsg = Mid(pRecvMsg, InStr(pRecvMsg, "@"), InStr(InStr(pRecvMsg, "@"), pRecvMsg, vbCr) - InStr(pRecvMsg, "@"))
                             Console.WriteLine("SendMessageTCPBackup Recv:" & pRecvMsg & " " & Now())
                             Exit Do
                         End If
@@ -615,60 +614,60 @@ Partial Friend Module Module1
 
             stComFormat(0).DataSet(0, 1, 0, 0)
             stComFormat(1).DataSet(0, 1, 0, 1)
-            stComFormat(2).DataSet(0, 1, 2, 0)
-            stComFormat(3).DataSet(0, 1, 2, 1)
-            stComFormat(4).DataSet(0, 1, 1, 0)
-            stComFormat(5).DataSet(0, 1, 1, 1)
+            stComFormat(2).DataSet(0, 1, 1, 0)
+            stComFormat(3).DataSet(0, 1, 1, 1)
+            stComFormat(4).DataSet(0, 1, 2, 0)
+            stComFormat(5).DataSet(0, 1, 2, 1)
 
             stComFormat(6).DataSet(0, 0, 0, 0)
             stComFormat(7).DataSet(0, 0, 0, 1)
-            stComFormat(8).DataSet(0, 0, 2, 0)
-            stComFormat(9).DataSet(0, 0, 2, 1)
-            stComFormat(10).DataSet(0, 0, 1, 0)
-            stComFormat(11).DataSet(0, 0, 1, 1)
+            stComFormat(8).DataSet(0, 0, 1, 0)
+            stComFormat(9).DataSet(0, 0, 1, 1)
+            stComFormat(10).DataSet(0, 0, 2, 0)
+            stComFormat(11).DataSet(0, 0, 2, 1)
 
             stComFormat(12).DataSet(1, 1, 0, 0)
             stComFormat(13).DataSet(1, 1, 0, 1)
-            stComFormat(14).DataSet(1, 1, 2, 0)
-            stComFormat(15).DataSet(1, 1, 2, 1)
-            stComFormat(16).DataSet(1, 1, 1, 0)
-            stComFormat(17).DataSet(1, 1, 1, 1)
+            stComFormat(14).DataSet(1, 1, 1, 0)
+            stComFormat(15).DataSet(1, 1, 1, 1)
+            stComFormat(16).DataSet(1, 1, 2, 0)
+            stComFormat(17).DataSet(1, 1, 2, 1)
 
             stComFormat(18).DataSet(1, 0, 0, 0)
             stComFormat(19).DataSet(1, 0, 0, 1)
-            stComFormat(20).DataSet(1, 0, 2, 0)
-            stComFormat(21).DataSet(1, 0, 2, 1)
-            stComFormat(22).DataSet(1, 0, 1, 0)
-            stComFormat(TASK_OUTPUTTIMING).DataSet(1, 0, 1, 1)
+            stComFormat(20).DataSet(1, 0, 1, 0)
+            stComFormat(21).DataSet(1, 0, 1, 1)
+            stComFormat(22).DataSet(1, 0, 2, 0)
+            stComFormat(TASK_OUTPUTTIMING).DataSet(1, 0, 2, 1)
 
             stComFormat(24).DataSet(2, 1, 0, 0)
             stComFormat(TASK_BITMAP).DataSet(2, 1, 0, 1)
-            stComFormat(TASK_BMPDISP).DataSet(2, 1, 2, 0)
-            stComFormat(TASK_AUDIO_BOARD_SETTING).DataSet(2, 1, 2, 1)
-            stComFormat(TASK_AUDIO_BOARD_SETTING_EDIT).DataSet(2, 1, 1, 0)
-            stComFormat(TASK_MAX).DataSet(2, 1, 1, 1)
+            stComFormat(TASK_BMPDISP).DataSet(2, 1, 1, 0)
+            stComFormat(TASK_AUDIO_BOARD_SETTING).DataSet(2, 1, 1, 1)
+            stComFormat(TASK_AUDIO_BOARD_SETTING_EDIT).DataSet(2, 1, 2, 0)
+            stComFormat(TASK_MAX).DataSet(2, 1, 2, 1)
 
             stComFormat(DeepColorPattern2).DataSet(2, 0, 0, 0)
             stComFormat(DISPLAY_INPUT_START).DataSet(2, 0, 0, 1)
 
-            stComFormat(32).DataSet(2, 0, 2, 0)
-            stComFormat(33).DataSet(2, 0, 2, 1)
-            stComFormat(34).DataSet(2, 0, 1, 0)
-            stComFormat(35).DataSet(2, 0, 1, 1)
+            stComFormat(32).DataSet(2, 0, 1, 0)
+            stComFormat(33).DataSet(2, 0, 1, 1)
+            stComFormat(34).DataSet(2, 0, 2, 0)
+            stComFormat(35).DataSet(2, 0, 2, 1)
 
             stComFormat(DeepColorPattern1).DataSet(3, 1, 0, 0)
             stComFormat(37).DataSet(3, 1, 0, 1)
-            stComFormat(38).DataSet(3, 1, 2, 0)
-            stComFormat(39).DataSet(3, 1, 2, 1)
-            stComFormat(40).DataSet(3, 1, 1, 0)
-            stComFormat(41).DataSet(3, 1, 1, 1)
+            stComFormat(38).DataSet(3, 1, 1, 0)
+            stComFormat(39).DataSet(3, 1, 1, 1)
+            stComFormat(40).DataSet(3, 1, 2, 0)
+            stComFormat(41).DataSet(3, 1, 2, 1)
 
             stComFormat(42).DataSet(3, 0, 0, 0)
             stComFormat(43).DataSet(3, 0, 0, 1)
-            stComFormat(44).DataSet(3, 0, 2, 0)
-            stComFormat(45).DataSet(3, 0, 2, 1)
-            stComFormat(46).DataSet(3, 0, 1, 0)
-            stComFormat(47).DataSet(3, 0, 1, 1)
+            stComFormat(44).DataSet(3, 0, 1, 0)
+            stComFormat(45).DataSet(3, 0, 1, 1)
+            stComFormat(46).DataSet(3, 0, 2, 0)
+            stComFormat(47).DataSet(3, 0, 2, 1)
 
         Catch ex As Exception
             Console.WriteLine("mSetComFormat Error = " & ex.Message)

@@ -88,7 +88,7 @@ Partial Module Module1
 
                         If msg = "" Then Continue Do
 
-                        If InStr(msg, vbCrLf) <> 0 And InStr(msg, "@") <> 0 Then
+                        If InStr(msg, "@") <> 0 AndAlso InStr(InStr(msg, "@"), msg, vbCrLf) <> 0 Then
                             Exit Do
                         End If
 
@@ -97,9 +97,9 @@ Partial Module Module1
 
             Loop
 
-            ' Keeps the reply from the first "@" up to, but not including, the first CRLF. For
+            ' Keeps the reply from the first "@" up to, but not including, the first CRLF after it. For
             ' example, "xx@S1" & vbCrLf gives "@S1": the start is 3 and the length is 6 - 3.
-            msg = Mid(msg, InStr(msg, "@"), InStr(msg, vbCrLf) - InStr(msg, "@"))
+            msg = Mid(msg, InStr(msg, "@"), InStr(InStr(msg, "@"), msg, vbCrLf) - InStr(msg, "@"))
 
             Console.WriteLine("SendMessageTCP pMsg=" & pMsg & " Recv:" & msg & " " & Now())
 
@@ -235,7 +235,7 @@ exit_do:
             If stDemoFlag = True Then
                 If InStr(pMsg, "@S") <> 0 Or InStr(pMsg, "@IOS") <> 0 Then
                     msg = pMsg
-                    mCheckMessage(msg)
+                    mCheckMessage(msg, pMsg)
                     mSendMessage = msg
                     gTimeOutFlag = False
                     Console.WriteLine("Demo Mode - SendMassage:" & pMsg)
@@ -289,18 +289,18 @@ exit_do:
                 ' Both branches do the same thing, so any non-empty reply is accepted whether or
                 ' not its first four characters match the command.
                 If InStr(Mid(msg, 1, 4), Mid(pMsg, 1, 4)) Then
-                    mCheckMessage(msg)
+                    mCheckMessage(msg, pMsg)
                     mSendMessage = msg
                     gTimeOutFlag = False
                 ElseIf msg <> "" Then
-                    mCheckMessage(msg)
+                    mCheckMessage(msg, pMsg)
                     mSendMessage = msg
                     gTimeOutFlag = False
                 Else
                     ' An empty reply marks a timeout and closes the link, which blocks later
                     ' sends. With DisConnectFlag set it returns "" without doing either.
                     If DisConnectFlag Then Exit Function
-                    mCheckMessage(msg)
+                    mCheckMessage(msg, pMsg)
                     mSendMessage = msg
                     ToolStripStatusSelect()
                     gTimeOutFlag = True

@@ -507,13 +507,19 @@ Partial Module Module1
         End Try
     End Sub
     Public Sub ToolStripMainPanel()
-        If frmMainPanel.ToolStripStatusLabel1.ForeColor <> Color.Red Then
-            frmMainPanel.ToolStripStatusLabel1.ForeColor = Color.Red
+        ' The shown main window, also from a worker thread, where frmMainPanel names another instance.
+        Dim pForm As frmMainPanel = If(TryCast(My.Application.ApplicationContext.MainForm, frmMainPanel), frmMainPanel)
+        If pForm.InvokeRequired Then
+            pForm.Invoke(New MethodInvoker(AddressOf ToolStripMainPanel))
+            Exit Sub
         End If
-        frmMainPanel.ToolStripStatusLabel1.Text = My.Resources.STR003
+        If pForm.ToolStripStatusLabel1.ForeColor <> Color.Red Then
+            pForm.ToolStripStatusLabel1.ForeColor = Color.Red
+        End If
+        pForm.ToolStripStatusLabel1.Text = My.Resources.STR003
         ' Refresh forces the red message to paint now, since the caller may hold the UI thread
         ' with device traffic.
-        frmMainPanel.StatusStrip1.Refresh()
+        pForm.StatusStrip1.Refresh()
     End Sub
     Public Sub ToolStripInputTimingEdit()
         If frmVideoInputTimingEdit.InputTimingStrip.ForeColor <> Color.Red Then

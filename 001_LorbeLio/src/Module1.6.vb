@@ -118,7 +118,7 @@ Partial Module Module1
                             gStatus.Input(i).Status2 = ("1440x480p @ 59.94/60Hz")
 
                         Case "16"
-                            gStatus.Input(i).Status2 = ("1920x480p @ 59.94/60Hz")
+                            gStatus.Input(i).Status2 = ("1920x1080p @ 59.94/60Hz")
 
                         Case "17"
                             gStatus.Input(i).Status2 = ("720x576p @ 50Hz")
@@ -172,19 +172,19 @@ Partial Module Module1
                             gStatus.Input(i).Status2 = ("1920x1080p @ 25Hz")
 
                         Case "34"
-                            gStatus.Input(i).Status2 = ("1920x1080p @ 29.98/30Hz")
+                            gStatus.Input(i).Status2 = ("1920x1080p @ 29.97/30Hz")
 
                         Case "35"
-                            gStatus.Input(i).Status2 = ("2880x576i @ 50Hz")
+                            gStatus.Input(i).Status2 = ("2880x480p @ 59.94/60Hz")
 
                         Case "36"
-                            gStatus.Input(i).Status2 = ("2880x576i @ 50Hz")
+                            gStatus.Input(i).Status2 = ("2880x480p @ 59.94/60Hz")
 
                         Case "37"
-                            gStatus.Input(i).Status2 = ("2880x288p @ 50Hz")
+                            gStatus.Input(i).Status2 = ("2880x576p @ 50Hz")
 
                         Case "38"
-                            gStatus.Input(i).Status2 = ("2880x288p @ 50Hz")
+                            gStatus.Input(i).Status2 = ("2880x576p @ 50Hz")
 
                         Case "39"
                             gStatus.Input(i).Status2 = ("1920x1080i(1250) @ 50Hz")
@@ -193,19 +193,19 @@ Partial Module Module1
                             gStatus.Input(i).Status2 = ("1920x1080i @ 100Hz")
 
                         Case "41"
-                            gStatus.Input(i).Status2 = ("720x576p @ 100Hz")
+                            gStatus.Input(i).Status2 = ("1280x720p @ 100Hz")
 
                         Case "42"
                             gStatus.Input(i).Status2 = ("720x576p @ 100Hz")
 
                         Case "43"
-                            gStatus.Input(i).Status2 = ("720(1440)x576i @ 100Hz")
+                            gStatus.Input(i).Status2 = ("720x576p @ 100Hz")
 
                         Case "44"
                             gStatus.Input(i).Status2 = ("720(1440)x576i @ 100Hz")
 
                         Case "45"
-                            gStatus.Input(i).Status2 = ("1920x1080i @ 119.88/120Hz")
+                            gStatus.Input(i).Status2 = ("720(1440)x576i @ 100Hz")
 
                         Case "46"
                             gStatus.Input(i).Status2 = ("1920x1080i @ 119.88/120Hz")
@@ -226,16 +226,16 @@ Partial Module Module1
                             gStatus.Input(i).Status2 = ("720(1440)x480i @ 119.88/120Hz")
 
                         Case "52"
-                            gStatus.Input(i).Status2 = ("720x576p @ 119.88/120Hz")
+                            gStatus.Input(i).Status2 = ("720x576p @ 200Hz")
 
                         Case "53"
-                            gStatus.Input(i).Status2 = ("720x576p @ 119.88/120Hz")
+                            gStatus.Input(i).Status2 = ("720x576p @ 200Hz")
 
                         Case "54"
-                            gStatus.Input(i).Status2 = ("720(1440)x576p @ 200Hz")
+                            gStatus.Input(i).Status2 = ("720(1440)x576i @ 200Hz")
 
                         Case "55"
-                            gStatus.Input(i).Status2 = ("720(1440)x576p @ 200Hz")
+                            gStatus.Input(i).Status2 = ("720(1440)x576i @ 200Hz")
 
                         Case "56"
                             gStatus.Input(i).Status2 = ("720x480p @ 239.76/240Hz")
@@ -259,10 +259,10 @@ Partial Module Module1
                             gStatus.Input(i).Status2 = ("1280x720p @ 29.97/30Hz")
 
                         Case "63"
-                            gStatus.Input(i).Status2 = ("1280x1080p @ 119.88/120Hz")
+                            gStatus.Input(i).Status2 = ("1920x1080p @ 119.88/120Hz")
 
                         Case "64"
-                            gStatus.Input(i).Status2 = ("1280x1080p @ 100Hz")
+                            gStatus.Input(i).Status2 = ("1920x1080p @ 100Hz")
 
                         Case "65"
                             gStatus.Input(i).Status2 = ("1280x720p @ 23.98/24Hz")
@@ -271,13 +271,13 @@ Partial Module Module1
                             gStatus.Input(i).Status2 = ("1280x720p @ 25Hz")
 
                         Case "67"
-                            gStatus.Input(i).Status2 = ("1920x720p @ 29.97/30Hz")
+                            gStatus.Input(i).Status2 = ("1280x720p @ 29.97/30Hz")
 
                         Case "68"
                             gStatus.Input(i).Status2 = ("1280x720p @ 50Hz")
 
                         Case "69"
-                            gStatus.Input(i).Status2 = ("1920x720p @ 59.94/60Hz")
+                            gStatus.Input(i).Status2 = ("1280x720p @ 59.94/60Hz")
 
                         Case "70"
                             gStatus.Input(i).Status2 = ("1280x720p @ 100Hz")
@@ -349,25 +349,25 @@ Partial Module Module1
                             gStatus.Input(i).Status2 = ("2560x1080p @ 119.88/120Hz")
 
                         Case "93"
-                            gStatus.Input(i).Status2 = ("3180x2160p @ 23.98/24Hz")
+                            gStatus.Input(i).Status2 = ("3840x2160p @ 23.98/24Hz")
 
                         Case "94"
-                            gStatus.Input(i).Status2 = ("3180x2160p @ 25Hz")
+                            gStatus.Input(i).Status2 = ("3840x2160p @ 25Hz")
 
                         Case "95"
-                            gStatus.Input(i).Status2 = ("3180x2160p @ 29.97/30Hz")
+                            gStatus.Input(i).Status2 = ("3840x2160p @ 29.97/30Hz")
 
                         Case "96"
-                            gStatus.Input(i).Status2 = ("3180x2160p @ 50Hz")
+                            gStatus.Input(i).Status2 = ("3840x2160p @ 50Hz")
 
                         Case "97"
-                            gStatus.Input(i).Status2 = ("3180x2160p @ 59.94/60Hz")
+                            gStatus.Input(i).Status2 = ("3840x2160p @ 59.94/60Hz")
 
                         Case "98"
                             gStatus.Input(i).Status2 = ("4096x2160p @ 23.98/24Hz")
 
                         Case "99"
-                            gStatus.Input(i).Status2 = ("4196×2160p @ 25Hz")
+                            gStatus.Input(i).Status2 = ("4096x2160p @ 25Hz")
 
 
                         ' By this point Status1 has already been updated. Only Status2 and Status3
@@ -398,7 +398,7 @@ Partial Module Module1
                             text4 = "22kHz"
 
                         Case "6"
-                            text4 = "22kHz"
+                            text4 = "24kHz"
 
                         Case "8"
                             text4 = "88kHz"
@@ -413,7 +413,7 @@ Partial Module Module1
                             text4 = "176kHz"
 
                         Case "E"
-                            text4 = "176kHz"
+                            text4 = "192kHz"
 
                         ' The sample rate is checked before the channels. An unknown rate
                         ' therefore re-requests the input even if the channel code is valid.

@@ -134,9 +134,9 @@ Partial Module Module1
         ' Example: {5, Disable, 7, 8} gives {5, 7, 8, 0, 0}, since startIndex is 3 and index 1 is
         ' skipped.
         For i = 0 To startIndex
-            If i.ToString = cBuf(tempIndex) Then
+            Do While (i + tempIndex).ToString = cBuf(tempIndex)
                 tempIndex = tempIndex + 1
-            End If
+            Loop
             If i + tempIndex > startIndex Then
                 Exit For
             End If

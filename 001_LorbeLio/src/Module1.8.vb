@@ -6,7 +6,6 @@ Imports System.Threading
 
 Partial Module Module1
 
-    Public Property stGIVMachineName As String
 
     Public Function Is4KScalerFarmVersion() As Boolean
         '객체 생성

@@ -128,9 +128,8 @@ Partial Module Module1
 
     Public ReadOnly Property IsEnableLANTransmissionMode()
         Get
-            ' The check is strictly greater, so version 1.0701 itself returns False. And does not
-            ' short-circuit, so the version is parsed even when the series check is False.
-            Return IsDALSAVEL2Series() And 1.0701 < GetVersionValue()
+            ' The check is strictly greater, so version 1.0701 itself returns False.
+            Return IsDALSAVEL2Series() AndAlso 1.0701 < GetVersionValue()
         End Get
     End Property
 

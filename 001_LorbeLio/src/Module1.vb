@@ -244,24 +244,11 @@ Partial Module Module1
     '================================================================================
     'インプットタイミング
     '================================================================================
-    Structure tagInputTiming
-        Dim Display As String
-        Dim Standard As String
-        Dim HorizontalFrequency As String
-        Dim VerticalFrequency As String
-    End Structure
     Public gInputTiming(63) As tagInputTiming
 
     '================================================================================
     'アウトプットタイミング
     '================================================================================
-    Structure tagOutputTiming
-        Dim Display As String
-        Dim Standard As String
-        Dim HorizontalFrequency As String
-        Dim VerticalFrequency As String
-        Dim FrameLock As String
-    End Structure
     Public gOutputTiming(63) As tagOutputTiming
 
     '================================================================================
@@ -269,45 +256,11 @@ Partial Module Module1
     '================================================================================
     Public Const POWER_MAX As Integer = 4
     Public Const FAN_MAX As Integer = 18
-    Structure tagStatus
-        Dim DeviceID As String
-
-        Dim MacBaseAddress As String
-        Dim ModeSwMode As String
-
-        Dim IpAddress As String
-        Dim SubnetMark As String
-        Dim Gateway As String
-
-        Dim FrontPanelKeylock As String
-
-        Dim FPOutputWS As String
-        Dim FPInputWH As String
-        Dim FPFrameLockColor As String
-
-        Dim TempIn As String
-        Dim TempOut As String
-
-        'ファン・パワーステータス
-        <VBFixedArray(FAN_MAX - 1)> Dim FanStatus() As String
-        <VBFixedArray(POWER_MAX - 1)> Dim PowerStatus() As String
-        Dim AudioWearing As System.Collections.Generic.List(Of Integer)
-    End Structure
     Public gStatus As New tagStatus
 
     '===================================
     'Video/Audioのアウトプットプロパティ設定
     '===================================
-    Structure tagOutput
-        Dim Audioset As String
-        Dim HorizonalArea As String
-        Dim HorizontalWide As String
-        Dim VerticalArea As String
-        Dim VerticalHeight As String
-        Dim FrameLock As String
-        Dim Audio As String
-        Dim Volume As String '0-8001 start '''v3
-    End Structure
     Public gOutput As tagOutput
 
 
@@ -325,30 +278,12 @@ Partial Module Module1
     'インプット構造体
     '================================================================================
     Public Const INPUTSTATUS_MAX As Integer = 3
-    Structure tagInput
-        Dim Priority As String
-        Dim FallBack As String
-        Dim HoldBackTime As String
-        Dim INT_EXT As String
-        Dim SYNCTimingNo As String
-        Dim SYNCTimingSel As String
-        Dim L_RPreference As String
-        Dim SignalDetect() As String
-
-    End Structure
     Public gInput As tagInput
 
     '__________2020/04/27___________
     '================================================================================
     'EDID構造体
     '================================================================================
-    Structure tagEDID
-        Dim EDIDNo As String   'EDID0 - EDID44,USER 
-        Dim ManualDefaultEDIDLengthIsShortformat As String
-        Dim KeepTimings As String
-        Dim ExtensionBlockCount As String
-        Dim DVIAudioSelect As String
-    End Structure
     Public gEDID As tagEDID
 
     '================================================================================
@@ -356,53 +291,9 @@ Partial Module Module1
     'ComPort 入力ポート1～64
     'LanPort 出力ポート1～64
     '================================================================================
-    Structure tagPort
-        Dim ComInPort As Integer
-        Dim ComBmpInPort As Integer
-        Dim ComOutPort As Integer
-        Dim FunComOutPort As Integer
-        Dim LanInPort As Integer
-        Dim LanBmpInPort As Integer
-        Dim LanOutPort As Integer
-        Dim FunLanOutPort As Integer
-    End Structure
     Public gPort As tagPort
 
     'ユーザープリセットメモリー=============START
-    Structure tagMemory
-        Dim Menu As Integer             '表示レイヤー情報
-        Dim OutputTiming As String
-
-        'インプットタイミング
-        <VBFixedArray(31)> Dim InputTiming() As String
-        Dim HorizontalArea() As String
-        Dim HorizontalWide() As String
-        Dim H_Start() As String
-        Dim H_End() As String
-
-        Dim VerticalArea() As String
-        Dim VerticalHeight() As String
-        Dim V_Start() As String
-        Dim V_End() As String
-
-        Dim BitArea() As String
-
-
-        'クロスポイントメモリー
-        Dim Bank() As String
-        Dim Fleaze() As Integer
-        Dim VideoChanel() As String
-        Dim audioChanel() As String
-        Dim SourceSelect() As String
-
-        Dim InportEdid() As String
-
-        'Ip Address
-        Dim MacBaseAddress As String
-        Dim IpAddress As String
-        Dim SubnetMark As String
-        Dim Gateway As String
-    End Structure
 
     Public Const INPUT_MAX As Integer = 64
     Public Const OUTPUT_MAX As Integer = 64
@@ -416,15 +307,6 @@ Partial Module Module1
 
     'ユーザープリセットメモリー================END
 
-    Structure tagBitmapConfig
-        Dim Enable As String
-        Dim display As String
-        Dim Insert As String
-        Dim Insert_Horizontal_Area As String
-        Dim Insert_Horizontal_Position As String
-        Dim Insert_Vertical_Area As String
-        Dim Insert_Vertical_Position As String
-    End Structure
     ''' <summary>
     ''' The second dimension holds BITMAP_MAX (4) entries, indexes 0 to 3.
     ''' </summary>
@@ -439,22 +321,6 @@ Partial Module Module1
     'キーロック項目 min(0) max(5) @0001
     Public Const KEYLOCK_ITEM_MAX As Integer = 6
     'Others
-    Structure tagOthers
-        Dim HDMI_Enable() As String
-        Dim HDMI_EDID As String
-
-        Dim Title() As String
-        Dim DisplayMode() As String
-        Dim Comment() As String    'Max 20 Word
-
-        Dim KeyLock() As String
-
-        Dim Timings() As String
-
-        Dim DHCPMode As String
-
-        Dim AudioWearing() As String  '1 - 2 @0001
-    End Structure
     Public gOthers As New tagOthers
 
     '---stream connection--'
@@ -464,12 +330,6 @@ Partial Module Module1
     'RS-232/422 Baud rate/data bits/parity/stop bits 選択
     '=====================================================================================
     Public COMFORMAT_MAX As Integer = 48
-    Structure tagComFormat
-        Dim BaudRate As String
-        Dim DataBits As String
-        Dim Parity As String
-        Dim StopBits As String
-    End Structure
     ''' <summary>
     ''' 48 entries = 4 baud rates × 2 data-bit sizes × 3 parities × 2 stop-bit counts, matching the
     ''' cases in mSetBaudRate.

@@ -252,7 +252,7 @@ Partial Public Class frmMainPanel
             Loop
             i = 0
             Do
-                If gBusyFlag = True Then
+                If gBusyFlag = False Then
                     Exit Do
                 End If
                 i = i + 1
@@ -265,7 +265,7 @@ Partial Public Class frmMainPanel
             Dim str As String = GetLoadMemoryFormat() & "," & pNo
             Dim ans As String
             ans = mSendMessage(str, True, stRPMTimeOutTime)
-            If InStr(str, ans) = 0 Then
+            If InStr(ans, str) = 0 Then
                 ToolStripStatusMsg(Color.Blue, My.Resources.STR000, 0)
                 Me.Enabled = True
                 mfrmLedViewShow()
@@ -615,7 +615,7 @@ EXIT_SUB:
         End Try
     End Sub
 
-    Private Sub 終了ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 終了ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 終了ToolStripMenuItem.Click
         Try
             Me.Close()
         Catch ex As Exception

@@ -116,7 +116,7 @@ Partial Public Class frmMainPanel
                 Me.ToolStripUnitSettings.Visible = True
             End If
             ' メンテナンス
-            If ((stCheck(11) = False Or InStr(stGIVMachineName, "DALSAVEL-16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-12UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-32UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64U") <> 0) And stCheck(12) = False) Then
+            If ((stCheck(11) = False Or InStr(stGIVMachineName, "DALSAVEL-16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-12UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-32UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64U") <> 0) And stCheck(12) = False) Then
                 Me.ToolStripmaintenance.Visible = False
             Else
                 Me.ToolStripmaintenance.Visible = True
@@ -250,8 +250,8 @@ Partial Public Class frmMainPanel
                 ' pending input before the next send.
                 Application.DoEvents()
             Next
-            ' The upper limit comes from the output channel count.
-            numIN1.Maximum = New System.Decimal(gOutputChannelMax)
+            ' The upper limit comes from the input channel count.
+            numIN1.Maximum = New System.Decimal(gInputChannelMax)
 
 
             ToolStripStatusMsg(Color.Blue, My.Resources.STR000, 0)

@@ -490,7 +490,7 @@ Partial Public Class frmMainPanel
             mfrmLedViewClose()
             ' The LED view is closed before the prompt and is shown again only after OK. Cancel
             ' leaves it closed.
-            If MsgBox(My.Resources.STR062, vbCritical + vbOKCancel + vbQuestion, My.Resources.STR161) = MsgBoxResult.Ok Then
+            If MsgBox(My.Resources.STR062, vbOKCancel + vbQuestion, My.Resources.STR161) = MsgBoxResult.Ok Then
                 ' gReadFlag is cleared after formatting, and channels are reloaded before the
                 ' display is redrawn.
                 mFormatMe()

@@ -75,21 +75,21 @@ Partial Public Class frmMainPanel
 
                 Dim vBar As Integer
 
-                ' With 64 outputs the grid is only tall enough for gInputChannelMax / (gRowMax *
-                ' 2) rows; for example 64 / (4 * 2) gives 8 rows. The rest is reached with the
+                ' With 64 outputs the grid is only tall enough for gOutputChannelMax / (gRowMax *
+                ' 2) rows; for example 64 / (2 * 2) gives 16 rows. The rest is reached with the
                 ' vertical scroll bar, and the grid stays enabled so it can scroll. Rows(0) must
                 ' exist; with no rows this throws and is only logged.
                 If gOutputChannelMax = 64 Then
                     grdChannel.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
                     vBar = SystemInformation.VerticalScrollBarWidth
                     .Height = .ColumnHeadersHeight +
-                            .Rows(0).Height * (gInputChannelMax / (gRowMax * 2)) + 2
+                            .Rows(0).Height * (gOutputChannelMax / (gRowMax * 2)) + 2
                     .Enabled = True
                 Else
                     grdChannel.ScrollBars = System.Windows.Forms.ScrollBars.None
                     vBar = 0
                     .Height = .ColumnHeadersHeight +
-                                .Rows(0).Height * (gInputChannelMax / gRowMax) + 2
+                                .Rows(0).Height * (gOutputChannelMax / gRowMax) + 2
                     .Enabled = False
                 End If
 
@@ -149,11 +149,12 @@ Partial Public Class frmMainPanel
 
                 End Select
 
-                ' Every column is made visible first and the blocks beyond gRowMax are hidden
-                ' next, so visibility from an earlier load never carries over.
+                ' Every column is made visible first (but the audio column of a single block on
+                ' DALSAVEL2) and the blocks beyond gRowMax are hidden next, so visibility from an
+                ' earlier load never carries over.
                 .Columns(0).Visible = True
                 .Columns(1).Visible = True
-                .Columns(2).Visible = True
+                .Columns(2).Visible = Not (gRowMax = 1 AndAlso IsDALSAVEL2Series())
                 .Columns(3).Visible = True
                 .Columns(4).Visible = True
                 .Columns(5).Visible = True
@@ -372,7 +373,7 @@ Partial Public Class frmMainPanel
                     End If
 
                     For i = 0 To gOutputChannelMax - 1
-                        If 0 <= gMemory(0).Output(i).Video Then
+                        If 0 <= gMemory(0).Output(i).Audio Then
                             If mChkInOutCh(gMemory(0).Output(i).Audio, i + 1) = True Then
                                 sMsg = sMsg & "," & gMemory(0).Output(i).Audio & "," & i + 1
                             End If
@@ -409,9 +410,9 @@ Partial Public Class frmMainPanel
 
             sMsg = mSendMessage(cHead, True, 10000)
 
-            ' The reply must appear inside the sent command. If it does not, the connection is
+            ' The reply must echo the sent command. If it does not, the connection is
             ' closed and reopened and the selection display is left as it was.
-            If InStr(cHead, sMsg) = 0 Then
+            If InStr(sMsg, cHead) = 0 Then
                 mClose()
                 mOpen()
             Else
@@ -512,10 +513,6 @@ Partial Public Class frmMainPanel
                 .Dispose()
             End With
 
-            ' Runs after the dialog in every case, before the connection is reopened.
-            OpenInitCommand()
-            Call DisplayMe()
-
             If gSetFlag(13) = True Then
                 Call mToolStripStatusMsg(Color.Blue, My.Resources.STR000)
             End If
@@ -523,6 +520,9 @@ Partial Public Class frmMainPanel
             If stDemoFlag = False Then
                 ' When mOpen fails the LED view stays closed.
                 If mOpen() = False Then Exit Sub
+                ' Runs once the connection is reopened.
+                OpenInitCommand()
+                Call DisplayMe()
                 Call mfrmLedViewShow()
             End If
 

@@ -269,7 +269,31 @@ Partial Public Class frmMainPanel
 
     End Sub
     Private Sub tmMsg_Tick(sender As Object, e As EventArgs) Handles tmMsg.Tick
+        tmMsg.Enabled = False
+        ToolStripStatusLabel1.Text = ""
+    End Sub
 
+    Private mDemoSetMode As DemoSetMode = DemoSetMode.Product
+
+    ''' <summary>
+    ''' In demo mode F1, F2 and F3 choose what the following keys set: the model, the input boards
+    ''' or the output boards.
+    ''' </summary>
+    Private Sub frmMainPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If stDemoFlag = False Then Exit Sub
+        Select Case e.KeyData
+            Case Keys.F1 : mDemoSetMode = DemoSetMode.Product
+            Case Keys.F2 : mDemoSetMode = DemoSetMode.InputBoard
+            Case Keys.F3 : mDemoSetMode = DemoSetMode.OutputBoard
+            Case Else
+                Select Case mDemoSetMode
+                    Case DemoSetMode.Product : Demo(e)
+                    Case DemoSetMode.InputBoard : SetDemoInputBoard(e)
+                    Case DemoSetMode.OutputBoard : SetDemoOutputBoard(e)
+                End Select
+                LoadChannel()
+                DisplayMe()
+        End Select
     End Sub
 
     ''' <summary>

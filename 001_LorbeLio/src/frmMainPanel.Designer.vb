@@ -1304,6 +1304,7 @@ Partial Class frmMainPanel
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.lblLoadPresetMemory)
         Me.Name = "frmMainPanel"
+        Me.KeyPreview = True
         Me.pnlLoadPresetMemory.ResumeLayout(False)
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()

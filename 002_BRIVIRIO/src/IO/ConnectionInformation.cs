@@ -13,7 +13,7 @@ namespace BRIVIRIO.IO
         /// <summary>
         /// シリアル通信
         /// </summary>
-        RS232C,
+        RS,
 
 
         /// <summary>

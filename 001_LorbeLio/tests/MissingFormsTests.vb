@@ -1,0 +1,259 @@
+' Jobs of the nine forms the main window opens (issue 7), each driven through the form's own code.
+Imports System.IO
+
+Public Class MissingFormsTests
+
+    ''' <summary>Runs act on the first open form that matches, once, from a timer that also ticks inside modal loops.</summary>
+    Private Shared Sub OnForm(match As Func(Of Form, Boolean), act As Action(Of Form))
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso match(x))
+                               If f Is Nothing Then Exit Sub
+                               t.Dispose()
+                               act(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Sub OnForm(Of T As Form)(act As Action(Of T))
+        OnForm(Function(f) TypeOf f Is T, Sub(f) act(DirectCast(f, T)))
+    End Sub
+
+    ''' <summary>Answers the next message boxes with the given results, in order; returns the boxes answered.</summary>
+    Private Shared Function Answer(ParamArray results() As DialogResult) As List(Of Form)
+        Dim seen As New List(Of Form)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm" AndAlso Not seen.Contains(x)).ToList()
+                                   f.DialogResult = results(seen.Count)
+                                   seen.Add(f)
+                                   If seen.Count = results.Length Then t.Dispose() : Exit Sub
+                               Next
+                           End Sub
+        t.Start()
+        Return seen
+    End Function
+
+    Private Shared Sub Offline()
+        stDemoFlag = True
+        gTimeOutFlag = False
+        If gPort Is Nothing Then gPort = New tagPort
+    End Sub
+
+    <Fact>
+    Public Sub VersionShowsProgramAndConnectedUnit()
+        Ui.Run(Sub()
+                   stDemoFlag = False : gTimeOutFlag = False
+                   stGIVMachineName = "DALSAVEL-S32" : stGIVMachineVersion = "1.10.00"
+                   Dim f As New frmVersion
+                   f.Show()
+                   Assert.Equal(SYSTEM_NAME, f.lblSystem.Text)
+                   Assert.Contains(SOFTWARE_VERSION & " " & SOFTWARE_REVISION, f.lblVersion.Text)
+                   Assert.True(f.lblModel.Visible)
+                   Assert.Contains("DALSAVEL-S32  Version 1.10.00", f.lblModel.Text)
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("4321", True)>
+    <InlineData("1234", False)>
+    <InlineData("", False)>
+    Public Sub PasswordSetsFlagOnlyWhenItMatches(entry As String, accepted As Boolean)
+        Ui.Run(Sub()
+                   stPassWard = "4321"
+                   stSetPassWardFlag = True
+                   Dim f As New frmPassward
+                   f.Show()
+                   f.txPassward.Text = entry
+                   Dim shown = If(accepted, New List(Of Form), Answer(DialogResult.OK))
+                   f.OK_Button.PerformClick()
+                   Assert.Equal(accepted, stSetPassWardFlag)
+                   Assert.Equal(If(accepted, 0, 1), shown.Count)
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("2468", "2468", True)>
+    <InlineData("2468", "2469", False)>
+    Public Sub SetPasswordSavesOnlyConfirmedEntry(entry As String, confirm As String, saved As Boolean)
+        Ui.Run(Sub()
+                   Offline()
+                   stPasswardFlag = False : stPassWard = ""
+                   My.Settings.PasswardFlag = False
+                   Dim f As New frmSetPassward
+                   f.Show()
+                   f.chkPassward.Checked = True
+                   f.txPassward.Text = entry
+                   f.txConfirm.Text = confirm
+                   Answer(DialogResult.OK)
+                   f.OK_Button.PerformClick()
+                   Assert.Equal(saved, My.Settings.PasswardFlag)
+                   If saved Then Assert.Equal(entry, Mid(My.Settings.Passward, 5, 4))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UserShareTurnsCommonFileOnAndReadsIt()
+        Ui.Run(Sub()
+                   Offline()
+                   Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "share" & Guid.NewGuid().ToString("N") & ".txt")
+                   stPortNo = 6001
+                   mSaveFileMe(path)
+                   stPortNo = 1100
+                   stCommonSettingFlag = False
+                   gSetFlag(19) = False
+                   Dim f As New frmUserShare
+                   f.Show()
+                   f.chkShare.Checked = True
+                   f.txFileName.Text = path
+                   f.OK_Button.PerformClick()
+                   Assert.True(stCommonSettingFlag)
+                   Assert.Equal(path, My.Settings.CommonAppDataFolder)
+                   Assert.Equal(6001, stPortNo)
+                   Assert.True(gSetFlag(19))
+                   File.Delete(path)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UserShareRefusesEmptyPath()
+        Ui.Run(Sub()
+                   Offline()
+                   stCommonSettingFlag = False
+                   gSetFlag(19) = False
+                   Dim f As New frmUserShare
+                   f.Show()
+                   f.chkShare.Checked = True
+                   f.txFileName.Text = ""
+                   Dim shown = Answer(DialogResult.OK)
+                   f.OK_Button.PerformClick()
+                   Assert.Single(shown)
+                   Assert.False(stCommonSettingFlag)
+                   Assert.False(gSetFlag(19))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackupRefusesEmptyPath()
+        Ui.Run(Sub()
+                   stDemoFlag = False : gTimeOutFlag = False
+                   Dim f As New frmBackup
+                   f.Show()
+                   f.txFileName.Text = ""
+                   Dim shown = Answer(DialogResult.OK)
+                   f.btnOK.PerformClick()
+                   Assert.Single(shown)
+                   Assert.True(f.Visible)
+               End Sub)
+    End Sub
+
+    ' The jobs below need the unit stand-in (stubs/DeviceStandIn) and the reply parser.
+
+    <Fact>
+    Public Sub OutputSettingListEditsChosenOutputOnUnit()
+        Ui.Run(Sub()
+                   Using s As New StandIn()
+                       Dim main = s.OpenMainPanel()
+                       Dim edited As String = Nothing
+                       OnForm(Of frmVideoOutputSetting)(
+                           Sub(l)
+                               l.grdOutput.Rows(1).Selected = True
+                               l.grdOutput.CurrentCell = l.grdOutput.Rows(1).Cells(0)
+                               OnForm(Of frmVideoOutputSettingEdit)(
+                                   Sub(ed)
+                                       edited = ed.Text
+                                       ed.cmbOutputMode.SelectedIndex = 2
+                                       Answer(DialogResult.OK, DialogResult.OK)
+                                       ed.btnFOK.PerformClick()
+                                   End Sub)
+                               l.btnEdit.PerformClick()
+                               Assert.Equal(My.Resources.STR_HDMI444, l.grdOutput.Rows(1).Cells("clmFormat").Value)
+                               l.Close()
+                           End Sub)
+                       StandIn.Click(main, "ToolStripMenuItemOutputSetting")
+                       Assert.EndsWith(" 2", edited)
+                       Assert.Equal("2", s.Values("@GDM")(1))
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OutputTimingEditSendsEachChangeToUnit()
+        Ui.Run(Sub()
+                   Using s As New StandIn()
+                       Dim main = s.OpenMainPanel()
+                       OnForm(Of frmVideoOutputTiming)(
+                           Sub(l)
+                               OnForm(Of frmVideoOutputTimingEdit)(
+                                   Sub(ed)
+                                       ed.cmbAspect.SelectedIndex = 5
+                                       ed.NumBackG.Value = 77
+                                       Assert.Equal("", ed.OutputTimingStrip.Text)
+                                       ed.Close()
+                                   End Sub)
+                               l.btnEdit.PerformClick()
+                               Assert.Equal("16:9", l.grdOutput.Rows(0).Cells("clmAspect").Value)
+                               l.Close()
+                           End Sub)
+                       StandIn.Click(main, "ToolStripMenuItemOutputTiming")
+                       StandIn.Invoke(main, "LoadOutputTiming")
+                       Assert.Equal(5, gOutputTiming(0).Aspect)
+                       Assert.Equal(77, gOutputTiming(0).BackColorG)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackupThenRestoreBringsUnitBack()
+        Ui.Run(Sub()
+                   Using s As New StandIn()
+                       Dim main = s.OpenMainPanel()
+                       Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "backup" & Guid.NewGuid().ToString("N") & ".txt")
+                       Dim before = s.Ask("@GDG,GBD,1,1")
+                       OnForm(Of frmBackup)(Sub(b)
+                                                b.txFileName.Text = path
+                                                Answer(DialogResult.OK)
+                                                b.btnOK.PerformClick()
+                                            End Sub)
+                       StandIn.Click(main, "ToolStripMenuItem2")
+                       Assert.Equal(CInt(File.ReadAllLines(path)(0).Split(","c)(0)) + 1, File.ReadAllLines(path).Length)
+                       s.Ask("@SDG,SBM,1,1,0")
+                       Assert.NotEqual(before, s.Ask("@GDG,GBD,1,1"))
+                       OnForm(Of frmRestore)(Sub(r)
+                                                 r.txFileName.Text = path
+                                                 Answer(DialogResult.Yes, DialogResult.OK)
+                                                 r.btnOK.PerformClick()
+                                             End Sub)
+                       StandIn.Click(main, "ToolStripMenuItem3")
+                       Assert.Equal(before, s.Ask("@GDG,GBD,1,1"))
+                       File.Delete(path)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BitmapEditSendsAndSetsFlag()
+        Ui.Run(Sub()
+                   Using s As New StandIn()
+                       Dim main = s.OpenMainPanel()
+                       OnForm(Of frmBmpList)(
+                           Sub(l)
+                               OnForm(Of frmBmp)(
+                                   Sub(b)
+                                       b.NumG.Value = 99
+                                       b.cmbPosition.SelectedIndex = 3
+                                       Answer(DialogResult.OK)
+                                       b.btnFOK.PerformClick()
+                                   End Sub)
+                               l.btnEdit.PerformClick()
+                               Assert.True(gSetFlag(26))
+                               l.Close()
+                           End Sub)
+                       StandIn.Click(main, "BitmapSettingsToolStripMenuItem")
+                       Assert.Equal("99", s.Values("@GBB,1")(1))
+                       Assert.Equal("3", s.Values("@GZP,1")(0))
+                   End Using
+               End Sub)
+    End Sub
+
+End Class

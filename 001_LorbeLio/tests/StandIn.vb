@@ -1,0 +1,128 @@
+' Shared test helpers: the device stand-in (stubs/DeviceStandIn) run under mono on a free loopback port,
+' the program's main form connected to it, and one UI thread for all form work (My.Forms is per thread).
+Imports System.Collections.Concurrent
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public NotInheritable Class StandIn
+    Implements IDisposable
+
+    Public ReadOnly Port As Integer
+    Private ReadOnly mProcess As Process
+
+    Public Sub New(Optional model As String = "DALSAVEL-S32", Optional version As String = "1.10.00", Optional port As Integer = 0)
+        Me.Port = If(port = 0, FreePort(), port)
+        Dim dir = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until Directory.Exists(Path.Combine(dir.FullName, "stubs"))
+            dir = dir.Parent
+        Loop
+        Dim exe = Path.Combine(dir.FullName, "stubs", "DeviceStandIn", "bin", "Debug", "net48", "DeviceStandIn.exe")
+        Dim ready As New ManualResetEventSlim()
+        mProcess = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{exe}"" --port {Me.Port} --model {model} --version {version}") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}}
+        AddHandler mProcess.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing AndAlso e.Data.Contains("listening on") Then ready.Set()
+        AddHandler mProcess.ErrorDataReceived, Sub(s, e)
+                                               End Sub
+        mProcess.Start()
+        mProcess.BeginOutputReadLine()
+        mProcess.BeginErrorReadLine()
+        If Not ready.Wait(20000) Then Dispose() : Throw New InvalidOperationException("stand-in did not start")
+    End Sub
+
+    Public Shared Function FreePort() As Integer
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        FreePort = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+    End Function
+
+    ''' <summary>Sends one command on a connection of its own and returns the reply line.</summary>
+    Public Function Ask(command As String) As String
+        Using c As New TcpClient("127.0.0.1", Port)
+            Dim b = Text.Encoding.ASCII.GetBytes(command & vbCrLf)
+            c.GetStream().Write(b, 0, b.Length)
+            Return New StreamReader(c.GetStream()).ReadLine()
+        End Using
+    End Function
+
+    ''' <summary>The reply's values after "command,".</summary>
+    Public Function Values(command As String) As String()
+        Return Ask(command).Substring(command.Length + 1).Split(","c)
+    End Function
+
+    ''' <summary>Starts the main form as the connect dialog leaves it: TCP, 127.0.0.1, this port. The poll timer is stopped.</summary>
+    Public Function OpenMainPanel() As frmMainPanel
+        Return OpenMainPanelAt(Port)
+    End Function
+
+    Public Shared Function OpenMainPanelAt(port As Integer) As frmMainPanel
+        With Global.LorbeLio.My.MySettings.Default
+            .ConnectFlag = False : .IP1 = 127 : .IP2 = 0 : .IP3 = 0 : .IP4 = 1 : .PortNo = port
+        End With
+        Dim f = Global.LorbeLio.My.MyProject.Forms.frmMainPanel
+        f.Show()
+        Application.DoEvents()
+        f.Timer1.Enabled = False
+        f.LoadFlag = 2
+        Return f
+    End Function
+
+    ''' <summary>Runs a Private handler or function of a form, e.g. Invoke(f, "btnSend1_Click", Nothing, EventArgs.Empty).</summary>
+    Public Shared Function Invoke(target As Object, name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, args)
+    End Function
+
+    Public Shared Function Click(target As Object, name As String) As Object
+        Return Invoke(target, name & "_Click", Nothing, EventArgs.Empty)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not mProcess.HasExited Then mProcess.Kill()
+        mProcess.WaitForExit()
+        mProcess.Dispose()
+    End Sub
+
+End Class
+
+Public Module Ui
+    Private ReadOnly mQueue As New BlockingCollection(Of Action)
+    Private mThread As Thread
+
+    ''' <summary>Runs the test body on the one UI thread and rethrows its failure.</summary>
+    Public Sub Run(body As Action)
+        SyncLock mQueue
+            If mThread Is Nothing Then
+                mThread = New Thread(Sub()
+                                         For Each a In mQueue.GetConsumingEnumerable()
+                                             a()
+                                         Next
+                                     End Sub) With {.IsBackground = True}
+                mThread.SetApartmentState(ApartmentState.STA)
+                mThread.Start()
+            End If
+        End SyncLock
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Using done As New ManualResetEventSlim()
+            mQueue.Add(Sub()
+                           Try
+                               body()
+                           Catch ex As Exception
+                               failure = ExceptionDispatchInfo.Capture(If(TypeOf ex Is TargetInvocationException, ex.InnerException, ex))
+                           Finally
+                               For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                   f.Close()
+                               Next
+                               done.Set()
+                           End Try
+                       End Sub)
+            done.Wait()
+        End Using
+        failure?.Throw()
+    End Sub
+End Module

@@ -1,0 +1,3 @@
+// ProductModelExtension.cs imports BRIVIRIO.Property and uses nothing from it.
+namespace BRIVIRIO.Property {
+}

@@ -1,0 +1,181 @@
+using System;
+using System.Collections.Generic;
+using System.Diagnostics;
+using System.IO;
+using System.IO.Ports;
+using System.Linq;
+using System.Net;
+using System.Net.Sockets;
+using BRIVIRIO;
+using BRIVIRIO.Command;
+using BRIVIRIO.IO;
+using BRIVIRIOFlux;
+using Xunit;
+
+namespace BRIVIRIO.Tests
+{
+    /// <summary>
+    /// Starts stubs/DeviceStandIn (built by the solution) on a free loopback port for the tests.
+    /// </summary>
+    public sealed class StandInFixture : IDisposable
+    {
+        public int Port { get; } = FreePort();
+        private readonly Process process;
+
+        public StandInFixture()
+        {
+            var dir = new FileInfo(typeof(StandInFixture).Assembly.Location).Directory;
+            while (!Directory.Exists(Path.Combine(dir.FullName, "stubs", "DeviceStandIn"))) { dir = dir.Parent; }
+            var exe = Path.Combine(dir.FullName, "stubs", "DeviceStandIn", "bin", "Debug", "net48", "DeviceStandIn.exe");
+            process = Start("mono", exe + " --port " + Port);
+            while (!(process.StandardOutput.ReadLine() ?? throw new Exception("stand-in ended")).StartsWith("listening on")) { }
+            process.StandardOutput.ReadToEndAsync();
+        }
+
+        public static int FreePort()
+        {
+            var listener = new TcpListener(IPAddress.Loopback, 0);
+            listener.Start();
+            var port = ((IPEndPoint)listener.LocalEndpoint).Port;
+            listener.Stop();
+            return port;
+        }
+
+        public static Process Start(string file, string args)
+        {
+            return Process.Start(new ProcessStartInfo(file, args) { UseShellExecute = false, RedirectStandardOutput = true });
+        }
+
+        public void Dispose()
+        {
+            process.Kill();
+        }
+    }
+
+    public class ConnectionTests : IClassFixture<StandInFixture>
+    {
+        private readonly StandInFixture standIn;
+
+        public ConnectionTests(StandInFixture standIn)
+        {
+            this.standIn = standIn;
+        }
+
+        private BRIVIRIOClient CreateClient(int port)
+        {
+            var client = BRIVIRIOClientFactory.Create(SocketPool.GetSocketPool("test"), SerialPortPool.GetSocketPool("test"));
+            client.ChangeLANSetting("127.0.0.1", port);
+            client.CurrentConnection = ConnectionType.LAN;
+            return client;
+        }
+
+        [Fact]
+        public void Search_FindsTheStandInOnly()
+        {
+            var searcher = new ProductModelUnitSearcher2(SocketPool.GetSocketPool("test"), new List<ProductModel> { ProductModel.DALSAVEL_S32 }, standIn.Port);
+
+            var found = searcher.Search("127.0.0.1", "127.0.0.2").Result;
+
+            Assert.Equal(new[] { "127.0.0.1" }, found.Select(s => s.HostName));
+            Assert.Equal(ProductModel.DALSAVEL_S32, found[0].VersionInformation.Model);
+        }
+
+        [Fact]
+        public void SendOverLAN_ReturnsTheReply()
+        {
+            var result = CreateClient(standIn.Port).SendToUnit("@GIV");
+
+            Assert.True(result.IsSuccess);
+            Assert.StartsWith("@GIV,DALSAVEL-S32,", result.Message);
+        }
+
+        [Fact]
+        public void ErrorReply_FailsAfterTwoRetries()
+        {
+            var client = CreateClient(standIn.Port);
+            var received = 0;
+            client.CommandReceived += (s, r) => received++;
+
+            var result = client.SendToUnitRetry("@XYZ", 2, 10);
+
+            Assert.False(result.IsSuccess);
+            Assert.StartsWith("@ERR", result.Message);
+            Assert.Equal(3, received);
+        }
+
+        [Fact]
+        public void SilentUnit_TimesOutAsFailure()
+        {
+            var listener = new TcpListener(IPAddress.Loopback, 0);
+            listener.Start();
+            var watch = Stopwatch.StartNew();
+
+            var result = CreateClient(((IPEndPoint)listener.LocalEndpoint).Port).SendToUnit("@GIV");
+
+            listener.Stop();
+            Assert.False(result.IsSuccess);
+            Assert.InRange(watch.Elapsed.TotalSeconds, 2, 10);
+        }
+
+        [Fact]
+        public void SerialDeviceThatCannotOpen_GivesAFailedResult()
+        {
+            // Mono cannot open a pseudo-terminal as a serial port (README), so only this path runs here.
+            var serialPool = SerialPortPool.GetSocketPool("test");
+            var settings = new SerialPortSettings(9600, 8, Parity.None, StopBits.One);
+            serialPool.GetSerialPort(7, settings, Path.Combine(Path.GetTempPath(), "no-such-tty"));
+            var client = BRIVIRIOClientFactory.Create(SocketPool.GetSocketPool("test"), serialPool);
+            client.CurrentConnection = ConnectionType.RS;
+            client.ChangeRSSetting(7, settings);
+
+            var result = client.SendToUnit("@GIV");
+
+            Assert.False(result.IsSuccess);
+            Assert.Equal("[RS232C],7,9600,8,None,One", result.Connection);
+        }
+
+        [Fact]
+        public void Synchronizer_LoadsRepliesIntoTheUnit()
+        {
+            var dispatcher = new Dispatcher();
+            var unit = ProductModelUnitFactory.Create("U1", ProductModel.DALSAVEL_S32, "1.10.00");
+            unit.Subscribe(dispatcher);
+            var sync = new DeviceToEntitySynchronizer(unit, CreateClient(standIn.Port), dispatcher);
+
+            var result = sync.SendToUnit("@GSS,0", null);
+
+            Assert.Equal(int.Parse(result.Message.Split(',')[3]), unit.GetValue("U1,BOARD,INPUT_BOARD,2"));
+        }
+
+        [Fact]
+        public void LoadAll_GetsAReplyToEveryDFSQuery()
+        {
+            var client = CreateClient(standIn.Port);
+            var replies = 0;
+            client.CommandReceived += (s, r) => replies++;
+            var unit = new ProductModelUnit("D1", ProductModel.DFS_01UHD, "1.00");
+
+            new DeviceToEntitySynchronizer(unit, client, new Dispatcher()).LoadAllSettingToUnit();
+
+            Assert.Equal(35, replies);
+        }
+
+        [Theory]
+        [InlineData("@GEW,3,1", BRIVIRIOCommandErrorCode.Success, 1)]
+        [InlineData("@GEW,3,5", BRIVIRIOCommandErrorCode.PARAMETER_ERROR, null)]
+        [InlineData("@GEW,3", BRIVIRIOCommandErrorCode.PARAMETER_ERROR, null)]
+        public void Parser_StoresOnlyValidReplies(string reply, BRIVIRIOCommandErrorCode code, object stored)
+        {
+            var dispatcher = new Dispatcher();
+            var unit = ProductModelUnitFactory.Create("U1", ProductModel.DALSAVEL_S32, "1.10.00");
+            unit.Subscribe(dispatcher);
+            var path = "U1,MULTI_WINDOW,VIDEO_SYNC_PROCESSING,3";
+            var before = unit.GetValue(path);
+
+            var result = new GetWindowSyncProcessingResponse(unit, dispatcher).Response(reply);
+
+            Assert.Equal(code, result.ErrorCode);
+            Assert.Equal(stored ?? before, unit.GetValue(path));
+        }
+    }
+}
