@@ -27,7 +27,7 @@ Partial Module Module1
                     ' "@GIS,i,0,code": decoded as entry i of a list, the entries before it are kept.
                     Dim i As Integer
                     If n <> 3 OrElse s(1) <> "0" OrElse Not Integer.TryParse(s(0), i) OrElse i < 1 OrElse i > 64 Then Exit Sub
-                    Dim code(i - 1) As String
+                    Dim code(s.Length - 1) As String
                     code(i - 1) = s(2)
                     Dim a As Array = If(h = "GIS", CType(gStatus.Input, Array), gStatus.Monitor)
                     Dim keep As Array = a.Clone()
@@ -140,7 +140,8 @@ Partial Module Module1
             Case "IC", "OC", "BB" : Return 3
             Case "EF" : Return 13
             Case "AF" : Return 14
-            Case "OA", "OH" : Return 22
+            Case "OA" : Return 20
+            Case "OH" : Return 25
             Case Else : Return 1
         End Select
     End Function
@@ -215,13 +216,19 @@ Partial Module Module1
             Case "OB" : gOutputTiming(ch).Brightness = x
             Case "OC" : gOutputTiming(ch).ContrastR = x : gOutputTiming(ch).ContrastG = v(k + 1) : gOutputTiming(ch).ContrastB = v(k + 2)
             Case "OA", "OH"
+                ' @GOA: resolution mode and code, aspect, test pattern, zoom H/V, position H/V, mask RGB,
+                ' back RGB, contrast RGB, brightness, fade, HDCP; @GOH adds the video wall (4) and sync.
                 With gOutputTiming(ch)
                     .ResolutionMode = x : .Resolution = v(k + 1) : .Aspect = v(k + 2) : .TestPattern = v(k + 3)
                     .H_Zoom = v(k + 4) : .V_Zoom = v(k + 5) : .H_Pos = v(k + 6) : .V_Pos = v(k + 7)
                     .MaskColorR = v(k + 8) : .MaskColorG = v(k + 9) : .MaskColorB = v(k + 10)
                     .BackColorR = v(k + 11) : .BackColorG = v(k + 12) : .BackColorB = v(k + 13)
-                    .Contrast = v(k + 14) : .Brightness = v(k + 15) : .FadeOutIn = v(k + 16) : .HDCPmode = v(k + 17)
-                    .VideoWallHType = v(k + 18) : .VideoWallVType = v(k + 19) : .VideoWallHPosition = v(k + 20) : .VideoWallVPosition = v(k + 21)
+                    .ContrastR = v(k + 14) : .ContrastG = v(k + 15) : .ContrastB = v(k + 16)
+                    .Brightness = v(k + 17) : .FadeOutIn = v(k + 18) : .HDCPmode = v(k + 19)
+                    If c = "OH" Then
+                        .VideoWallHType = v(k + 20) : .VideoWallVType = v(k + 21) : .VideoWallHPosition = v(k + 22)
+                        .VideoWallVPosition = v(k + 23) : .VideoSyncProcessing = v(k + 24)
+                    End If
                 End With
             Case "BM" : gBitmapConfig(ch, 0).Status = x
             Case "PB" : gBitmapConfig(ch, 0).PowerOnBitmap = x

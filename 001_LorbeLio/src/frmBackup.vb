@@ -23,24 +23,17 @@ Public Class frmBackup
     End Sub
 
     ''' <summary>
-    ''' "@GDG,GBD,d" answers the sector count of block d (kept in GBDSecter), and "@GDG,GBD,d,s"
-    ''' one sector as "@GDG,GBD,d,s,size,data". Each sector reply without its "@" becomes a file
-    ''' line, so fields 2, 3 and 5 are what frmRestore sends back with @SDG,SBM. Any reply that
-    ''' does not echo its command stops the backup.
+    ''' Block 1 holds the unit's own data in one sector; blocks 2 to 4 one sector per input, output
+    ''' and preset memory (GBDSecter). "@GDG,GBD,d,s" answers "@GDG,GBD,d,s,size,data", and the
+    ''' reply without its "@" becomes a file line, so fields 2, 3 and 5 are what frmRestore sends
+    ''' back with @SDG,SBM. Any reply that does not echo its command stops the backup.
     ''' </summary>
     Private Function MyBackup(pLines As List(Of String)) As Boolean
-        Dim MyData(32) As String
         Dim wSnd As String
         Dim wRcv As String
         MyBackup = False
-        For d As Integer = 1 To GBD_MAX
-            wSnd = "@GDG,GBD," & d
-            wRcv = mSendMessageBackup(wSnd)
-            If InStr(wRcv, wSnd) = 0 Then Exit Function
-            mGetParamString(wRcv, MyData)
-            GBDSecter(d - 1) = CInt(Val(MyData(2)))
-        Next
-        ProgressBar1.Maximum = Math.Max(1, GBDSecter.Sum())
+        GBDSecter = {1, gInputChannelMax, gOutputChannelMax, gPresetMemoryMax}
+        ProgressBar1.Maximum = GBDSecter.Sum()
         ProgressBar1.Value = ProgressBar1.Minimum
         pnl.Visible = True
         pnl.Refresh()

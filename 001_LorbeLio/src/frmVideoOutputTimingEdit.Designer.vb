@@ -96,7 +96,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.cmbAspect.Name = "cmbAspect"
         Me.cmbAspect.Size = New System.Drawing.Size(160, 21)
         Me.cmbAspect.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbAspect.Tag = "@SAO"
+        Me.cmbAspect.Tag = "@SOA"
         '
         'lblTestPattern
         '
@@ -111,7 +111,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.cmbTestPattern.Name = "cmbTestPattern"
         Me.cmbTestPattern.Size = New System.Drawing.Size(160, 21)
         Me.cmbTestPattern.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbTestPattern.Tag = "@STP"
+        Me.cmbTestPattern.Tag = "@SOA"
         '
         'lblSizeH
         '
@@ -125,7 +125,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.NumSizeH.Location = New System.Drawing.Point(130, 104)
         Me.NumSizeH.Name = "NumSizeH"
         Me.NumSizeH.Size = New System.Drawing.Size(75, 20)
-        Me.NumSizeH.Tag = "@SZO"
+        Me.NumSizeH.Tag = "@SOA"
         Me.NumSizeH.Minimum = 10
         Me.NumSizeH.Maximum = 400
         Me.NumSizeH.DecimalPlaces = 1
@@ -135,7 +135,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.NumSizeV.Location = New System.Drawing.Point(213, 104)
         Me.NumSizeV.Name = "NumSizeV"
         Me.NumSizeV.Size = New System.Drawing.Size(75, 20)
-        Me.NumSizeV.Tag = "@SZO"
+        Me.NumSizeV.Tag = "@SOA"
         Me.NumSizeV.Minimum = 10
         Me.NumSizeV.Maximum = 400
         Me.NumSizeV.DecimalPlaces = 1
@@ -152,7 +152,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.NumPositionH.Location = New System.Drawing.Point(130, 134)
         Me.NumPositionH.Name = "NumPositionH"
         Me.NumPositionH.Size = New System.Drawing.Size(75, 20)
-        Me.NumPositionH.Tag = "@SPO"
+        Me.NumPositionH.Tag = "@SOA"
         Me.NumPositionH.Minimum = -4096
         Me.NumPositionH.Maximum = 4096
         Me.NumPositionH.DecimalPlaces = 1
@@ -162,7 +162,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.NumPositionV.Location = New System.Drawing.Point(213, 134)
         Me.NumPositionV.Name = "NumPositionV"
         Me.NumPositionV.Size = New System.Drawing.Size(75, 20)
-        Me.NumPositionV.Tag = "@SPO"
+        Me.NumPositionV.Tag = "@SOA"
         Me.NumPositionV.Minimum = -4096
         Me.NumPositionV.Maximum = 4096
         Me.NumPositionV.DecimalPlaces = 1
@@ -179,7 +179,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.NumBackR.Location = New System.Drawing.Point(130, 164)
         Me.NumBackR.Name = "NumBackR"
         Me.NumBackR.Size = New System.Drawing.Size(55, 20)
-        Me.NumBackR.Tag = "@SBC"
+        Me.NumBackR.Tag = "@SOA"
         Me.NumBackR.Minimum = 0
         Me.NumBackR.Maximum = 255
         '
@@ -188,7 +188,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.NumBackG.Location = New System.Drawing.Point(193, 164)
         Me.NumBackG.Name = "NumBackG"
         Me.NumBackG.Size = New System.Drawing.Size(55, 20)
-        Me.NumBackG.Tag = "@SBC"
+        Me.NumBackG.Tag = "@SOA"
         Me.NumBackG.Minimum = 0
         Me.NumBackG.Maximum = 255
         '
@@ -197,7 +197,7 @@ Partial Class frmVideoOutputTimingEdit
         Me.NumBackB.Location = New System.Drawing.Point(256, 164)
         Me.NumBackB.Name = "NumBackB"
         Me.NumBackB.Size = New System.Drawing.Size(55, 20)
-        Me.NumBackB.Tag = "@SBC"
+        Me.NumBackB.Tag = "@SOA"
         Me.NumBackB.Minimum = 0
         Me.NumBackB.Maximum = 255
         '

@@ -12,22 +12,20 @@ Public Class frmVideoOutputTimingEdit
     ''' <summary>
     ''' Set commands of the output-timing items, in the order a whole output is sent.
     ''' </summary>
-    Friend Shared ReadOnly TimingItems() As String = {"@SOT", "@SAO", "@STP", "@SZO", "@SPO", "@SBC", "@SFA", "@SEN", "@SVW"}
+    Friend Shared ReadOnly TimingItems() As String = {"@SOT", "@SOA", "@SFA", "@SEN", "@SVW"}
 
     ''' <summary>
     ''' One set command built from gOutputTiming(pNo - 1): "@SOT,o,auto,resolution" as the C#
-    ''' OutputResolutionCommand builds it; zoom in thousandths and position in tenths as stored.
+    ''' OutputResolutionCommand builds it, and "@SOA" with the picture fields in @GOA order (zoom in
+    ''' thousandths, position in tenths, as stored).
     ''' </summary>
     Friend Shared Function TimingCommand(pItem As String, pNo As Integer) As String
         Dim v As Object()
         With gOutputTiming(pNo - 1)
             Select Case pItem
                 Case "@SOT" : v = {.ResolutionMode, .Resolution}
-                Case "@SAO" : v = {.Aspect}
-                Case "@STP" : v = {.TestPattern}
-                Case "@SZO" : v = {.H_Zoom, .V_Zoom}
-                Case "@SPO" : v = {.H_Pos, .V_Pos}
-                Case "@SBC" : v = {.BackColorR, .BackColorG, .BackColorB}
+                Case "@SOA" : v = {.Aspect, .TestPattern, .H_Zoom, .V_Zoom, .H_Pos, .V_Pos, .MaskColorR, .MaskColorG, .MaskColorB,
+                                   .BackColorR, .BackColorG, .BackColorB}
                 Case "@SFA" : v = {.FadeOutIn}
                 Case "@SEN" : v = {.HDCPmode}
                 Case Else : v = {.VideoWallHType, .VideoWallVType, .VideoWallHPosition, .VideoWallVPosition}

@@ -34,6 +34,14 @@ Public Class MissingFormsTests
         Return seen
     End Function
 
+    Private Shared Sub WaitFor(done As Func(Of Boolean))
+        Dim t = DateTime.Now.AddSeconds(60)
+        Do Until done() OrElse DateTime.Now > t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
     Private Shared Sub Offline()
         stDemoFlag = True
         gTimeOutFlag = False
@@ -79,7 +87,7 @@ Public Class MissingFormsTests
         Ui.Run(Sub()
                    Offline()
                    stPasswardFlag = False : stPassWard = ""
-                   My.Settings.PasswardFlag = False
+                   Global.LorbeLio.My.MySettings.Default.PasswardFlag = False
                    Dim f As New frmSetPassward
                    f.Show()
                    f.chkPassward.Checked = True
@@ -87,8 +95,10 @@ Public Class MissingFormsTests
                    f.txConfirm.Text = confirm
                    Answer(DialogResult.OK)
                    f.OK_Button.PerformClick()
-                   Assert.Equal(saved, My.Settings.PasswardFlag)
-                   If saved Then Assert.Equal(entry, Mid(My.Settings.Passward, 5, 4))
+                   Assert.Equal(saved, Global.LorbeLio.My.MySettings.Default.PasswardFlag)
+                   If saved Then Assert.Equal(entry, Mid(Global.LorbeLio.My.MySettings.Default.Passward, 5, 4))
+                   stPasswardFlag = False
+                   Global.LorbeLio.My.MySettings.Default.PasswardFlag = False
                End Sub)
     End Sub
 
@@ -108,9 +118,11 @@ Public Class MissingFormsTests
                    f.txFileName.Text = path
                    f.OK_Button.PerformClick()
                    Assert.True(stCommonSettingFlag)
-                   Assert.Equal(path, My.Settings.CommonAppDataFolder)
+                   Assert.Equal(path, Global.LorbeLio.My.MySettings.Default.CommonAppDataFolder)
                    Assert.Equal(6001, stPortNo)
                    Assert.True(gSetFlag(19))
+                   stCommonSettingFlag = False
+                   Global.LorbeLio.My.MySettings.Default.CommonSettingFlag = False
                    File.Delete(path)
                End Sub)
     End Sub
@@ -153,6 +165,7 @@ Public Class MissingFormsTests
     Public Sub OutputSettingListEditsChosenOutputOnUnit()
         Ui.Run(Sub()
                    Using s As New StandIn()
+                       s.Ask("@SUY,2,4")
                        Dim main = s.OpenMainPanel()
                        Dim edited As String = Nothing
                        OnForm(Of frmVideoOutputSetting)(
@@ -167,7 +180,7 @@ Public Class MissingFormsTests
                                        ed.btnFOK.PerformClick()
                                    End Sub)
                                l.btnEdit.PerformClick()
-                               Assert.Equal(My.Resources.STR_HDMI444, l.grdOutput.Rows(1).Cells("clmFormat").Value)
+                               Assert.Equal(Global.LorbeLio.My.Resources.STR_HDMI444, l.grdOutput.Rows(1).Cells("clmFormat").Value)
                                l.Close()
                            End Sub)
                        StandIn.Click(main, "ToolStripMenuItemOutputSetting")
@@ -182,6 +195,7 @@ Public Class MissingFormsTests
         Ui.Run(Sub()
                    Using s As New StandIn()
                        Dim main = s.OpenMainPanel()
+                       Dim done As Boolean
                        OnForm(Of frmVideoOutputTiming)(
                            Sub(l)
                                OnForm(Of frmVideoOutputTimingEdit)(
@@ -194,8 +208,10 @@ Public Class MissingFormsTests
                                l.btnEdit.PerformClick()
                                Assert.Equal("16:9", l.grdOutput.Rows(0).Cells("clmAspect").Value)
                                l.Close()
+                               done = True
                            End Sub)
                        StandIn.Click(main, "ToolStripMenuItemOutputTiming")
+                       WaitFor(Function() done)
                        StandIn.Invoke(main, "LoadOutputTiming")
                        Assert.Equal(5, gOutputTiming(0).Aspect)
                        Assert.Equal(77, gOutputTiming(0).BackColorG)
@@ -217,7 +233,7 @@ Public Class MissingFormsTests
                                             End Sub)
                        StandIn.Click(main, "ToolStripMenuItem2")
                        Assert.Equal(CInt(File.ReadAllLines(path)(0).Split(","c)(0)) + 1, File.ReadAllLines(path).Length)
-                       s.Ask("@SDG,SBM,1,1,0")
+                       s.Ask("@SDG,SBM,1,1,00")
                        Assert.NotEqual(before, s.Ask("@GDG,GBD,1,1"))
                        OnForm(Of frmRestore)(Sub(r)
                                                  r.txFileName.Text = path

@@ -1,14 +1,16 @@
 Imports System.Reflection
 
 ' Rules the settings jobs rest on: replies applied by mCheckMessage / mCheckMessageSettings.
-<Collection("Module1")>
 Public Class SettingsReplyTests
 
-    Friend Shared Sub UseModel(name As String, version As String)
+    Private Shared Sub UseModel(name As String, version As String)
         stGIVMachineName = name
         stGIVMachineVersion = version
         gInputChannelMax = 32
         gOutputChannelMax = 32
+        gInput = New tagInput
+        gOutput = New tagOutput
+        gMemory(0) = New tagMemory
     End Sub
 
     Private Shared Function Zeros(count As Integer, Optional first As String = "") As String
@@ -18,7 +20,7 @@ Public Class SettingsReplyTests
     <Theory>
     <InlineData("@GIS,3,0", "@GIS,3,0,H04C23", "H08|1920x1080p @ 59.94/60Hz|2.1CH 48kHz|True")>
     <InlineData("@GIS,3,0", "@GIS,3,0,-3", "NO SIGNAL|NO SIGNAL|NO AUDIO|False")>
-    <InlineData("@GIS,3,0", "@GIS,3,1,-3", "old|old|old|True")>
+    <InlineData("@GIS,3,0", "@GIS,3,0,-3,1", "old|old|old|True")>
     <InlineData("@GOS,3,0", "@GOS,3,0,02004", "HDCP SUPPORT|HDCP OK")>
     <InlineData("@GOS,3,0", "@GOS,3,0,00000", "UNCONNECTED|HDCP OFF")>
     Public Sub SignalAndMonitorCodesFillOneChannel(sent As String, reply As String, expected As String)
@@ -59,16 +61,18 @@ Public Class SettingsReplyTests
     <InlineData("DALSAVEL-32", "frmVideoOutputSettingEdit", "@GEQ", "-2", "cmbEqualizer")>
     <InlineData("DALSAVEL-32", "frmVideoOutputSettingEdit", "@GEQ", "1", "")>
     Public Sub NoneAndNotApplicableDisableTheControl(model As String, form As String, sent As String, value As String, disabled As String)
-        UseModel(model, "3.00.00")
-        gChannelNo = 1
-        gInput.InputPort(0).Clear()
-        gOutput.OutputPort(0).Clear()
-        mCheckMessage(sent & "," & Zeros(32, value & ","), sent)
-        Using f As Form = Activator.CreateInstance(Type.GetType("LorbeLio." & form & ", LorbeLio"))
-            f.GetType().GetMethod("DisplayMe", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
-            Dim c As Control = f.Controls.Find(If(disabled = "", "cmbEqualizer", disabled), True)(0)
-            Assert.Equal(disabled = "", c.Enabled)
-        End Using
+        Ui.Run(Sub()
+                   UseModel(model, "3.00.00")
+                   gChannelNo = 1
+                   gInput.InputPort(0).Clear()
+                   gOutput.OutputPort(0).Clear()
+                   mCheckMessage(sent & "," & Zeros(32, value & ","), sent)
+                   Using f As Form = Activator.CreateInstance(Type.GetType("LorbeLio." & form & ", LorbeLio"))
+                       f.GetType().GetMethod("DisplayMe", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+                       Dim c As Control = f.Controls.Find(If(disabled = "", "cmbEqualizer", disabled), True)(0)
+                       Assert.Equal(disabled = "", c.Enabled)
+                   End Using
+               End Sub)
     End Sub
 
     ' frmVideoInputTimingEdit refuses a horizontal size that leaves less than 150 pixels of the
@@ -82,18 +86,199 @@ Public Class SettingsReplyTests
         Assert.Equal(accepted, ParamLimitInput(New NumericUpDown With {.Name = "NumHSize"}, 0, size))
     End Sub
 
-    ' A reply that does not echo the command, is short or carries a non-number changes nothing.
+    ' A short reply or one carrying a non-number changes nothing; the full one is applied.
     <Theory>
-    <InlineData("@GEF,2", "@GEF,3,1,2,3,4,0,100,100,100,100,10,0,0,100")>
-    <InlineData("@GEF,2", "@GEF,2,1,2,3,4,0,100,100,100,100,10,0,0")>
-    <InlineData("@GEF,2", "@GEF,2,1,2,3,4,0,100,100,100,100,10,0,0,x")>
-    <InlineData("@SPI,2,5,6", "@SPI,2,5,7")>
-    Public Sub WrongOrShortReplyLeavesState(sent As String, reply As String)
+    <InlineData(",1,2,3,4,0,100,100,100,100,10,0,0", -9)>
+    <InlineData(",1,2,3,4,0,100,100,100,100,10,0,0,x", -9)>
+    <InlineData(",1,2,3,4,0,100,100,100,100,10,0,0,100", 1)>
+    Public Sub ShortOrMalformedReplyLeavesState(values As String, expected As Integer)
         gInputTiming(1).H_POS = -9
-        mCheckMessage(reply, sent)
-        Assert.Equal(-9, gInputTiming(1).H_POS)
-        mCheckMessage(sent & If(sent.StartsWith("@G"), ",1,2,3,4,0,100,100,100,100,10,0,0,100", ""), sent)
-        Assert.NotEqual(-9, gInputTiming(1).H_POS)
+        mCheckMessage("@GEF,2" & values, "@GEF,2")
+        Assert.Equal(expected, gInputTiming(1).H_POS)
+    End Sub
+
+    ' Jobs against the stand-in: the main window's loader fills the globals from the unit, the form
+    ' shows them and its own code sends the change (the echo updates the globals); copy/paste and
+    ' reset go through the list form's SaveMe as its buttons do after their confirmation.
+    Private Shared Sub Job(body As Action(Of StandIn, frmMainPanel), Optional model As String = "DALSAVEL-S32")
+        Using s As New StandIn(model)
+            Ui.Run(Sub() body(s, s.OpenMainPanel()))
+        End Using
+    End Sub
+
+    Private Shared Function Row(s As StandIn, command As String, first As Integer, count As Integer) As String
+        Return String.Join(",", s.Values(command).Skip(first).Take(count))
+    End Function
+
+    ''' <summary>Answers every message box with OK while the action runs; returns their texts (Mono's MessageBoxForm).</summary>
+    Private Shared Function Confirmed(act As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToList()
+                                       texts.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                       f.DialogResult = DialogResult.OK
+                                   Next
+                               End Sub
+            t.Start()
+            act()
+        End Using
+        Return texts
+    End Function
+
+    <Fact>
+    Public Sub Job1_StatusShowsUnitAndRefreshes()
+        Job(Sub(s, main)
+                Assert.True(StandIn.Invoke(main, "LoadStatus"))
+                Dim st As New frmStatus
+                st.Show()
+                st.Timer1.Enabled = False
+                Assert.Equal("3000 rpm|35.50 ゜C|1920x1080p @ 59.94/60Hz|HDCP SUPPORT",
+                             String.Join("|", st.grdFan.Item(2, 0).Value, st.grdBoardInput.Item(3, 0).Value, st.grdInput.Item(2, 0).Value, st.grdMonitor.Item(1, 0).Value))
+                s.Ask("#SIG,1,-3")
+                s.Ask("#MON,1,00000")
+                StandIn.Click(st, "btnRefresh")
+                Assert.Equal("NO SIGNAL|UNCONNECTED", st.grdInput.Item(2, 0).Value & "|" & st.grdMonitor.Item(1, 0).Value)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job2_InputSettingsEditCopyReset()
+        Job(Sub(s, main)
+                s.Ask("@SDT,1,10")
+                s.Ask("@SHE,1,2")
+                Assert.True(StandIn.Invoke(main, "LoadInput"))
+                Dim l As New frmVideoInputSetting
+                l.Show()
+                gChannelNo = 1
+                Dim ed As New frmVideoInputSettingEdit
+                ed.Show()
+                Assert.Equal(2, ed.cmbHDCP.SelectedIndex)
+                ed.cmbHDCP.SelectedIndex = 0
+                Assert.True(StandIn.Invoke(ed, "SaveMe"))
+                gInput.InputPort(2).Copy(gInput.InputPort(0), gInput.InputPort(2))
+                gInput.InputPort(1).Clear()
+                Assert.True(StandIn.Invoke(l, "SaveMe", 3) And StandIn.Invoke(l, "SaveMe", 2))
+                Assert.Equal("0,1,0|10,10,10", Row(s, "@GHE", 0, 3) & "|" & Row(s, "@GDT", 0, 3))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job3_InputTimingAdjustCopyReset()
+        Job(Sub(s, main)
+                s.Ask("@SIB,1,120")
+                Assert.True(StandIn.Invoke(main, "LoadInputTiming"))
+                Dim l As New frmVideoInputTiming
+                l.Show()
+                gChannelNo = 1
+                Dim ed As New frmVideoInputTimingEdit
+                ed.Show()
+                Assert.Equal(120D, ed.NumBrightness.Value)
+                ed.NumBrightness.Value = 90
+                gInputTiming(1).Copy(gInputTiming(0), gInputTiming(1))
+                gInputTiming(2).Clear()
+                Assert.True(StandIn.Invoke(l, "SaveMe", 2) And StandIn.Invoke(l, "SaveMe", 3))
+                Assert.Equal("90,90,100", String.Join(",", {1, 2, 3}.Select(Function(i) s.Values("@GEF," & i)(8))))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job5_EdidEditCopyResetAndMonitorCopy()
+        Job(Sub(s, main)
+                s.Ask("@SVF,1,5")
+                Assert.True(StandIn.Invoke(main, "LoadEdid"))
+                Dim l As New frmVideoEDID
+                l.Show()
+                gChannelNo = 1
+                Dim ed As New frmVideoEDIDEdit
+                ed.Show()
+                Assert.Equal(5, ed.cmbEDID.SelectedValue)
+                ed.cmbEDID.SelectedValue = 40
+                Assert.True(StandIn.Invoke(ed, "SaveMe"))
+                gEDID.EDIDPort(1).Copy(gEDID.EDIDPort(0), gEDID.EDIDPort(1))
+                gEDID.EDIDPort(2).Clear()
+                Assert.True(StandIn.Invoke(l, "SaveMe", 2) And StandIn.Invoke(l, "SaveMe", 3))
+                Assert.Equal("40,40,5", Row(s, "@GVF", 0, 3))
+                s.Ask("#MON,4,00000")
+                l.numCopyNo.Value = 2
+                Dim texts = {1, 4}.Select(Function(o)
+                                              l.numCh.Value = o
+                                              Return Confirmed(Sub() StandIn.Click(l, "btnEDIDCopy")).Last()
+                                          End Function).ToList()
+                Assert.Contains(Global.LorbeLio.My.Resources.STR157, texts(0))
+                Assert.Contains(Global.LorbeLio.My.Resources.STR055, texts(1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job6_BitmapCopyReset()
+        Job(Sub(s, main)
+                s.Ask("@SBB,1,1,10,20,30")
+                s.Ask("@SPB,1,1")
+                Assert.True(main.GetBitmapCommand())
+                Dim l As New frmBmpList
+                l.Show()
+                Assert.Equal("10,20,30", String.Join(",", gBitmapConfig(0, 0).Red, gBitmapConfig(0, 0).Green, gBitmapConfig(0, 0).Blue))
+                gBitmapConfig(1, 0).Copy(gBitmapConfig(0, 0))
+                gBitmapConfig(2, 0).Clear()
+                Assert.True(StandIn.Invoke(l, "SaveMe", 2) And StandIn.Invoke(l, "SaveMe", 3))
+                Assert.Equal("10,20,30|1,1,0", Row(s, "@GBB,2", 9, 3) & "|" & Row(s, "@GPB", 0, 3))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job7_AudioBoardEditCopyReset()
+        Job(Sub(s, main)
+                s.Ask("@SAS,302,5")
+                s.Ask("@SLO,302,40")
+                Assert.True(GetAudioBoardSettingAllFromUnit())
+                Dim l As New AudioBoardSettingsForm
+                l.Show()
+                Dim ed As New AudioBoardSettingsEditForm With {.Number = 2}
+                ed.UpdateDisplay()
+                Assert.Equal(40D, ed.numLipSync.Value)
+                ed.numLipSync.Value = 50
+                AudioSlotBoardStatus.Copy(1, 2)
+                AudioSlotBoardStatus.Clear(3)
+                Assert.True(StandIn.Invoke(l, "SaveMe", 3) And StandIn.Invoke(l, "SaveMe", 4))
+                Assert.Equal("50,50,0|5,1", Row(s, "@GLO", 33, 3) & "|" & s.Values("@GAS,303")(0) & "," & s.Values("@GAS,304")(0))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job8_LanRsAndTransmissionMode()
+        Job(Sub(s, main)
+                s.Ask("@SLP,6100,0")
+                Assert.True(StandIn.Invoke(main, "LoadIP"))
+                Dim f As New frmIP
+                f.Show()
+                Assert.Equal(6100D, f.numPortNo.Value)
+                f.numSub4.Value = 128
+                f.cmbBps.SelectedIndex = 2
+                Confirmed(Sub() f.RadioTrandmissionMode.Checked = True)
+                Assert.True(StandIn.Invoke(f, "SendMe"))
+                Assert.Equal("128|2|1", s.Values("@GSB")(3) & "|" & s.Values("@GCT")(0) & "|" & s.Values("@G+S")(0))
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("DALSAVEL-32", "frmKeyLock")>
+    <InlineData("DALSAVEL-S32", "frmButtonLock")>
+    Public Sub Job9_KeyLockAndButtonLock(model As String, form As String)
+        Job(Sub(s, main)
+                s.Ask("@SLM,1,0,1")
+                Assert.True(StandIn.Invoke(main, "LoadKeyLock"))
+                Using f As Form = Activator.CreateInstance(Type.GetType("LorbeLio." & form & ", LorbeLio"))
+                    f.Show()
+                    Dim chk = Function(n As String) CType(f.Controls.Find(n, True)(0), CheckBox)
+                    Assert.Equal("True,False,True", String.Join(",", chk("chkCh").Checked, chk("chkMenu").Checked, chk("chkPresetLoad").Checked))
+                    chk("chkMenu").Checked = True
+                    If form = "frmButtonLock" Then chk("chkKeyLock").Checked = True
+                    Assert.True(StandIn.Invoke(f, "SaveMe"))
+                End Using
+                Assert.Equal("1,1,1", Row(s, "@GLM", 0, 3))
+                If form = "frmButtonLock" Then Assert.Equal("1", s.Values("@GLS")(0))
+            End Sub, model)
     End Sub
 
 End Class

@@ -15,10 +15,11 @@ Public NotInheritable Class StandIn
 
     Public ReadOnly Port As Integer
     Private ReadOnly mProcess As Process
+    Private mDisposed As Boolean
 
     Public Sub New(Optional model As String = "DALSAVEL-S32", Optional version As String = "1.10.00", Optional port As Integer = 0)
         Me.Port = If(port = 0, FreePort(), port)
-        Dim dir = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Dim dir = New FileInfo(GetType(StandIn).Assembly.Location).Directory
         Do Until Directory.Exists(Path.Combine(dir.FullName, "stubs"))
             dir = dir.Parent
         Loop
@@ -35,11 +36,19 @@ Public NotInheritable Class StandIn
         If Not ready.Wait(20000) Then Dispose() : Throw New InvalidOperationException("stand-in did not start")
     End Sub
 
+    ''' <summary>A free loopback port in 6000-6999, the range the program and the stand-in accept.</summary>
     Public Shared Function FreePort() As Integer
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        FreePort = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
+        Dim port = New Random().Next(6000, 7000)
+        Do
+            Try
+                Dim l As New TcpListener(IPAddress.Loopback, port)
+                l.Start()
+                l.Stop()
+                Return port
+            Catch ex As SocketException
+                port = 6000 + (port - 5999) Mod 1000
+            End Try
+        Loop
     End Function
 
     ''' <summary>Sends one command on a connection of its own and returns the reply line.</summary>
@@ -83,6 +92,8 @@ Public NotInheritable Class StandIn
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        If mDisposed Then Return
+        mDisposed = True
         If Not mProcess.HasExited Then mProcess.Kill()
         mProcess.WaitForExit()
         mProcess.Dispose()

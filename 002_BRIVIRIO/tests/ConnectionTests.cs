@@ -27,23 +27,22 @@ namespace BRIVIRIO.Tests
             var dir = new FileInfo(typeof(StandInFixture).Assembly.Location).Directory;
             while (!Directory.Exists(Path.Combine(dir.FullName, "stubs", "DeviceStandIn"))) { dir = dir.Parent; }
             var exe = Path.Combine(dir.FullName, "stubs", "DeviceStandIn", "bin", "Debug", "net48", "DeviceStandIn.exe");
-            process = Start("mono", exe + " --port " + Port);
+            process = Process.Start(new ProcessStartInfo("mono", exe + " --port " + Port) { UseShellExecute = false, RedirectStandardOutput = true });
             while (!(process.StandardOutput.ReadLine() ?? throw new Exception("stand-in ended")).StartsWith("listening on")) { }
             process.StandardOutput.ReadToEndAsync();
         }
 
-        public static int FreePort()
+        /// <summary>
+        /// A free port in 6000-6999, the range the stand-in (like the unit) accepts besides 1100.
+        /// </summary>
+        private static int FreePort()
         {
-            var listener = new TcpListener(IPAddress.Loopback, 0);
-            listener.Start();
-            var port = ((IPEndPoint)listener.LocalEndpoint).Port;
-            listener.Stop();
-            return port;
-        }
-
-        public static Process Start(string file, string args)
-        {
-            return Process.Start(new ProcessStartInfo(file, args) { UseShellExecute = false, RedirectStandardOutput = true });
+            for (int port = new Random().Next(6000, 6900); ; port++)
+            {
+                var listener = new TcpListener(IPAddress.Loopback, port);
+                try { listener.Start(); listener.Stop(); return port; }
+                catch (SocketException) { }
+            }
         }
 
         public void Dispose()

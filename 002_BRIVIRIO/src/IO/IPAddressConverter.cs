@@ -18,7 +18,7 @@ namespace BRIVIRIO.IO
         {
             // IPv4 bytes come in network order; reversing them puts the last octet first to match
             // little-endian ToInt64.
-            var bytes = System.Net.IPAddress.Parse(hostName).GetAddressBytes().Reverse().ToArray();
+            var bytes = System.Net.IPAddress.Parse(hostName).GetAddressBytes().AsEnumerable().Reverse().ToArray();
             var longBytes = new byte[8];
             // The upper four bytes stay zero, so an IPv4 value ranges from 0 to 4294967295.
             Array.Copy(bytes, longBytes, bytes.Length);
