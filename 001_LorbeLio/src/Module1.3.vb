@@ -176,12 +176,11 @@ exit_do:
                 dataInByte = New Byte(dataIn - 1) {}
                 frmMainPanel.SerialPort1.Read(dataInByte, 0, dataIn)
 
-                ' Replies are decoded as Shift-JIS into UTF-16 bytes, while commands are sent in
-                ' the system default encoding.
-                stArr2 = System.Text.Encoding.Convert(jisEncode, unicodeEncode, dataInByte)
-
+                ' Null characters are removed from the received bytes, before they are decoded as
+                ' Shift-JIS into UTF-16 bytes (commands are sent in the system default encoding).
                 Dim isByte = False
-                stArr2 = IfNeedDeletedNullCharStringInIsDALSAVEL2GIVCommand(stArr2, isByte)
+                dataInByte = IfNeedDeletedNullCharStringInIsDALSAVEL2GIVCommand(dataInByte, isByte)
+                stArr2 = System.Text.Encoding.Convert(jisEncode, unicodeEncode, dataInByte)
 
                 stArr = stArr2
 

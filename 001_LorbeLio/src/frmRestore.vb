@@ -205,7 +205,8 @@ Public Class frmRestore
                 Exit Sub
         End Select
 
-        '終了
+        '終了 (Mono does not close a disabled dialog)
+        Me.Enabled = True
         Me.Close()
 
     End Sub

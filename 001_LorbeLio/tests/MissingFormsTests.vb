@@ -51,14 +51,19 @@ Public Class MissingFormsTests
     <Fact>
     Public Sub VersionShowsProgramAndConnectedUnit()
         Ui.Run(Sub()
-                   stDemoFlag = False : gTimeOutFlag = False
-                   stGIVMachineName = "DALSAVEL-S32" : stGIVMachineVersion = "1.10.00"
-                   Dim f As New frmVersion
-                   f.Show()
-                   Assert.Equal(SYSTEM_NAME, f.lblSystem.Text)
-                   Assert.Contains(SOFTWARE_VERSION & " " & SOFTWARE_REVISION, f.lblVersion.Text)
-                   Assert.True(f.lblModel.Visible)
-                   Assert.Contains("DALSAVEL-S32  Version 1.10.00", f.lblModel.Text)
+                   Using s As New StandIn(version:="1.09.00")
+                       Dim main = s.OpenMainPanel()
+                       Dim shown As String() = Nothing
+                       OnForm(Of frmVersion)(Sub(v)
+                                                 shown = {v.lblSystem.Text, v.lblVersion.Text, v.lblModel.Text, v.lblModel.Visible}
+                                                 v.Close()
+                                             End Sub)
+                       StandIn.Click(main, "バージョン情報VToolStripMenuItem1")
+                       Assert.Equal(SYSTEM_NAME, shown(0))
+                       Assert.Contains(SOFTWARE_VERSION & " " & SOFTWARE_REVISION, shown(1))
+                       Assert.Equal("DALSAVEL-S32  Version 1.09.00", shown(2))
+                       Assert.Equal("True", shown(3))
+                   End Using
                End Sub)
     End Sub
 
@@ -165,7 +170,6 @@ Public Class MissingFormsTests
     Public Sub OutputSettingListEditsChosenOutputOnUnit()
         Ui.Run(Sub()
                    Using s As New StandIn()
-                       s.Ask("@SUY,2,4")
                        Dim main = s.OpenMainPanel()
                        Dim edited As String = Nothing
                        OnForm(Of frmVideoOutputSetting)(

@@ -94,7 +94,7 @@ namespace DeviceStandIn
             "VF i 0 -1..45", "ED i 0 0..24", "EC i 1 1..64", "DI i 0 0..3", "SP i 0 0..7", "HZ i 0 0..7", "AF i 1/1/0*5 0..15",
             // output settings, picture and timing, multi-window, bitmap
             "EQ o 0 0..15", "DM o 0 0..15", "HM o 0 0..15", "MK o 1 1..15", "DO o 0 0..15", "DC o 0 0..15", "AM o 0 0..1",
-            "FA o 0 0..15", "EN o 0 0..15", "UY o 0 0..15", "BO o 0 0..15", "DF o 0 0..15 b107", "OG O 0 0..15 b107",
+            "FA o 0 0..15", "EN o 0 0..15", "UY o 4 4..60", "BO o 0 0..15", "DF o 0 0..15 b107", "OG O 0 0..15 b107",
             "GO o 1/2 1..4 b107", "LO a 0 0..255", "AS a 0 0..699",
             "OC o 100*3 0..200", "OB o 100 0..200", "GM o 10 1..30", "OT o 1/25 0..1/0..255", "OA o 0/0/1000/1000/0*8 -9999..9999",
             "VW o 1*4 0..255", "ES o 0 0..255", "IM o 0 0..255", "OP o 0 0..255", "WA o 0 0..255", "QP o 0 0..255", "EB o 0 0..255",
@@ -110,7 +110,7 @@ namespace DeviceStandIn
 
         readonly string model, version;
         readonly bool d2, bitmap4;
-        readonly int nIn, nOut, powers, fans, backupTypes;
+        readonly int nIn, nOut, powers, fans;
         readonly int[][] boards;
         readonly string[] sig, mon;
         Dictionary<string, int[]> V = new Dictionary<string, int[]>();
@@ -127,13 +127,12 @@ namespace DeviceStandIn
             nIn = nOut = m.Success ? int.Parse(m.Value) : 32;
             powers = nIn <= 16 ? 1 : nIn <= 32 ? 2 : 4;
             fans = d2 ? (nIn <= 16 ? 4 : nIn <= 32 ? 5 : 10) : (nIn <= 16 ? 5 : nIn <= 32 ? 10 : 18);
-            backupTypes = d2 ? 16 : 10;
             var v = version.Split('.');
             bitmap4 = !double.TryParse(v[0] + "." + string.Concat(v.Skip(1)), System.Globalization.NumberStyles.Float,
                 System.Globalization.CultureInfo.InvariantCulture, out var ver) || ver >= 1.01;
             int[] Fit(int n, params int[] codes) => Enumerable.Range(0, (n + 3) / 4).Select(k => codes[k % codes.Length]).ToArray();
-            boards = new[] { Fit(nIn, 101, 104, 102, 4, 1, 2, 108, 101), Fit(nOut, 105, 107, 104, 106, 101, 102, 4, 5),
-                d2 ? (nIn == 64 ? new[] { 1, 3 } : new[] { 1 }) : new int[0] };
+            boards = d2 ? new[] { Fit(nIn, 101, 104, 102, 4, 1, 2, 108, 101), Fit(nOut, 105, 107, 104, 106, 101, 102, 4, 5), nIn == 64 ? new[] { 1, 3 } : new[] { 1 } }
+                : new[] { Fit(nIn, 1), Fit(nOut, 1), new int[0] };
             sig = Enumerable.Range(1, nIn).Select(i => i % 4 == 0 ? "-3" : (new[] { 4, 104 }.Contains(boards[0][(i - 1) / 4]) ? "s" : "H") + "04C23").ToArray();
             mon = Enumerable.Range(1, nOut).Select(o => o % 4 == 0 ? "00000" : "02004").ToArray();
             V["LP:0"] = new[] { port, 1 };
@@ -215,6 +214,9 @@ namespace DeviceStandIn
             }
             return line;
         }
+
+        // backup blocks: 1 the unit's own data (one sector), 2 inputs, 3 outputs, 4 preset memories
+        string Sector(string d, string s) { int b = In(d, 1, 4); return b + ":" + In(s, 1, new[] { 1, nIn, nOut, 32 }[b - 1]); }
 
         void SetRoute(char kind, int o, int v) { if (v >= 0) V[kind + "r:" + o] = new[] { v }; }
 
@@ -321,7 +323,7 @@ namespace DeviceStandIn
                 }
                 case "@GDG" when a.Length == 3 && a[0] == "GBD":
                 {
-                    string key = In(a[1], 1, backupTypes) + ":" + In(a[2], 1, Math.Max(nIn, nOut));
+                    string key = Sector(a[1], a[2]);
                     if (!backup.TryGetValue(key, out var data)) data = $"{I(a[1]):X2}{I(a[2]):X2}" + new string('0', 60);
                     return line + "," + data.Length / 2 + "," + data;
                 }
@@ -329,7 +331,7 @@ namespace DeviceStandIn
                     return line + "," + Val("GBD", In(a[1], 1, nOut))[0];
                 case "@SDG" when a.Length == 4 && a[0] == "SBM":
                     if (!Regex.IsMatch(a[3], "^([0-9A-F]{2})+$")) return Err(0);
-                    backup[In(a[1], 1, backupTypes) + ":" + In(a[2], 1, Math.Max(nIn, nOut))] = a[3];
+                    backup[Sector(a[1], a[2])] = a[3];
                     return line;
                 case "@sdg" when a.Length == 1 && a[0] == "rbt": return null;
                 // test hooks outside the unit's command set: input signal code, monitor code, board code per slot
