@@ -54,7 +54,7 @@ Public Class frmSaveAllSettingsName
 
     Private Sub frmSaveAllSettingsName_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         Try
-            gTaskFlag(eTaskFlag.SaveAllSettings) = True
+            gTaskFlag(eTaskFlag.SaveAllSettings) = False
         Catch ex As Exception
             Console.WriteLine("frmSaveAllSettingsName Error !!! = " & ex.Message)
         End Try

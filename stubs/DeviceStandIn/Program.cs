@@ -88,7 +88,7 @@ namespace DeviceStandIn
         static readonly Dictionary<string, Spec> Specs = new[] {
             "DS g 1 0..1",
             // input settings, input picture, EDID
-            "IQ i 1 0..1", "DT i 1 0..255", "HE i 1 0..2", "AG i 1/2 1..4 b4.104", "DU i 1 1..2 b4", "IG I 0 0..4 b104", "AW i 0 0..255",
+            "IQ i 1 0..1", "DT i 10 0..15", "HE i 1 0..2", "AG i 1/2 1..4 b4.104", "DU i 1 1..2 b4", "IG I 0 0..4 b104", "AW i 0 0..255",
             "PI i 0/0 -600..600", "SI i 0/0 -4095..4095", "AP i 0 0..7", "IC i 100*3 0..200", "IB i 100 0..200", "FL i 0 -5..15",
             "HU i 0 0..359", "ST i 100 0..200",
             "VF i 0 -1..45", "ED i 0 0..24", "EC i 1 1..64", "DI i 0 0..3", "SP i 0 0..7", "HZ i 0 0..7", "AF i 1/1/0*5 0..15",
