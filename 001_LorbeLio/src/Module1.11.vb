@@ -1,7 +1,7 @@
 Option Strict Off
 
 ' Applies the unit's replies and set echoes for status, input/output settings and timing, EDID,
-' bitmap, audio board, LAN/RS-232C and key lock (layouts: PROTOCOL.md §2.3-§2.12).
+' bitmap, multi-window, audio board, LAN/RS-232C and key lock (layouts: PROTOCOL.md §2.3-§2.12).
 Partial Module Module1
 
     ''' <summary>
@@ -34,6 +34,10 @@ Partial Module Module1
                     If h = "GIS" Then GetInputSignal(code, i) Else GetMonitorStatus(code, i)
                     Array.Copy(keep, a, i - 1)
                     Exit Sub
+                Case "GDG"
+                    ' "@GDG,@BD,o,flag" is read as "@GBD,o,flag".
+                    If s(0) <> "@BD" Then Exit Sub
+                    msg = "@GBD" & Mid(msg, 9) : c = "BD"
             End Select
 
             Dim v() As Integer = mGetValues(msg, 1)
@@ -137,7 +141,8 @@ Partial Module Module1
     Private Function mItemWidth(c As String) As Integer
         Select Case c
             Case "AG", "GO", "PI", "SI" : Return 2
-            Case "IC", "OC", "BB" : Return 3
+            Case "IC", "OC", "BB", "EB", "FC" : Return 3
+            Case "OP", "QP" : Return 4
             Case "EF" : Return 13
             Case "AF" : Return 14
             Case "OA" : Return 20
@@ -235,6 +240,26 @@ Partial Module Module1
             Case "ZP" : gBitmapConfig(ch, slot).Position = x
             Case "BT" : gBitmapConfig(ch, slot).Aspect = x
             Case "BB" : gBitmapConfig(ch, slot).Red = x : gBitmapConfig(ch, slot).Green = v(k + 1) : gBitmapConfig(ch, slot).Blue = v(k + 2)
+            Case "WP" : MultiWindows(ch \ 4).Priorities(ch Mod 4) = x
+            Case "OP", "QP", "WA", "EB", "BD", "SE", "WV", "TO", "TS", "FW", "FC", "EW"
+                ' Multi-window, per output: OP window and QP image "h,v,width,height", EB back and FC
+                ' border colour "r,g,b", the others one value.
+                With MultiWindows(ch \ 4).Windows(ch Mod 4)
+                    Select Case c
+                        Case "OP" : .Position = New BRIVIRIO.VideoPosition(x, v(k + 1)) : .Size = New BRIVIRIO.VideoSize(v(k + 2), v(k + 3))
+                        Case "QP" : .ImagePosition = New BRIVIRIO.VideoPosition(x, v(k + 1)) : .ImageSize = New BRIVIRIO.VideoSize(v(k + 2), v(k + 3))
+                        Case "EB" : .BackColor = New BRIVIRIO.RGBColor(x, v(k + 1), v(k + 2))
+                        Case "FC" : .BorderColor = New BRIVIRIO.RGBColor(x, v(k + 1), v(k + 2))
+                        Case "WA" : .Aspect = x
+                        Case "BD" : .BackColorOff = x
+                        Case "SE" : .VideoSwitchingEffect = x
+                        Case "WV" : .Enabled = x
+                        Case "TO" : .OverlayTextPosition = x
+                        Case "TS" : .OverlayTextSize = x
+                        Case "FW" : .BorderSize = x
+                        Case "EW" : .VideoSync = x
+                    End Select
+                End With
         End Select
     End Sub
 

@@ -459,6 +459,7 @@ EXIT_SUB:
             gInput = New tagInput
             gOutput = New tagOutput
             gEDID = New tagEDID
+            MultiWindows = Enumerable.Range(1, OUTPUT_MAX \ 4).Select(Function(_dummy_) New MultiWindowGroup()).ToArray()
             mWorkClearData()
             mReadMe()
             If stInitFlag = True Then

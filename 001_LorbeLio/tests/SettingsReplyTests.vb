@@ -97,6 +97,18 @@ Public Class SettingsReplyTests
         Assert.Equal(expected, gInputTiming(1).H_POS)
     End Sub
 
+    ' A multi-window reply for output o fills window (o - 1) Mod 4 of group (o - 1) \ 4; @GDG has "@BD" before o.
+    <Theory>
+    <InlineData("@GOP,6", ",1,2,3,4", "1,2,3,4,0")>
+    <InlineData("@GDG,@BD,6", ",1", "0,0,10000,100000,1")>
+    Public Sub MultiWindowReplyFillsItsWindow(sent As String, values As String, expected As String)
+        MultiWindows = Enumerable.Range(1, 16).Select(Function(_dummy_) New MultiWindowGroup()).ToArray()
+        mCheckMessage(sent & values, sent)
+        With MultiWindows(1).Windows(1)
+            Assert.Equal(expected, String.Join(",", .Position.Horizontal, .Position.Vertical, .Size.Width, .Size.Height, .BackColorOff))
+        End With
+    End Sub
+
     ' Jobs against the stand-in: the main window's loader fills the globals from the unit, the form
     ' shows them and its own code sends the change (the echo updates the globals); copy/paste and
     ' reset go through the list form's SaveMe as its buttons do after their confirmation.
