@@ -31,7 +31,7 @@ namespace BRIVIRIO {
 
     public enum EDIDMenu { EDIDData, DeepColorInput, AudioFormat, Speaker }
 
-    public enum LANMenu { IPAddress }
+    public enum LANMenu { IPAddress, GatewayAddress, ControlPort }
 
     public enum VideoFunctionMenu { VideoFunctionMode }
 

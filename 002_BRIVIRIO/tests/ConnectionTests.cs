@@ -17,17 +17,21 @@ namespace BRIVIRIO.Tests
     /// <summary>
     /// Starts stubs/DeviceStandIn (built by the solution) on a free loopback port for the tests.
     /// </summary>
-    public sealed class StandInFixture : IDisposable
+    public class StandInFixture : IDisposable
     {
         public int Port { get; } = FreePort();
         private readonly Process process;
 
-        public StandInFixture()
+        public StandInFixture() : this("DALSAVEL-S32")
+        {
+        }
+
+        protected StandInFixture(string model)
         {
             var dir = new FileInfo(typeof(StandInFixture).Assembly.Location).Directory;
             while (!Directory.Exists(Path.Combine(dir.FullName, "stubs", "DeviceStandIn"))) { dir = dir.Parent; }
             var exe = Path.Combine(dir.FullName, "stubs", "DeviceStandIn", "bin", "Debug", "net48", "DeviceStandIn.exe");
-            process = Process.Start(new ProcessStartInfo("mono", exe + " --port " + Port) { UseShellExecute = false, RedirectStandardOutput = true });
+            process = Process.Start(new ProcessStartInfo("mono", exe + " --port " + Port + " --model " + model) { UseShellExecute = false, RedirectStandardOutput = true });
             while (!(process.StandardOutput.ReadLine() ?? throw new Exception("stand-in ended")).StartsWith("listening on")) { }
             process.StandardOutput.ReadToEndAsync();
         }
@@ -51,13 +55,21 @@ namespace BRIVIRIO.Tests
         }
     }
 
-    public class ConnectionTests : IClassFixture<StandInFixture>
+    public sealed class DFSStandInFixture : StandInFixture
     {
-        private readonly StandInFixture standIn;
+        public DFSStandInFixture() : base("DFS-01UHD")
+        {
+        }
+    }
 
-        public ConnectionTests(StandInFixture standIn)
+    public class ConnectionTests : IClassFixture<StandInFixture>, IClassFixture<DFSStandInFixture>
+    {
+        private readonly StandInFixture standIn, dfsStandIn;
+
+        public ConnectionTests(StandInFixture standIn, DFSStandInFixture dfsStandIn)
         {
             this.standIn = standIn;
+            this.dfsStandIn = dfsStandIn;
         }
 
         private BRIVIRIOClient CreateClient(int port)
@@ -157,6 +169,26 @@ namespace BRIVIRIO.Tests
             new DeviceToEntitySynchronizer(unit, client, new Dispatcher()).LoadAllSettingToUnit();
 
             Assert.Equal(35, replies);
+        }
+
+        [Fact]
+        public void ApplyAll_SendsTheDFSUnitsSettings()
+        {
+            var dispatcher = new Dispatcher();
+            var unit = ProductModelUnitFactory.Create("D1", ProductModel.DFS_01UHD, "1.00");
+            unit.Subscribe(dispatcher);
+            dispatcher.Dispatch("D1,OutputTiming,OutputRotate", Rotate.Deg180);
+            dispatcher.Dispatch("D1,LAN,GatewayAddress", new GatewayAddressValueObject("10.0.0.254"));
+            var client = CreateClient(dfsStandIn.Port);
+            var replies = new List<string>();
+            client.CommandReceived += (s, r) => replies.Add(r.Message);
+
+            new DeviceToEntitySynchronizer(unit, client, dispatcher).ApplyAllSettingToUnit();
+
+            Assert.Equal(16, replies.Count);
+            Assert.DoesNotContain(replies, m => m.StartsWith("@ERR"));
+            Assert.Equal("@GWR,2", client.SendToUnit("@GWR").Message);
+            Assert.Equal("@GGW,10,0,0,254", client.SendToUnit("@GGW").Message);
         }
 
         [Theory]

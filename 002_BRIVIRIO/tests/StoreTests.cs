@@ -42,8 +42,8 @@ namespace BRIVIRIO.Tests {
         }
 
         [Fact]
-        public void OnlyDALSAVELSModelsHaveASettingsTree() {
-            Assert.Throws<ArgumentException>(() => ProductModelUnitFactory.Create("A", ProductModel.DFS_01UHD, "1.00"));
+        public void ModelsWithoutATreeThrow() {
+            Assert.Throws<ArgumentException>(() => ProductModelUnitFactory.Create("A", ProductModel.MSD_402, "1.00"));
         }
 
         [Theory]

@@ -107,6 +107,8 @@ namespace DeviceStandIn
             "IP g 127/0/0/1 0..255", "SB g 255/255/255/0 0..255", "GW g 0*4 0..255", "LP g 1100/1 1100..6999/0..1", "LD 1 30 0..180",
             "CT g 1/0/0/0 0..4/0..1/0..2/0..1", "++ l - 1..64", "+R l - 1..64", "+S g 0 0..1", "-- l - 1..64", "-R l - 1..64", "-S g 0 0..1",
             "LM g 0*3 0..1", "LS g 0 0..1",
+            // DFS (one input, one output): video function, output rotate and mirror, output level, multi audio, test tone
+            "OR g 0 0..255", "WR g 0 0..3", "WM g 0 0..1", "SL g 0 0..255", "MD g 0 0..1", "AT g 0/0 0..2/0..11",
         }.Select(r => new Spec(r)).ToDictionary(s => s.Key);
 
         readonly string model, version;
@@ -196,6 +198,7 @@ namespace DeviceStandIn
             var x = a.Select(I).ToArray();
             if (sp.Scope == 'l') return x.Length == 0 || x.Any(o => o < 1 || o > nOut) ? Err(0) : Store(line, sp, 0, x);
             if (sp.Scope == 'g') return Store(line, sp, 0, x);
+            if (nOut == 1 && x.Length == sp.Def.Length) x = new[] { 1 }.Concat(x).ToArray();   // a one-channel unit takes sets without the channel
             if (sp.Group < sp.Def.Length)
             {
                 int g = sp.Group, k = x.Length == g + 2 ? x[1] : 1;
@@ -255,6 +258,7 @@ namespace DeviceStandIn
                     return Join(line, (c == "@GOA" ? "OT OA OC OB FA EN" : "OT OA OC OB FA EN VW EW").Split(' ').SelectMany(k => Val(k, o)));
                 }
                 case "@GAF": return Join(line, Val("AF", In(a[0], 1, nIn)).SelectMany((v, j) => new[] { j, v }));
+                case "@SAF" when nOut == 1 && a.Length == 14: return Do(line, c, new[] { "1" }.Concat(a).ToArray());
                 case "@SAF":
                     if (a.Length != 15 || Enumerable.Range(0, 7).Any(j => I(a[1 + 2 * j]) != j)) return Err(0);
                     return Store(line, Specs["AF"], I(a[0]), Enumerable.Range(0, 7).Select(j => I(a[2 + 2 * j])).ToArray());

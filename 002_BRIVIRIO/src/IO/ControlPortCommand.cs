@@ -6,7 +6,7 @@ namespace BRIVIRIO.IO
         // Pathからテキストを生成
         public static string Create(ProductModelUnit unit)
         {
-            var path = BRIVIRIOAsidePath.CreatePath(unit.ProductID, LANMenu.IPAddress);
+            var path = BRIVIRIOAsidePath.CreatePath(unit.ProductID, LANMenu.ControlPort);
             var controlPort = (ControlPort)unit.GetValue(path);
             // The flag is sent as 1 when true and 0 when false.
             int eightConnectionNumber = controlPort.EightConnection ? 1 : 0;

@@ -6,7 +6,7 @@ namespace BRIVIRIO.IO
         // Pathからテキストを生成
         public static string Create(ProductModelUnit unit)
         {
-            var path = BRIVIRIOAsidePath.CreatePath(unit.ProductID, LANMenu.IPAddress);
+            var path = BRIVIRIOAsidePath.CreatePath(unit.ProductID, LANMenu.GatewayAddress);
             var gatewayAddress = (GatewayAddressValueObject)unit.GetValue(path);
             // The octets are joined with commas: 192, 168, 0 and 1 give "@SGW,192,168,0,1".
             return "@SGW,"

@@ -2,13 +2,16 @@ using System;
 
 namespace BRIVIRIO {
     /// <summary>
-    /// Builds a unit with the settings tree of its model. Only the DALSAVEL-S models have a tree;
-    /// any other model throws ArgumentException.
+    /// Builds a unit with the settings tree of its model: the DALSAVEL-S models and the two DFS models
+    /// the client factories take have a tree; any other model throws ArgumentException.
     /// </summary>
     public static class ProductModelUnitFactory {
         private static readonly Func<object, bool> IsInt = value => value is int;
 
         public static ProductModelUnit Create(string productID, ProductModel model, string firmwareVersion) {
+            if (model == ProductModel.DFS_01UHD || model == ProductModel.DFS_INBUILT) {
+                return CreateDFS(new ProductModelUnit(productID, model, firmwareVersion));
+            }
             if (IsDALSAVEL2Series(model) == false) {
                 throw new ArgumentException();
             }
@@ -107,6 +110,39 @@ namespace BRIVIRIO {
         }
 
         /// <summary>
+        /// A DFS unit has one input and one output: the tree holds what DFSSeriesClientCommand sends, at
+        /// the paths its command builders read. The Auto resolution is DFS_01UHD's for both models, as
+        /// in DFSSeriesClientQuery.
+        /// </summary>
+        private static ProductModelUnit CreateDFS(ProductModelUnit unit) {
+            foreach (var section in new[] {
+                Section("VideoFunction", Value("VideoFunctionMode", default(VideoFunctionMode))),
+                Section("OutputTiming",
+                    Value("OutputResolution", DALSAVELResolution.Create(ProductModel.DFS_01UHD, 0)),
+                    Value("OutputRotate", Rotate.Deg0),
+                    Value("OutputMirror", Mirror.Off)),
+                Section("EDID",
+                    Item("EDIDData", 1),
+                    Item("DeepColorInput", 1),
+                    Item("AudioFormat", 1, new AudioFormat(0, 0, 0, 0, 0, 0, 0), value => value is AudioFormat),
+                    Item("Speaker", 1)),
+                Section("Audio",
+                    Value("OutputLevel", 0),
+                    Value("OutputMute", 0),
+                    Value("OutputLipSync", 0),
+                    Value("MultiAudio", 0),
+                    Value("TestTone", new TestTone(Tone.Off, Speaker.ALL))),
+                Section("LAN",
+                    Value("IPAddress", new IPAddressValueObject("192.168.0.10")),
+                    Value("GatewayAddress", new GatewayAddressValueObject("192.168.0.1")),
+                    Value("ControlPort", new ControlPort(1100, false))),
+            }) {
+                unit.Nodes.Add(section);
+            }
+            return unit;
+        }
+
+        /// <summary>
         /// A MULTI_WINDOW item of a DALSAVEL-S model: one child per output (or per group of
         /// outputs), each starting at the default; other models throw ArgumentException.
         /// </summary>
@@ -142,6 +178,13 @@ namespace BRIVIRIO {
                 entity.Nodes.Add(new StoreNode(number.ToString(), defaultValue, isValid, defaultValue));
             }
             return entity;
+        }
+
+        /// <summary>
+        /// An item without channels holding one value of the default's type.
+        /// </summary>
+        private static StoreNode Value(string id, object defaultValue) {
+            return new StoreNode(id, defaultValue, defaultValue.GetType().IsInstanceOfType, defaultValue);
         }
 
         private static StoreNode Item(string id, int count) {
