@@ -133,8 +133,8 @@ namespace BRIVIRIO {
                     Value("MultiAudio", 0),
                     Value("TestTone", new TestTone(Tone.Off, Speaker.ALL))),
                 Section("LAN",
-                    Value("IPAddress", new IPAddressValueObject("192.168.0.10")),
-                    Value("GatewayAddress", new GatewayAddressValueObject("192.168.0.1")),
+                    Value("IPAddress", new IPAddressValueObject("127.0.0.1")),
+                    Value("GatewayAddress", new GatewayAddressValueObject("0.0.0.0")),
                     Value("ControlPort", new ControlPort(1100, false))),
             }) {
                 unit.Nodes.Add(section);
