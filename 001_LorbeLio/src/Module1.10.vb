@@ -145,4 +145,20 @@ Partial Module Module1
 
 #End Region
 
+    ''' <summary>
+    ''' Opens the link, sends the set commands in order and closes it again. Each reply must echo its
+    ''' command (an @SBM reply only its header); the first that does not stops the rest and gives False.
+    ''' </summary>
+    Public Function mSendCommands(ByVal pCmds As IEnumerable(Of String)) As Boolean
+        If mOpen() = False Then Return False
+        For Each msg As String In pCmds
+            If InStr(mSendMessage(msg, True, 3000), If(Left(msg, 4) = "@SBM", "@SBM", msg)) = 0 Then
+                mClose()
+                Return False
+            End If
+        Next
+        mClose()
+        Return True
+    End Function
+
 End Module

@@ -39,16 +39,14 @@ Public Class frmBmp
     ''' A value outside the list (such as -2, not applicable) leaves the combo without a selection.
     ''' </summary>
     Private Sub SetIndex(pCmb As ComboBox, pValue As Integer)
-        If pValue >= 0 AndAlso pValue < pCmb.Items.Count Then pCmb.SelectedIndex = pValue
+        pCmb.SelectedIndex = IIf(pValue >= 0 AndAlso pValue < pCmb.Items.Count, pValue, -1)
     End Sub
 
     Private Sub DisplaySlot()
         mSetValue(NumR, wCfg(wSlot).Red)
         mSetValue(NumG, wCfg(wSlot).Green)
         mSetValue(NumB, wCfg(wSlot).Blue)
-        cmbAspect.SelectedIndex = -1
         SetIndex(cmbAspect, wCfg(wSlot).Aspect)
-        cmbPosition.SelectedIndex = -1
         SetIndex(cmbPosition, wCfg(wSlot).Position)
     End Sub
 
@@ -88,17 +86,7 @@ Public Class frmBmp
             If wCfg(k).Position >= 0 Then cmds.Add("@SZP," & ch & "," & wCfg(k).Position)
         Next
         If wCfg(0).PowerOnBitmap >= 0 Then cmds.Add("@SPB," & n & "," & wCfg(0).PowerOnBitmap)
-
-        SaveMe = False
-        If mOpen() = False Then Exit Function
-        For Each msg As String In cmds
-            If InStr(mSendMessage(msg, True, 3000), IIf(Mid(msg, 1, 4) = "@SBM", "@SBM", msg)) = 0 Then
-                mClose()
-                Exit Function
-            End If
-        Next
-        mClose()
-        SaveMe = True
+        Return mSendCommands(cmds)
     End Function
 
     Private Sub btnFOK_Click(sender As Object, e As EventArgs) Handles btnFOK.Click

@@ -1,6 +1,5 @@
 Public Class frmVideoOutputSetting
     Private stCopyRow As Integer
-    Private stColor As Color
     Private LoadFlag As Integer
 
     Private Sub frmVideoOutput_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
@@ -44,17 +43,7 @@ Public Class frmVideoOutputSetting
                 End If
             End If
         End With
-
-        SaveMe = False
-        If mOpen() = False Then Exit Function
-        For Each str As String In cmds
-            If InStr(mSendMessage(str, True, 3000), str) = 0 Then
-                mClose()
-                Exit Function
-            End If
-        Next
-        mClose()
-        SaveMe = True
+        Return mSendCommands(cmds)
     End Function
 
     Private Function Pick(pValue As Integer, ParamArray pItems() As String) As String
@@ -178,7 +167,7 @@ Public Class frmVideoOutputSetting
     Private Sub btnEscape_Click(sender As Object, e As EventArgs) Handles btnEscape.Click
         If LoadFlag <> 2 OrElse stCopyRow = -1 Then Exit Sub
         For col As Integer = 0 To grdOutput.ColumnCount - 1
-            grdOutput.Rows(stCopyRow).Cells(col).Style.ForeColor = stColor
+            grdOutput.Rows(stCopyRow).Cells(col).Style.ForeColor = Color.Empty
         Next
         stCopyRow = -1
         EscapeFlag()

@@ -1,6 +1,5 @@
 Public Class frmVideoOutputTiming
     Private stCopyRow As Integer
-    Private stColor As Drawing.Color
     Private LoadFlag As Integer
 
     Private Sub frmVideoOutputTiming_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
@@ -12,17 +11,7 @@ Public Class frmVideoOutputTiming
     ''' after every command was echoed; the first one without an echo closes the link.
     ''' </summary>
     Private Function SaveMe(pNo As Integer) As Boolean
-        SaveMe = False
-        If mOpen() = False Then Exit Function
-        For Each wItem As String In frmVideoOutputTimingEdit.TimingItems
-            Dim WkString As String = frmVideoOutputTimingEdit.TimingCommand(wItem, pNo)
-            If InStr(mSendMessage(WkString, True, 3000), WkString) = 0 Then
-                mClose()
-                Exit Function
-            End If
-        Next
-        mClose()
-        SaveMe = True
+        Return mSendCommands(frmVideoOutputTimingEdit.TimingItems.Select(Function(w) frmVideoOutputTimingEdit.TimingCommand(w, pNo)))
     End Function
 
     Private Function Pick(pValue As Integer, pItems() As String) As String
@@ -117,7 +106,7 @@ Public Class frmVideoOutputTiming
     Private Sub btnEscape_Click(sender As Object, e As EventArgs) Handles btnEscape.Click
         If LoadFlag <> 2 OrElse stCopyRow = -1 Then Exit Sub
         For col As Integer = 0 To grdOutput.ColumnCount - 1
-            grdOutput.Rows(stCopyRow).Cells(col).Style.ForeColor = stColor
+            grdOutput.Rows(stCopyRow).Cells(col).Style.ForeColor = Drawing.Color.Empty
         Next
         stCopyRow = -1
         btnFlag(SelectedRow())

@@ -153,23 +153,13 @@ Public Class frmVideoOutputTimingEdit
         End If
         Dim wOld As tagOutputTiming = gOutputTiming(i)
         StoreMe()
-        If SendOutputCmd(TimingCommand(CStr(CType(sender, Control).Tag), gChannelNo)) = False Then
+        If mSendCommands({TimingCommand(CStr(CType(sender, Control).Tag), gChannelNo)}) Then
+            gSetFlag(24) = True
+        Else
             gOutputTiming(i) = wOld
             ToolStripOutputTimingEdit()
         End If
     End Sub
-
-    Private Function SendOutputCmd(ByVal wMsg As String) As Boolean
-        SendOutputCmd = False
-        If mOpen() = False Then Exit Function
-        If InStr(mSendMessage(wMsg, True, 3000), wMsg) = 0 Then
-            mClose()
-            Exit Function
-        End If
-        mClose()
-        gSetFlag(24) = True
-        SendOutputCmd = True
-    End Function
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         If LoadFlag = 2 Then Me.Close()

@@ -1,51 +1,18 @@
 ' Demo-mode jobs of the Tools and Settings menus (issue 10), each through the program's own forms.
 Public Class DemoJobsTests
 
-    ''' <summary>Runs act once on the first visible open form that matches, from a timer that also ticks inside modal loops.</summary>
-    Private Shared Sub Later(match As Func(Of Form, Boolean), act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso match(x))
-                               If f Is Nothing Then Exit Sub
-                               t.Dispose()
-                               act(f)
-                           End Sub
-        t.Start()
-    End Sub
-
-    Private Shared Function IsBox(f As Form) As Boolean
-        Return f.GetType().Name = "MessageBoxForm"
-    End Function
-
-    ''' <summary>The main window in demo mode (serial, port 0) after its first paint; the connect dialog it opens is cancelled.</summary>
-    Private Shared Function OpenDemo() As frmMainPanel
-        With Global.LorbeLio.My.MySettings.Default
-            .ConnectFlag = True : .ComPortNo = 0 : .InitFlag = False : .PasswardFlag = False
-        End With
-        Later(Function(x) TypeOf x Is frmConnect, Sub(x) DirectCast(x, frmConnect).Cancel_Button.PerformClick())
-        Dim f = Global.LorbeLio.My.MyProject.Forms.frmMainPanel
-        f.Show()
-        Dim sw = Stopwatch.StartNew()
-        Do Until f.LoadFlag = 2 OrElse sw.ElapsedMilliseconds > 5000
-            Application.DoEvents()
-        Loop
-        Assert.True(stDemoFlag)
-        Return f
-    End Function
-
     <Fact>
     Public Sub NamesRenameTitleInputOutputAndMemoryButton()
         Ui.Run(Sub()
                    Dim f = OpenDemo()
-                   Later(Function(x) TypeOf x Is frmName, Sub(x)
-                                                                Dim n = DirectCast(x, frmName)
-                                                                n.txTitle.Text = "Studio A"
-                                                                n.grdInName.Rows(0).Cells(1).Value = "Camera 1"
-                                                                n.grdOutName.Rows(1).Cells(1).Value = "Monitor 2"
-                                                                n.grdMemoryName.Rows(0).Cells(1).Value = True
-                                                                n.grdMemoryName.Rows(0).Cells(2).Value = "Morning"
-                                                                n.OK_Button.PerformClick()
-                                                            End Sub)
+                   OnForm(Of frmName)(Sub(n)
+                                          n.txTitle.Text = "Studio A"
+                                          n.grdInName.Rows(0).Cells(1).Value = "Camera 1"
+                                          n.grdOutName.Rows(1).Cells(1).Value = "Monitor 2"
+                                          n.grdMemoryName.Rows(0).Cells(1).Value = True
+                                          n.grdMemoryName.Rows(0).Cells(2).Value = "Morning"
+                                          n.OK_Button.PerformClick()
+                                      End Sub)
                    f.ToolStripMenuName.PerformClick()
                    f.numIN1.Value = 1 : f.numOUT1.Value = 2
                    Assert.Equal({"Studio A", "Camera 1", "Monitor 2", "Morning"}, {f.Text, f.lblIN.Text, f.lblOUT.Text, f.UserBtn1.pString1})
@@ -56,14 +23,13 @@ Public Class DemoJobsTests
     Public Sub OptionsHideAndShowMenusToolbarAndPanels()
         Ui.Run(Sub()
                    Dim f = OpenDemo()
-                   Later(Function(x) TypeOf x Is frmOptions, Sub(x)
-                                                                   Dim o = DirectCast(x, frmOptions)
-                                                                   o.chkTConnect.Checked = False
-                                                                   o.chkMTLoadPresetMemory.Checked = False
-                                                                   o.chkMTLed.Checked = True
-                                                                   o.chkSwitchingMode.Checked = True
-                                                                   o.btnOK.PerformClick()
-                                                               End Sub)
+                   OnForm(Of frmOptions)(Sub(o)
+                                             o.chkTConnect.Checked = False
+                                             o.chkMTLoadPresetMemory.Checked = False
+                                             o.chkMTLed.Checked = True
+                                             o.chkSwitchingMode.Checked = True
+                                             o.btnOK.PerformClick()
+                                         End Sub)
                    f.ToolStripMenuOption.PerformClick()
                    Assert.False(f.基本設定CToolStripMenuItem1.Available)
                    Assert.False(f.ToolStripTConnect.Available)
@@ -78,10 +44,7 @@ Public Class DemoJobsTests
                    Dim f = OpenDemo()
                    stName(0) = "Studio A" : stName(1) = "Camera 1" : stCheck(0) = False : stCheck(2) = False
                    f.DisplayMe()
-                   Later(AddressOf IsBox, Sub(b)
-                                              b.DialogResult = DialogResult.OK
-                                              Later(Function(x) IsBox(x) AndAlso x IsNot b, Sub(b2) b2.DialogResult = DialogResult.OK)
-                                          End Sub)
+                   Answer(DialogResult.OK, DialogResult.OK)
                    f.ToolStripInitalize.PerformClick()
                    f.numIN1.Value = 1
                    Assert.Equal({Global.LorbeLio.My.Resources.STR_MAIN_PANEL, Global.LorbeLio.My.Resources.STR_IN & "1"}, {f.Text, f.lblIN.Text})
@@ -98,19 +61,18 @@ Public Class DemoJobsTests
         Ui.Run(Sub()
                    Dim f = OpenDemo()
                    Dim refused = False
-                   Later(Function(x) TypeOf x Is frmConnect, Sub(x)
-                                                                   Dim c = DirectCast(x, frmConnect)
-                                                                   c.cmbBps.SelectedIndex = 1 : c.cmbDataBit.SelectedIndex = 1 : c.cmbParity.Text = "Odd" : c.cmbStopBit.SelectedIndex = 0
-                                                                   c.optTCP.Checked = True
-                                                                   c.txIp1.Value = 127 : c.txIp2.Value = 0 : c.txIp3.Value = 0 : c.txIp4.Value = 1
-                                                                   c.txPortNo.Text = port
-                                                                   If Not accepted Then Later(AddressOf IsBox, Sub(b)
-                                                                                                                   refused = True
-                                                                                                                   b.DialogResult = DialogResult.OK
-                                                                                                                   Later(Function(y) y Is c, Sub(y) c.Cancel_Button.PerformClick())
-                                                                                                               End Sub)
-                                                                   c.OK_Button.PerformClick()
-                                                               End Sub)
+                   OnForm(Of frmConnect)(Sub(c)
+                                             c.cmbBps.SelectedIndex = 1 : c.cmbDataBit.SelectedIndex = 1 : c.cmbParity.Text = "Odd" : c.cmbStopBit.SelectedIndex = 0
+                                             c.optTCP.Checked = True
+                                             c.txIp1.Value = 127 : c.txIp2.Value = 0 : c.txIp3.Value = 0 : c.txIp4.Value = 1
+                                             c.txPortNo.Text = port
+                                             If Not accepted Then OnForm(AddressOf IsBox, Sub(b)
+                                                                                             refused = True
+                                                                                             b.DialogResult = DialogResult.OK
+                                                                                             OnForm(Function(y) y Is c, Sub(y) c.Cancel_Button.PerformClick())
+                                                                                         End Sub)
+                                             c.OK_Button.PerformClick()
+                                         End Sub)
                    stPortNo = 1100
                    f.基本設定CToolStripMenuItem1.PerformClick()
                    Assert.Equal(Not accepted, refused)

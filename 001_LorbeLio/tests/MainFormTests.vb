@@ -7,24 +7,8 @@ Public Class MainFormTests
     <Fact>
     Public Sub DemoStartSwitchingModeAndChannelLabels()
         Ui.Run(Sub()
-                   With Global.LorbeLio.My.MySettings.Default
-                       .ConnectFlag = True : .ComPortNo = 0 : .InitFlag = False : .FLAG4 = True
-                   End With
-                   Dim connectSeen = False
-                   Dim t As New Timer With {.Interval = 100}
-                   AddHandler t.Tick, Sub()
-                                          Dim c = Application.OpenForms.OfType(Of frmConnect).FirstOrDefault()
-                                          If c Is Nothing Then Exit Sub
-                                          connectSeen = True
-                                          c.Cancel_Button.PerformClick()
-                                      End Sub
-                   t.Start()
-                   Dim f = Global.LorbeLio.My.MyProject.Forms.frmMainPanel
-                   f.Show()
-                   t.Stop()
-                   Application.DoEvents()
-                   Assert.True(connectSeen)
-                   Assert.True(stDemoFlag)
+                   Global.LorbeLio.My.MySettings.Default.FLAG4 = True
+                   Dim f = OpenDemo()
                    Assert.True(f.grpSwitchingMode.Visible)
                    For Each m In {(f.btnVideo, "Video"), (f.btnAudio, "Audio"), (f.btnVA, "V&A")}
                        m.Item1.PerformClick()

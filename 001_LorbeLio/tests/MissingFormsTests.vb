@@ -3,37 +3,6 @@ Imports System.IO
 
 Public Class MissingFormsTests
 
-    ''' <summary>Runs act on the first open form that matches, once, from a timer that also ticks inside modal loops.</summary>
-    Private Shared Sub OnForm(match As Func(Of Form, Boolean), act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso match(x))
-                               If f Is Nothing Then Exit Sub
-                               t.Dispose()
-                               act(f)
-                           End Sub
-        t.Start()
-    End Sub
-
-    Private Shared Sub OnForm(Of T As Form)(act As Action(Of T))
-        OnForm(Function(f) TypeOf f Is T, Sub(f) act(DirectCast(f, T)))
-    End Sub
-
-    ''' <summary>Answers the next message boxes with the given results, in order; returns the boxes answered.</summary>
-    Private Shared Function Answer(ParamArray results() As DialogResult) As List(Of Form)
-        Dim seen As New List(Of Form)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm" AndAlso Not seen.Contains(x)).ToList()
-                                   f.DialogResult = results(seen.Count)
-                                   seen.Add(f)
-                                   If seen.Count = results.Length Then t.Dispose() : Exit Sub
-                               Next
-                           End Sub
-        t.Start()
-        Return seen
-    End Function
-
     Private Shared Sub WaitFor(done As Func(Of Boolean))
         Dim t = DateTime.Now.AddSeconds(60)
         Do Until done() OrElse DateTime.Now > t
@@ -68,12 +37,12 @@ Public Class MissingFormsTests
     End Sub
 
     <Theory>
-    <InlineData("4321", True)>
-    <InlineData("1234", False)>
-    <InlineData("", False)>
-    Public Sub PasswordSetsFlagOnlyWhenItMatches(entry As String, accepted As Boolean)
+    <InlineData("4321", "4321", True)>
+    <InlineData("4321", "1234", False)>
+    <InlineData("", "", False)>
+    Public Sub PasswordSetsFlagOnlyWhenItMatches(stored As String, entry As String, accepted As Boolean)
         Ui.Run(Sub()
-                   stPassWard = "4321"
+                   stPassWard = stored
                    stSetPassWardFlag = True
                    Dim f As New frmPassward
                    f.Show()

@@ -6,10 +6,6 @@ Imports R = LorbeLio.My.Resources.Resources
 ' Issue 12: the slips (parity, reply cutting, switch reply check, audio route, input labels) and the demo key job.
 Public Class SlipTests
 
-    Private Shared Function Cell(f As frmMainPanel, o As Integer) As Object
-        Return f.grdChannel.Item(1 + ((o - 1) \ f.grdChannel.RowCount) * 3, (o - 1) Mod f.grdChannel.RowCount).Value
-    End Function
-
     <Theory>
     <InlineData("None", Parity.None)>
     <InlineData("Odd", Parity.Odd)>
@@ -96,16 +92,7 @@ Public Class SlipTests
     <Fact>
     Public Sub DemoKeysPickModelAndBoardsThenSwitch()
         Ui.Run(Sub()
-                   With Global.LorbeLio.My.MySettings.Default
-                       .ConnectFlag = True : .ComPortNo = 0 : .InitFlag = False : .PasswardFlag = False
-                   End With
-                   Dim t As New Timer With {.Interval = 100}
-                   AddHandler t.Tick, Sub() Application.OpenForms.OfType(Of frmConnect).FirstOrDefault()?.Cancel_Button.PerformClick()
-                   t.Start()
-                   Dim f = Global.LorbeLio.My.MyProject.Forms.frmMainPanel
-                   f.Show()
-                   t.Dispose()
-                   Application.DoEvents()
+                   Dim f = OpenDemo()
                    For Each k In {Keys.F1, Keys.H, Keys.F2, Keys.D1, Keys.F3, Keys.D1}
                        StandIn.Invoke(f.btnSend1, "ProcessKeyMessage", Message.Create(f.btnSend1.Handle, &H100, New IntPtr(k), IntPtr.Zero))
                    Next

@@ -136,4 +136,66 @@ Public Module Ui
         End Using
         failure?.Throw()
     End Sub
+
+    ''' <summary>Runs act on the first visible open form that matches, once, from a timer that also ticks inside modal loops.</summary>
+    Public Sub OnForm(match As Func(Of Form, Boolean), act As Action(Of Form))
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso match(x))
+                               If f Is Nothing Then Exit Sub
+                               t.Dispose()
+                               act(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    Public Sub OnForm(Of T As Form)(act As Action(Of T))
+        OnForm(Function(f) TypeOf f Is T, Sub(f) act(DirectCast(f, T)))
+    End Sub
+
+    Public Function IsBox(f As Form) As Boolean
+        Return f.GetType().Name = "MessageBoxForm"
+    End Function
+
+    ''' <summary>Answers the next message boxes with the given results, in order; returns the boxes answered.</summary>
+    Public Function Answer(ParamArray results() As DialogResult) As List(Of Form)
+        Dim seen As New List(Of Form)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso IsBox(x) AndAlso Not seen.Contains(x)).ToList()
+                                   f.DialogResult = results(seen.Count)
+                                   seen.Add(f)
+                                   If seen.Count = results.Length Then t.Dispose() : Exit Sub
+                               Next
+                           End Sub
+        t.Start()
+        Return seen
+    End Function
+
+    ''' <summary>The main window in demo mode (serial, port 0) after its first paint; the connect dialog it opens is cancelled.</summary>
+    Public Function OpenDemo() As frmMainPanel
+        With Global.LorbeLio.My.MySettings.Default
+            .ConnectFlag = True : .ComPortNo = 0 : .InitFlag = False : .PasswardFlag = False
+        End With
+        Dim connectSeen = False
+        OnForm(Of frmConnect)(Sub(c)
+                                  connectSeen = True
+                                  c.Cancel_Button.PerformClick()
+                              End Sub)
+        Dim f = Global.LorbeLio.My.MyProject.Forms.frmMainPanel
+        f.Show()
+        Dim sw = Stopwatch.StartNew()
+        Do Until f.LoadFlag = 2 OrElse sw.ElapsedMilliseconds > 5000
+            Application.DoEvents()
+        Loop
+        Assert.True(connectSeen)
+        Assert.True(stDemoFlag)
+        Return f
+    End Function
+
+    ''' <summary>Cell of output o (1-based) in the main grid: video (0) or audio (1).</summary>
+    Public Function Cell(f As frmMainPanel, o As Integer, Optional audio As Integer = 0) As Object
+        Dim rows = f.grdChannel.RowCount
+        Return f.grdChannel.Item(1 + audio + ((o - 1) \ rows) * 3, (o - 1) Mod rows).Value
+    End Function
 End Module

@@ -10,8 +10,6 @@ namespace BRIVIRIO.Command
         /// </summary>
         string CommandFormat { get; }
 
-        string ProductID { get; }
-
         ReceivedBRIVIRIOCommandResult Response(string brivirioCommand);
     }
 }

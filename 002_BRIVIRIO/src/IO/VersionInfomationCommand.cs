@@ -21,8 +21,7 @@ namespace BRIVIRIO.IO
                 throw new ArgumentException(brivirioCommand);
             }
             // NUL padding of the model name is dropped, as the VB side does for DALSAVEL-S.
-            var modelName = parameters[0].Replace("\0", "");
-            return new VersionInformation(ProductModelExtension.Parse(modelName), modelName, parameters[1]);
+            return new VersionInformation(ProductModelExtension.Parse(parameters[0].Replace("\0", "")));
         }
     }
 }

@@ -6,14 +6,10 @@ namespace BRIVIRIO.IO
     public class VersionInformation
     {
         public ProductModel Model { get; private set; }
-        public string ModelName { get; private set; }
-        public string Version { get; private set; }
 
-        public VersionInformation(ProductModel model, string modelName, string version)
+        public VersionInformation(ProductModel model)
         {
             Model = model;
-            ModelName = modelName;
-            Version = version;
         }
     }
 
