@@ -20,4 +20,23 @@ Public Class MainFormTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The main window's "Crosspoint LED view..." button, connected to the stand-in with input 5 on every output and
+    ''' input 7 on output 2: routed cells show another image than unrouted ones, and OK lies inside the window.
+    ''' </summary>
+    <Fact>
+    Public Sub LedViewMarksRoutedCrosspoints()
+        Ui.Run(Sub()
+                   Using s As New StandIn()
+                       s.Ask("@IOS,5,0") : s.Ask("@IOS,7,2")
+                       s.OpenMainPanel().btnCrossPoint.PerformClick()
+                       Dim led = Global.LorbeLio.My.MyProject.Forms.frmLEDView
+                       Dim fill = Function(i As Integer, o As Integer) DirectCast(led.grdLed(i - 1, o - 1).Value, Drawing.Bitmap).GetPixel(8, 8)
+                       Assert.NotEqual(fill(1, 1), fill(5, 1))
+                       Assert.NotEqual(fill(5, 2), fill(7, 2))
+                       Assert.True(led.ClientRectangle.Contains(led.TableLayoutPanel1.Bounds))
+                   End Using
+               End Sub)
+    End Sub
+
 End Class
