@@ -138,6 +138,22 @@ Public Class SettingsReplyTests
         Return texts
     End Function
 
+    ''' <summary>Runs change on input 1 in the edit form loaded from the unit (change, or the form's own handlers,
+    ''' send it), then reloads from the unit and runs check on the edit form and a new list form.</summary>
+    Private Shared Sub EditThenList(Of TEdit As {Form, New}, TList As {Form, New})(load As String, change As Action(Of TEdit), check As Action(Of TEdit, TList))
+        Job(Sub(s, main)
+                Assert.True(StandIn.Invoke(main, load))
+                gChannelNo = 1
+                Dim ed As New TEdit
+                ed.Show()
+                change(ed)
+                Assert.True(StandIn.Invoke(main, load))
+                Dim l As New TList
+                l.Show()
+                check(ed, l)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub Job1_StatusShowsUnitAndRefreshes()
         Job(Sub(s, main)
@@ -220,6 +236,20 @@ Public Class SettingsReplyTests
                 Assert.Contains(Global.LorbeLio.My.Resources.STR157, texts(0))
                 Assert.Contains(Global.LorbeLio.My.Resources.STR055, texts(1))
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EdidEditChoicesReadBackInList()
+        Dim combos As ComboBox() = Nothing
+        EditThenList(Of frmVideoEDIDEdit, frmVideoEDID)("LoadEdid",
+            Sub(ed)
+                combos = {ed.cmbSpeaker, ed.cmbFrameRate, ed.cmbFreq1, ed.cmbFreq2, ed.cmbFreq3, ed.cmbFreq4, ed.cmbFreq5, ed.cmbFreq6, ed.cmbFreq7}
+                For Each c In combos
+                    c.SelectedIndex = c.Items.Count - 1
+                Next
+                Assert.True(StandIn.Invoke(ed, "SaveMe"))
+            End Sub,
+            Sub(ed, l) Assert.Equal(combos.Select(Function(c) c.Text), Enumerable.Range(5, 9).Select(Function(i) CStr(l.grdEdid.Item(i, 0).Value))))
     End Sub
 
     <Fact>
