@@ -211,6 +211,19 @@ Public Class SettingsReplyTests
     End Sub
 
     <Fact>
+    Public Sub InputTimingEditValuesShowUnderTheirNamesInList()
+        EditThenList(Of frmVideoInputTimingEdit, frmVideoInputTiming)("LoadInputTiming",
+            Sub(ed)
+                ed.NumHSize.Value = 12
+                ed.cmbAspect.SelectedIndex = ed.cmbAspect.Items.Count - 1
+            End Sub,
+            Sub(ed, l)
+                Dim hSize = l.grdInput.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) "12 dot".Equals(c.Value))
+                Assert.Equal({ed.Label3.Text, ed.cmbAspect.Text}, {hSize.OwningColumn.HeaderText, l.grdInput.Item(6, 0).Value})
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job5_EdidEditCopyResetAndMonitorCopy()
         Job(Sub(s, main)
                 s.Ask("@SVF,1,5")
