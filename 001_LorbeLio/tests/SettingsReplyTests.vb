@@ -192,6 +192,16 @@ Public Class SettingsReplyTests
     End Sub
 
     <Fact>
+    Public Sub InputSettingsEditChoiceReadsBackInList()
+        EditThenList(Of frmVideoInputSettingEdit, frmVideoInputSetting)("LoadInput",
+            Sub(ed)
+                ed.cmbStableWait.SelectedIndex = ed.cmbStableWait.Items.Count - 1
+                Assert.True(StandIn.Invoke(ed, "SaveMe"))
+            End Sub,
+            Sub(ed, l) Assert.Equal(ed.cmbStableWait.Text, l.grdInput.Item(8, 0).Value))
+    End Sub
+
+    <Fact>
     Public Sub Job3_InputTimingAdjustCopyReset()
         Job(Sub(s, main)
                 s.Ask("@SIB,1,120")
