@@ -20,6 +20,29 @@ Public Class DemoJobsTests
     End Sub
 
     <Fact>
+    Public Sub MemoryButtonShowsBothCaptionLines()
+        Ui.Run(Sub()
+                   Dim f = OpenDemo()
+                   OnForm(Of frmName)(Sub(n)
+                                          n.grdMemoryName.Rows(0).Cells(2).Value = "Morning"
+                                          n.grdMemoryName.Rows(0).Cells(3).Value = "Studio"
+                                          n.OK_Button.PerformClick()
+                                      End Sub)
+                   f.ToolStripMenuName.PerformClick()
+                   Dim b = f.UserBtn1
+                   Assert.True(b.ClientRectangle.Contains(b.button.Bounds))
+                   Using bmp As New Drawing.Bitmap(b.button.Width, b.button.Height)
+                       b.button.DrawToBitmap(bmp, b.button.ClientRectangle)
+                       ' Rows of the button face with dark text pixels; each caption line is one run of them.
+                       Dim ink = Enumerable.Range(3, bmp.Height - 6).Select(Function(y) Enumerable.Range(4, bmp.Width - 8).Any(Function(x) bmp.GetPixel(x, y).GetBrightness() < 0.4)).ToList()
+                       Assert.Equal(2, ink.Where(Function(dark, i) dark AndAlso (i = 0 OrElse Not ink(i - 1))).Count())
+                   End Using
+                   Dim buttons = f.pnlLoadPresetMemory.Controls.OfType(Of UserButtonEx).Select(Function(u) u.Bounds).ToList()
+                   Assert.DoesNotContain(buttons, Function(r) buttons.Any(Function(o) o <> r AndAlso o.IntersectsWith(r)))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OptionsHideAndShowMenusToolbarAndPanels()
         Ui.Run(Sub()
                    Dim f = OpenDemo()
