@@ -226,6 +226,8 @@ namespace DeviceStandIn
 
         string Do(string line, string c, string[] a)
         {
+            // a one-channel unit (DFS) takes these gets without the channel, as it takes sets
+            if (nOut == 1 && a.Length == 0 && (c == "@GEF" || c == "@GOA" || c == "@GAF")) a = new[] { "1" };
             switch (c)
             {
                 case "@GIV": return $"{line},{model},{version},0,0";

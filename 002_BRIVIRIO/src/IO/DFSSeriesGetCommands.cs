@@ -3,7 +3,8 @@ namespace BRIVIRIO.IO
     // Get commands that DFSSeriesClientQuery sends. The DFS mnemonics are not in the code; each text
     // is the one the VB side (AllSettingsQuery.vb, Module1*.vb) sends for the same setting. Several
     // output-timing items come in one @GOA record, as in VB LoadOutputTiming_Display, and the input
-    // position, size and aspect in one @GEF record.
+    // position, size and aspect in one @GEF record. A DFS unit has one channel: its gets, like its
+    // set commands, carry no channel number.
     public static class VideoWallTypeAndPositionCommand { public static string CreateGetCommand(ProductModel model) => "@GVW"; }
     public static class ExternalSyncCommand { public static string CreateGetCommand(ProductModel model) => "@GES"; }
     public static class VideoWallZoomAndPositionCommand { public static string CreateGetCommand(ProductModel model) => "@GOA"; }
