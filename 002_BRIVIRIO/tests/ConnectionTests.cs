@@ -159,16 +159,69 @@ namespace BRIVIRIO.Tests
         }
 
         [Fact]
-        public void LoadAll_GetsAReplyToEveryDFSQuery()
+        public void DALSAVELReply_ToADFSUnit_ThrowsNothing()
         {
-            var client = CreateClient(standIn.Port);
-            var replies = 0;
-            client.CommandReceived += (s, r) => replies++;
-            var unit = new ProductModelUnit("D1", ProductModel.DFS_01UHD, "1.00");
+            var unit = ProductModelUnitFactory.Create("D1", ProductModel.DFS_01UHD, "1.00");
+            var sync = new DeviceToEntitySynchronizer(unit, CreateClient(standIn.Port), new Dispatcher());
 
-            new DeviceToEntitySynchronizer(unit, client, new Dispatcher()).LoadAllSettingToUnit();
+            var result = sync.SendToUnit("@GSS,0", null);
 
-            Assert.Equal(35, replies);
+            Assert.StartsWith("@GSS,0,", result.Message);
+        }
+
+        /// <summary>
+        /// Sets the DFS stand-in's settings, then loads them into a new unit through a synchronizer group.
+        /// </summary>
+        private DeviceToEntitySynchronizerGroup LoadDFSUnit(ProductModelUnit unit, Dispatcher dispatcher, params string[] settings)
+        {
+            var client = CreateClient(dfsStandIn.Port);
+            foreach (var setting in settings) { Assert.Equal(setting, client.SendToUnit(setting).Message); }
+            unit.Subscribe(dispatcher);
+            var group = new DeviceToEntitySynchronizerGroup(SocketPool.GetSocketPool("test"), SerialPortPool.GetSocketPool("test"));
+            group.AddLANConnection(unit, dispatcher, "127.0.0.1", dfsStandIn.Port);
+            group.LoadAllSettingToUnit(new[] { unit.ProductID });
+            return group;
+        }
+
+        [Fact]
+        public void LoadAll_StoresTheDFSUnitsSettings()
+        {
+            var unit = ProductModelUnitFactory.Create("D1", ProductModel.DFS_01UHD, "1.00");
+            var settings = new[] { "@SSL,42", "@SAT,2,5", "@SSP,3", "@SOT,0,30", "@SAF,0,1,1,0,2,1,3,0,4,0,5,1,6,0" };
+
+            LoadDFSUnit(unit, new Dispatcher(), settings);
+
+            Assert.Equal(settings, new[] { OutputLevelCommand.Create(unit), TestToneCommand.Create(unit), SpeakerCommand.Create(unit),
+                OutputResolutionCommand.Create(unit), AudioFormatCommand.Create(unit) });
+        }
+
+        [Fact]
+        public void DFSReply_OutsideItsSetCommandsValues_IsNotStored()
+        {
+            var dispatcher = new Dispatcher();
+            var unit = ProductModelUnitFactory.Create("D1", ProductModel.DFS_01UHD, "1.00");
+            unit.Subscribe(dispatcher);
+
+            var result = new GetDFSTestToneResponse(unit, dispatcher).Response("@GAT,2,12");
+
+            Assert.Equal(BRIVIRIOCommandErrorCode.PARAMETER_ERROR, result.ErrorCode);
+            Assert.Equal("@SAT,0,0", TestToneCommand.Create(unit));
+        }
+
+        [Fact]
+        public void LoadThenApply_ChangesOnlyTheChangedSetting()
+        {
+            var dispatcher = new Dispatcher();
+            var unit = ProductModelUnitFactory.Create("D2", ProductModel.DFS_01UHD, "1.00");
+            var group = LoadDFSUnit(unit, dispatcher, "@SSL,42", "@SAT,1,4", "@SSP,5");
+            dispatcher.Dispatch("D2,Audio,OutputLevel", 7);
+
+            group.ApplyAllSettingToUnit(new[] { "D2" });
+
+            var client = CreateClient(dfsStandIn.Port);
+            Assert.Equal("@GSL,7", client.SendToUnit("@GSL").Message);
+            Assert.Equal("@GAT,1,4", client.SendToUnit("@GAT").Message);
+            Assert.Equal("@GSP,5", client.SendToUnit("@GSP").Message);
         }
 
         [Fact]

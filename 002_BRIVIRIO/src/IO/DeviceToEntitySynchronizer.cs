@@ -24,9 +24,10 @@ namespace BRIVIRIO.IO
         {
             Unit = unit;
             Client = client;
-            // The newer (per-output, Bitmap4) forms come first; a format shared by two parsers goes
-            // to the first one that accepts the reply.
-            Responses = new List<IResponse>
+            // Each model family gets its own parsers. Of the DALSAVEL-S ones, the newer (per-output,
+            // Bitmap4) forms come first; a format shared by two parsers goes to the first one that
+            // accepts the reply.
+            Responses = IsDFSSeries(unit.ProductModel) ? CreateDFSResponses(unit, dispatcher) : new List<IResponse>
             {
                 new GetSlotBoardResponse(unit, dispatcher),
                 new GetBitmapOutputResponse(unit, dispatcher),
@@ -39,10 +40,36 @@ namespace BRIVIRIO.IO
                 new GetEditCrossPointMemoryResponse(unit, dispatcher),
                 new GetWindowSyncProcessingResponse(unit, dispatcher),
                 new GetWindowBackgroundColorOffResponse(unit, dispatcher),
+            };
+            Client.CommandReceived += (sender, result) => Receive(result.Message);
+        }
+
+        private static bool IsDFSSeries(ProductModel model)
+        {
+            return model == ProductModel.DFS_01UHD || model == ProductModel.DFS_01HD || model == ProductModel.DFS_INBUILT;
+        }
+
+        /// <summary>
+        /// A DFS reply is stored at the path that its set command builder reads. Settings that
+        /// DFSSeriesClientQuery does not ask for, or that no DFS set builder writes, have no parser.
+        /// </summary>
+        private static List<IResponse> CreateDFSResponses(ProductModelUnit unit, Dispatcher dispatcher)
+        {
+            var model = unit.ProductModel;
+            return new List<IResponse>
+            {
+                new GetDFSOutputResolutionResponse(unit, dispatcher),
+                new GetDFSSettingResponse(dispatcher, EDIDDataCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, EDIDMenu.EDIDData, 1)),
+                new GetDFSSettingResponse(dispatcher, SpeakerCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, EDIDMenu.Speaker, 1)),
+                new GetDFSAudioFormatResponse(unit, dispatcher),
+                new GetDFSSettingResponse(dispatcher, OutputLevelCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, AudioMenu.OutputLevel)),
+                new GetDFSSettingResponse(dispatcher, OutputMuteCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, AudioMenu.OutputMute)),
+                new GetDFSSettingResponse(dispatcher, OutputLipSyncCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, AudioMenu.OutputLipSync)),
+                new GetDFSSettingResponse(dispatcher, MultiAudioCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, AudioMenu.MultiAudio)),
+                new GetDFSTestToneResponse(unit, dispatcher),
                 new GetPresetMemoryNameResponse(unit, dispatcher),
                 new GetPresetMemoryDataResponse(unit, dispatcher),
             };
-            Client.CommandReceived += (sender, result) => Receive(result.Message);
         }
 
         private void Receive(string brivirioCommand)
