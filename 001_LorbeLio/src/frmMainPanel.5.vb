@@ -465,13 +465,14 @@ Partial Public Class frmMainPanel
                 DisplayMe()
                 DisplaySwitchingMode()
                 stTimeOutCount = 0
-                ' In demo mode the timer is never started and nothing is sent.
+                ' The timer starts in demo mode too (its tick returns there), so that polling runs
+                ' after a later connect, and even when the front power key is 0.
+                Timer1.Enabled = True
+                ' In demo mode nothing is sent. Without the front power key the switching query
+                ' below is skipped.
                 If stDemoFlag = True Then
                     Exit Sub
                 End If
-                ' The timer starts even when the front power key is 0. Only the switching query
-                ' below is skipped.
-                Timer1.Enabled = True
                 If gStatus.FrontPowerKey = 0 Then
                     Exit Sub
                 End If

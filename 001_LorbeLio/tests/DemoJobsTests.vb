@@ -81,4 +81,27 @@ Public Class DemoJobsTests
                End Sub)
     End Sub
 
+    ''' <summary>After Cancel (demo) and a later connect from Settings > Connection, the poll shows a route changed in the unit.</summary>
+    <Fact>
+    Public Sub LaterConnectPollsTheUnit()
+        Ui.Run(Sub()
+                   Using s As New StandIn()
+                       Dim f = OpenDemo()
+                       OnForm(Of frmConnect)(Sub(c)
+                                                 c.optTCP.Checked = True
+                                                 c.txIp1.Value = 127 : c.txIp2.Value = 0 : c.txIp3.Value = 0 : c.txIp4.Value = 1
+                                                 c.txPortNo.Text = s.Port
+                                                 c.OK_Button.PerformClick()
+                                             End Sub)
+                       f.基本設定CToolStripMenuItem1.PerformClick()
+                       s.Ask("@SSW,5,1")
+                       Dim routed = Global.LorbeLio.My.Resources.STR_IN & 5, sw = Stopwatch.StartNew()
+                       Do Until Cell(f, 1) = routed OrElse sw.ElapsedMilliseconds > 15000
+                           Application.DoEvents()
+                       Loop
+                       Assert.Equal(routed, Cell(f, 1))
+                   End Using
+               End Sub)
+    End Sub
+
 End Class
