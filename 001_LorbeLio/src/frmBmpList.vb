@@ -43,7 +43,7 @@ Public Class frmBmpList
                                                      SetPosition(gBitmapConfig(i, index).Position, i),
                                                      SetPowerOutput(gBitmapConfig(i, 0).PowerOnBitmap, i))
                     Else
-                        .Rows.Add(mDisplayOutputLabel(i + 1), mSetOutputBoard(gStatus.OutWearing(i \ 4I)), "---", "---", "---", "---", "---", "---", "---", "---", "---", "---")
+                        .Rows.Add(mDisplayOutputLabel(i + 1), mSetOutputBoard(gStatus.OutWearing(i \ 4I)), "---", "---", "---", "---", "---")
                     End If
                 Next
                 .Refresh()
@@ -391,7 +391,7 @@ Public Class frmBmpList
         End If
         Dim msg As String
         Dim buf As Integer
-        If gBitmapConfig(pNo - 1, 0).Status <= 1 Then
+        If gBitmapConfig(pNo - 1, 0).Status <= IIf(IsBitmap4FarmVersion(), 4, 1) Then
             msg = "@SBM," & pNo & "," & gBitmapConfig(pNo - 1, 0).Status
             ' The first four reply characters must be "@SBM", so the echoed value itself is not
             ' compared.

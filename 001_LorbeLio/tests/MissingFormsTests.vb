@@ -245,4 +245,40 @@ Public Class MissingFormsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub BitmapListShowsEveryOutput()
+        Ui.Run(Sub()
+                   Using s As New StandIn()
+                       Dim main = s.OpenMainPanel()
+                       Dim rows As Integer
+                       OnForm(Of frmBmpList)(Sub(l)
+                                                 rows = l.grdOutput.RowCount
+                                                 l.Close()
+                                             End Sub)
+                       StandIn.Click(main, "BitmapSettingsToolStripMenuItem")
+                       Assert.Equal(32, rows)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BitmapPasteSendsBitmapTwo()
+        Ui.Run(Sub()
+                   Using s As New StandIn()
+                       Dim main = s.OpenMainPanel()
+                       s.Ask("@SBM,1,2")
+                       OnForm(Of frmBmpList)(Sub(l)
+                                                 l.grdOutput.CurrentCell = l.grdOutput.Rows(0).Cells(0)
+                                                 l.btnCopy.PerformClick()
+                                                 l.grdOutput.CurrentCell = l.grdOutput.Rows(1).Cells(0)
+                                                 Answer(DialogResult.OK, DialogResult.OK)
+                                                 l.btnPaste.PerformClick()
+                                                 l.Close()
+                                             End Sub)
+                       StandIn.Click(main, "BitmapSettingsToolStripMenuItem")
+                       Assert.Equal("2", s.Values("@GBM")(1))
+                   End Using
+               End Sub)
+    End Sub
+
 End Class
