@@ -205,6 +205,11 @@ Public Class frmName
 
     End Sub
 
+    Private Sub grdName_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles grdMemoryName.EditingControlShowing, grdInName.EditingControlShowing, grdOutName.EditingControlShowing
+        ' Mono does not pass a column's MaxInputLength on to its cells, so the edit box takes it here.
+        If TypeOf e.Control Is TextBox Then CType(e.Control, TextBox).MaxLength = CType(sender.CurrentCell.OwningColumn, DataGridViewTextBoxColumn).MaxInputLength
+    End Sub
+
     Private Sub btnToggleMemory_Click(sender As Object, e As EventArgs) Handles btnToggleMemory.Click
         If Threading.Thread.CurrentThread.CurrentCulture.Name <> "ja-JP" Then
             ' The header height is changed only when the culture is not ja-JP; it is not reset
