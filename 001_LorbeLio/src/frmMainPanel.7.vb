@@ -273,11 +273,11 @@ Partial Public Class frmMainPanel
         ToolStripStatusLabel1.Text = ""
     End Sub
 
-    Private mDemoSetMode As DemoSetMode = DemoSetMode.Product
+    Private mDemoSetMode As DemoSetMode?
 
     ''' <summary>
-    ''' In demo mode F1, F2 and F3 choose what the following keys set: the model, the input boards
-    ''' or the output boards.
+    ''' In demo mode F1, F2 and F3 choose what the next key sets: the model, the input boards or the
+    ''' output boards. The keys taken here do not reach the focused box; other keys go on as usual.
     ''' </summary>
     Private Sub frmMainPanel_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If stDemoFlag = False Then Exit Sub
@@ -286,14 +286,20 @@ Partial Public Class frmMainPanel
             Case Keys.F2 : mDemoSetMode = DemoSetMode.InputBoard
             Case Keys.F3 : mDemoSetMode = DemoSetMode.OutputBoard
             Case Else
+                If mDemoSetMode Is Nothing Then Exit Sub
                 Select Case mDemoSetMode
                     Case DemoSetMode.Product : Demo(e)
                     Case DemoSetMode.InputBoard : SetDemoInputBoard(e)
                     Case DemoSetMode.OutputBoard : SetDemoOutputBoard(e)
                 End Select
+                mDemoSetMode = Nothing
                 LoadChannel()
                 DisplayMe()
+                ' The spinner limits follow the model's channel counts, as after a connect.
+                numIN1.Maximum = gInputChannelMax
+                numOUT1.Maximum = gOutputChannelMax
         End Select
+        e.SuppressKeyPress = True
     End Sub
 
     ''' <summary>

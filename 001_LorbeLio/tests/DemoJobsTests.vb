@@ -104,4 +104,22 @@ Public Class DemoJobsTests
                End Sub)
     End Sub
 
+    ''' <summary>F1-F3 choose what the next key only sets, and the keys taken do not reach the focused box.</summary>
+    <Fact>
+    Public Sub DemoKeysTakeOnlyTheNextKey()
+        Ui.Run(Sub()
+                   Dim f = OpenDemo()
+                   Dim taken = Function(k As Keys)
+                                   Dim e As New KeyEventArgs(k)
+                                   StandIn.Invoke(f, "frmMainPanel_KeyDown", f, e)
+                                   Return e.SuppressKeyPress
+                               End Function
+                   Assert.True(taken(Keys.F1) And taken(Keys.G))
+                   Assert.Equal({16D, 16D}, {f.numIN1.Maximum, f.numOUT1.Maximum})
+                   Assert.True(taken(Keys.F3) And taken(Keys.D4))
+                   Assert.False(taken(Keys.D2))
+                   Assert.Equal(4, gStatus.OutWearing(0))
+               End Sub)
+    End Sub
+
 End Class
