@@ -36,7 +36,7 @@ Partial Module Module1
                     gConnectionMax = 1
                     gModelType = eModelType.NORMALSERIES
                     gPowerMax = IIf(lNo > 32, 4, IIf(lNo > 16, 2, 1))
-                    gFanMax = IIf(IsDALSAVEL2Series(), IIf(lNo > 32, 10, IIf(lNo > 16, 5, 4)), IIf(lNo > 32, 18, IIf(lNo > 16, 10, 5)))
+                    gFanMax = IIf(IsDALSAVEL2Series(), IIf(lNo > 32, 10, IIf(lNo > 8, 5, 4)), IIf(lNo > 32, 18, IIf(lNo > 16, 10, 5)))
                     gRowMax = IIf(lNo > 16, 2, 1)
                     gGIVFlag = True
 

@@ -129,7 +129,7 @@ namespace DeviceStandIn
             var m = Regex.Match(model, @"\d+");
             nIn = nOut = m.Success ? int.Parse(m.Value) : 32;
             powers = nIn <= 16 ? 1 : nIn <= 32 ? 2 : 4;
-            fans = d2 ? (nIn <= 16 ? 4 : nIn <= 32 ? 5 : 10) : (nIn <= 16 ? 5 : nIn <= 32 ? 10 : 18);
+            fans = d2 ? (nIn <= 8 ? 4 : nIn <= 32 ? 5 : 10) : (nIn <= 16 ? 5 : nIn <= 32 ? 10 : 18);
             var v = version.Split('.');
             bitmap4 = !double.TryParse(v[0] + "." + string.Concat(v.Skip(1)), System.Globalization.NumberStyles.Float,
                 System.Globalization.CultureInfo.InvariantCulture, out var ver) || ver >= 1.01;
