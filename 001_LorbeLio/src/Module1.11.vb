@@ -24,15 +24,18 @@ Partial Module Module1
                     If n >= gOutputChannelMax Then GetMonitorStatus(s, gOutputChannelMax)
                     Exit Sub
                 Case "GIS", "GOS"
-                    ' "@GIS,i,0,code": decoded as entry i of a list, the entries before it are kept.
+                    ' "@GIS,i,0,code": decoded as entry i of a list, the entries before it are kept. The
+                    ' DALSAVEL2 series adds the input's HDCP (as @GHE) and temperature (as @GBS) for frmStatus.
                     Dim i As Integer
-                    If n <> 3 OrElse s(1) <> "0" OrElse Not Integer.TryParse(s(0), i) OrElse i < 1 OrElse i > 64 Then Exit Sub
+                    If n <> 3 And (n <> 5 Or h <> "GIS") OrElse s(1) <> "0" OrElse Not Integer.TryParse(s(0), i) OrElse i < 1 OrElse i > 64 Then Exit Sub
                     Dim code(s.Length - 1) As String
                     code(i - 1) = s(2)
                     Dim a As Array = If(h = "GIS", CType(gStatus.Input, Array), gStatus.Monitor)
                     Dim keep As Array = a.Clone()
                     If h = "GIS" Then GetInputSignal(code, i) Else GetMonitorStatus(code, i)
                     Array.Copy(keep, a, i - 1)
+                    If n = 5 Then gStatus.Input(i - 1).Status4 = If(Choose(Val(s(3)) + 1, My.Resources.STR_DISABLE, My.Resources.STR_HDCP1_4, My.Resources.STR_HDCP2_2), "---")
+                    If n = 5 Then gStatus.Input(i - 1).Status5 = If(s(4) = "-1", "---", Mid(s(4), 1, 2) & "." & Mid(s(4), 3, 2) & " ゜C")
                     Exit Sub
                 Case "GDG"
                     ' "@GDG,@BD,o,flag" is read as "@GBD,o,flag".

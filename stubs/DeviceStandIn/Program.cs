@@ -241,7 +241,12 @@ namespace DeviceStandIn
                 case "@GFS": return line + string.Concat(Enumerable.Repeat(",0,3000", fans));
                 case "@GII": return Join(line, Enumerable.Range(1, nIn).Select(Sig));
                 case "@GOI": return Join(line, Outs.Select(Mon));
-                case "@GIS": return line + "," + Sig(In(a[0], 1, nIn));
+                case "@GIS":
+                {
+                    // DALSAVEL-S units add the input's HDCP (as @GHE, -1 without a signal) and its board's temperature (as @GBS)
+                    int i = In(a[0], 1, nIn);
+                    return line + "," + Sig(i) + (d2 ? "," + (Sig(i) == "-3" ? -1 : Val("HE", i)[0]) + "," + (Fitted(0, i) ? 3550 : -1) : "");
+                }
                 case "@GOS": return line + "," + Mon(In(a[0], 1, nOut));
                 case "@GEF":
                 {
