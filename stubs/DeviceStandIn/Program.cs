@@ -94,7 +94,7 @@ namespace DeviceStandIn
             "VF i 0 -1..45", "ED i 0 0..24", "EC i 1 1..64", "DI i 0 0..3", "SP i 0 0..7", "HZ i 0 0..7", "AF i 1/1/0*5 0..15",
             // output settings, picture and timing, multi-window, bitmap
             "EQ o 0 0..15", "DM o 0 0..15", "HM o 0 0..15", "MK o 1 1..15", "DO o 0 0..15", "DC o 0 0..15", "AM o 0 0..1",
-            "FA o 0 0..15", "EN o 0 0..15", "UY o 4 4..60", "BO o 0 0..15", "DF o 0 0..15 b107", "OG O 0 0..15 b107",
+            "FA o 0 0..15", "EN o 0 0..15", "UY o 4 4..60", "BO o 0 0..15", "DF o 0 0..15 b107", "OG O 1 0..15 b107",
             "GO o 1/2 1..4 b107", "LO a 0 0..255", "AS a 0 0..699",
             "OC o 100*3 0..200", "OB o 100 0..200", "GM o 10 1..30", "OT o 1/25 0..1/0..255", "OA o 0/0/1000/1000/0*8 -9999..9999",
             "VW o 1*4 0..255", "ES o 0 0..255", "IM o 0 0..255", "OP o 0/0/10000/10000 0..10000", "WA o 0 0..255",
@@ -129,7 +129,7 @@ namespace DeviceStandIn
             var m = Regex.Match(model, @"\d+");
             nIn = nOut = m.Success ? int.Parse(m.Value) : 32;
             powers = nIn <= 16 ? 1 : nIn <= 32 ? 2 : 4;
-            fans = d2 ? (nIn <= 16 ? 4 : nIn <= 32 ? 5 : 10) : (nIn <= 16 ? 5 : nIn <= 32 ? 10 : 18);
+            fans = d2 ? (nIn <= 8 ? 4 : nIn <= 32 ? 5 : 10) : (nIn <= 16 ? 5 : nIn <= 32 ? 10 : 18);
             var v = version.Split('.');
             bitmap4 = !double.TryParse(v[0] + "." + string.Concat(v.Skip(1)), System.Globalization.NumberStyles.Float,
                 System.Globalization.CultureInfo.InvariantCulture, out var ver) || ver >= 1.01;
@@ -243,7 +243,12 @@ namespace DeviceStandIn
                 case "@GFS": return line + string.Concat(Enumerable.Repeat(",0,3000", fans));
                 case "@GII": return Join(line, Enumerable.Range(1, nIn).Select(Sig));
                 case "@GOI": return Join(line, Outs.Select(Mon));
-                case "@GIS": return line + "," + Sig(In(a[0], 1, nIn));
+                case "@GIS":
+                {
+                    // DALSAVEL-S units add the input's HDCP (as @GHE, -1 without a signal) and its board's temperature (as @GBS)
+                    int i = In(a[0], 1, nIn);
+                    return line + "," + Sig(i) + (d2 ? "," + (Sig(i) == "-3" ? -1 : Val("HE", i)[0]) + "," + (Fitted(0, i) ? 3550 : -1) : "");
+                }
                 case "@GOS": return line + "," + Mon(In(a[0], 1, nOut));
                 case "@GEF":
                 {
