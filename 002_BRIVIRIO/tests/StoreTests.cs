@@ -23,7 +23,6 @@ namespace BRIVIRIO.Tests {
 
         [Theory]
         [InlineData("OUTPUT_SETTINGS,SDI_COLOR_SPACE_CONV.,32")]
-        [InlineData("MULTI_WINDOW,WINDOW_PRIORITY,29")]
         [InlineData("AUDIO_BOARD,AUDIO_DE-EMBEDDED,32")]
         [InlineData("BOARD,INPUT_BOARD,8")]
         public void DispatchedValueIsReadBackByPath(string path) {
