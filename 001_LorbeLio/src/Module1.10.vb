@@ -6,19 +6,16 @@ Partial Module Module1
 #Region "受信解析"
 
     ''' <summary>
-    ''' Applies the unit's reply pMsg to the command pSend. A set reply must equal the command and a
-    ''' get reply must be the command followed by ",values"; any other reply, and a short or
-    ''' malformed one, leaves the state as it was. Replies not handled here go to
-    ''' mCheckMessageSettings.
+    ''' Applies the unit's reply pMsg (a get reply or the echo of a set), read from its own header
+    ''' and fields; a short or malformed reply leaves the state as it was. Replies not handled here
+    ''' go to mCheckMessageSettings.
     ''' </summary>
-    Public Sub mCheckMessage(ByVal pMsg As String, ByVal pSend As String)
+    Public Sub mCheckMessage(ByVal pMsg As String)
         Dim lParamString(1024) As String
         Dim lParam() As Integer
         Dim lNo As Integer
 
         Try
-            If pMsg <> pSend And InStr(pMsg, pSend & ",") <> 1 Then Exit Sub
-
             Select Case Left(pMsg, 4)
                 Case "@GIV"
                     ' @GIV,model,version,f3,f4; the channel count is the number in the model name,
@@ -94,9 +91,11 @@ Partial Module Module1
 
                 Case "@GPN"
                     ' @GPN,n,name: the name is the rest of the line and may be empty.
-                    lNo = Val(Mid(pSend, 6))
-                    If lNo < 1 Or lNo > PRESETMEMORY_MAX Or pMsg = pSend Then Exit Sub
-                    gPresetMemoryName(lNo - 1) = Mid(pMsg, Len(pSend) + 2)
+                    lParamString = Split(pMsg, ",", 3)
+                    If lParamString.Length <> 3 Then Exit Sub
+                    lNo = Val(lParamString(1))
+                    If lNo < 1 Or lNo > PRESETMEMORY_MAX Then Exit Sub
+                    gPresetMemoryName(lNo - 1) = lParamString(2)
 
                 Case "@GCM"
                     ' @GCM,n,list: laid out as @GSW on DALSAVEL2, as @GVA on the other models.

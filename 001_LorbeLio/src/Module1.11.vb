@@ -5,10 +5,9 @@ Option Strict Off
 Partial Module Module1
 
     ''' <summary>
-    ''' Called by mCheckMessage, once the reply has echoed the command, for the headers it does not
-    ''' handle itself. A get reply and the echo of a set share one layout per item ("@Gxx,ch,values"
-    ''' / "@Sxx,ch,values"), so both go through mSetItem. A reply with too few fields or a field
-    ''' that is not a number changes nothing.
+    ''' Called by mCheckMessage for the headers it does not handle itself. A get reply and the echo
+    ''' of a set share one layout per item ("@Gxx,ch,values" / "@Sxx,ch,values"), so both go through
+    ''' mSetItem. A reply with too few fields or a field that is not a number changes nothing.
     ''' </summary>
     Friend Sub mCheckMessageSettings(msg As String)
         Dim s(511) As String

@@ -234,7 +234,7 @@ exit_do:
             If stDemoFlag = True Then
                 If InStr(pMsg, "@S") <> 0 Or InStr(pMsg, "@IOS") <> 0 Then
                     msg = pMsg
-                    mCheckMessage(msg, pMsg)
+                    mCheckMessage(msg)
                     mSendMessage = msg
                     gTimeOutFlag = False
                     Console.WriteLine("Demo Mode - SendMassage:" & pMsg)
@@ -288,18 +288,18 @@ exit_do:
                 ' Both branches do the same thing, so any non-empty reply is accepted whether or
                 ' not its first four characters match the command.
                 If InStr(Mid(msg, 1, 4), Mid(pMsg, 1, 4)) Then
-                    mCheckMessage(msg, pMsg)
+                    mCheckMessage(msg)
                     mSendMessage = msg
                     gTimeOutFlag = False
                 ElseIf msg <> "" Then
-                    mCheckMessage(msg, pMsg)
+                    mCheckMessage(msg)
                     mSendMessage = msg
                     gTimeOutFlag = False
                 Else
                     ' An empty reply marks a timeout and closes the link, which blocks later
                     ' sends. With DisConnectFlag set it returns "" without doing either.
                     If DisConnectFlag Then Exit Function
-                    mCheckMessage(msg, pMsg)
+                    mCheckMessage(msg)
                     mSendMessage = msg
                     ToolStripStatusSelect()
                     gTimeOutFlag = True

@@ -30,7 +30,7 @@ Public Class SettingsReplyTests
             gStatus.Monitor(i) = New tagMonitorStatus With {.Status1 = "old", .Status2 = "old"}
             gInputTiming(i).Signal = True
         Next
-        mCheckMessage(reply, sent)
+        mCheckMessage(reply)
         Dim actual = If(sent.StartsWith("@GIS"),
             String.Join("|", gStatus.Input(2).Status1, gStatus.Input(2).Status2, gStatus.Input(2).Status3, gInputTiming(2).Signal),
             gStatus.Monitor(2).Status1 & "|" & gStatus.Monitor(2).Status2)
@@ -50,7 +50,7 @@ Public Class SettingsReplyTests
         For s = 0 To 3
             gBitmapConfig(1, s).Position = 0
         Next
-        mCheckMessage(sent & "," & If(sent = "@GZP", "0," & values & "," & Zeros(30), values), sent)
+        mCheckMessage(sent & "," & If(sent = "@GZP", "0," & values & "," & Zeros(30), values))
         Assert.Equal(expected, gBitmapConfig(1, slot).Position)
     End Sub
 
@@ -66,7 +66,7 @@ Public Class SettingsReplyTests
                    gChannelNo = 1
                    gInput.InputPort(0).Clear()
                    gOutput.OutputPort(0).Clear()
-                   mCheckMessage(sent & "," & Zeros(32, value & ","), sent)
+                   mCheckMessage(sent & "," & Zeros(32, value & ","))
                    Using f As Form = Activator.CreateInstance(Type.GetType("LorbeLio." & form & ", LorbeLio"))
                        f.GetType().GetMethod("DisplayMe", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
                        Dim c As Control = f.Controls.Find(If(disabled = "", "cmbEqualizer", disabled), True)(0)
@@ -82,7 +82,7 @@ Public Class SettingsReplyTests
     <InlineData(1800, False)>
     Public Sub InputSizeOutOfRangeIsRefused(size As Integer, accepted As Boolean)
         UseModel("DALSAVEL-S32", "1.10.00")
-        mCheckMessage("@GIS,1,0,H04C23", "@GIS,1,0")
+        mCheckMessage("@GIS,1,0,H04C23")
         Assert.Equal(accepted, ParamLimitInput(New NumericUpDown With {.Name = "NumHSize"}, 0, size))
     End Sub
 
@@ -93,7 +93,7 @@ Public Class SettingsReplyTests
     <InlineData(",1,2,3,4,0,100,100,100,100,10,0,0,100", 1)>
     Public Sub ShortOrMalformedReplyLeavesState(values As String, expected As Integer)
         gInputTiming(1).H_POS = -9
-        mCheckMessage("@GEF,2" & values, "@GEF,2")
+        mCheckMessage("@GEF,2" & values)
         Assert.Equal(expected, gInputTiming(1).H_POS)
     End Sub
 
@@ -103,7 +103,7 @@ Public Class SettingsReplyTests
     <InlineData("@GDG,@BD,6", ",1", "0,0,10000,100000,1")>
     Public Sub MultiWindowReplyFillsItsWindow(sent As String, values As String, expected As String)
         MultiWindows = Enumerable.Range(1, 16).Select(Function(_dummy_) New MultiWindowGroup()).ToArray()
-        mCheckMessage(sent & values, sent)
+        mCheckMessage(sent & values)
         With MultiWindows(1).Windows(1)
             Assert.Equal(expected, String.Join(",", .Position.Horizontal, .Position.Vertical, .Size.Width, .Size.Height, .BackColorOff))
         End With
