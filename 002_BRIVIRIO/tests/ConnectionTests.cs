@@ -131,10 +131,9 @@ namespace BRIVIRIO.Tests
         [Fact]
         public void SerialDeviceThatCannotOpen_GivesAFailedResult()
         {
-            // Mono cannot open a pseudo-terminal as a serial port (README), so only this path runs here.
+            // COM7 is opened relative to the working folder, where no such device is.
             var serialPool = SerialPortPool.GetSocketPool("test");
             var settings = new SerialPortSettings(9600, 8, Parity.None, StopBits.One);
-            serialPool.GetSerialPort(7, settings, Path.Combine(Path.GetTempPath(), "no-such-tty"));
             var client = BRIVIRIOClientFactory.Create(SocketPool.GetSocketPool("test"), serialPool);
             client.CurrentConnection = ConnectionType.RS;
             client.ChangeRSSetting(7, settings);

@@ -14,25 +14,19 @@ namespace BRIVIRIO.IO
 
         public int ComPortNo { get; private set; }
 
-        /// <summary>
-        /// デバイス名です。既定は "COMn" (Linux では /dev/ttyS0 などを指定します)。
-        /// </summary>
-        public string PortName { get; private set; }
-
         public SerialPortSettings Settings { get; private set; }
 
-        public RSConnection(int comPortNo, SerialPortSettings settings, string portName = null)
+        public RSConnection(int comPortNo, SerialPortSettings settings)
         {
             ComPortNo = comPortNo;
             Settings = settings;
-            PortName = portName ?? "COM" + comPortNo;
         }
 
         public bool Open()
         {
             if (SerialPort == null)
             {
-                SerialPort = new SerialPortInstancePool().GetInstance(PortName);
+                SerialPort = new SerialPortInstancePool().GetInstance(ComPortNo);
             }
             if (!SerialPort.IsOpen)
             {

@@ -33,14 +33,7 @@ namespace BRIVIRIO.IO
         public SerialPort GetInstance(int comPortNumber)
         {
             // For example, 3 becomes "COM3", which is also the key used for lookup.
-            return GetInstance("COM" + comPortNumber.ToString());
-        }
-
-        /// <summary>
-        /// 指定したデバイス名 ("COM3", "/dev/ttyS0" など) のインスタンスを取得します。
-        /// </summary>
-        public SerialPort GetInstance(string comPortName)
-        {
+            string comPortName = "COM" + comPortNumber.ToString();
             // Ensures the instance exists, so the search below cannot throw.
             IfNeedCreateSerialPort(comPortName);
             return SearchSerialPort(comPortName);

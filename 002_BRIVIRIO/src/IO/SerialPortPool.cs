@@ -62,12 +62,11 @@ namespace BRIVIRIO.IO
         /// </summary>
         /// <param name="comPort">COMポート番号</param>
         /// <param name="serialPortSettings">シリアルポートの設定</param>
-        /// <param name="portName">デバイス名 (省略時は "COMn")</param>
         /// <returns>RS232C通信クラス</returns>
-        public RSConnection GetSerialPort(int comPort, SerialPortSettings serialPortSettings, string portName = null)
+        public RSConnection GetSerialPort(int comPort, SerialPortSettings serialPortSettings)
         {
             // Ensures an entry exists first, so the Search below cannot throw for this port.
-            IfNeedAddNewConnection(comPort, serialPortSettings, portName);
+            IfNeedAddNewConnection(comPort, serialPortSettings);
             Console.WriteLine("Get Socket!!--COM" + comPort);
             // A port already pooled is returned as is; settings passed on later calls are ignored.
             return Search(comPort);
@@ -130,12 +129,12 @@ namespace BRIVIRIO.IO
         /// </summary>
         /// <param name="comPort">COMポート番号</param>
         /// <param name="serialPortSettings">シリアルポートの設定</param>
-        private void IfNeedAddNewConnection(int comPort, SerialPortSettings serialPortSettings, string portName)
+        private void IfNeedAddNewConnection(int comPort, SerialPortSettings serialPortSettings)
         {
             if (!Contains(comPort))
             {
                 // The connection is only built here; nothing in this method opens it.
-                var connection = new RSConnection(comPort, serialPortSettings, portName);
+                var connection = new RSConnection(comPort, serialPortSettings);
                 this.Connections.Add(connection);
                 Console.WriteLine("Add SerialPort!!--COM" + comPort);
             }
