@@ -9,111 +9,111 @@ Partial Module Module1
     ''' of a set share one layout per item ("@Gxx,ch,values" / "@Sxx,ch,values"), so both go through
     ''' mSetItem. A reply with too few fields or a field that is not a number changes nothing.
     ''' </summary>
-    Friend Sub mCheckMessageSettings(msg As String)
-        Dim s(511) As String
-        Dim h As String = Mid(msg, 2, 3)
-        Dim c As String = Mid(h, 2, 2)
+    Friend Sub mCheckMessageSettings(pMsg As String)
+        Dim lParamString(511) As String
+        Dim lHeader As String = Mid(pMsg, 2, 3)
+        Dim lItem As String = Mid(lHeader, 2, 2)
         Try
-            Dim n As Integer = mGetParamString(msg, s)
-            Select Case h
+            Dim lCount As Integer = mGetParamString(pMsg, lParamString)
+            Select Case lHeader
                 Case "GII"
-                    If n >= gInputChannelMax Then GetInputSignal(s, gInputChannelMax)
+                    If lCount >= gInputChannelMax Then GetInputSignal(lParamString, gInputChannelMax)
                     Exit Sub
                 Case "GOI"
-                    If n >= gOutputChannelMax Then GetMonitorStatus(s, gOutputChannelMax)
+                    If lCount >= gOutputChannelMax Then GetMonitorStatus(lParamString, gOutputChannelMax)
                     Exit Sub
                 Case "GIS", "GOS"
                     ' "@GIS,i,0,code": decoded as entry i of a list, the entries before it are kept.
-                    Dim i As Integer
-                    If n <> 3 OrElse s(1) <> "0" OrElse Not Integer.TryParse(s(0), i) OrElse i < 1 OrElse i > 64 Then Exit Sub
-                    Dim code(s.Length - 1) As String
-                    code(i - 1) = s(2)
-                    Dim a As Array = If(h = "GIS", CType(gStatus.Input, Array), gStatus.Monitor)
-                    Dim keep As Array = a.Clone()
-                    If h = "GIS" Then GetInputSignal(code, i) Else GetMonitorStatus(code, i)
-                    Array.Copy(keep, a, i - 1)
+                    Dim lCh As Integer
+                    If lCount <> 3 OrElse lParamString(1) <> "0" OrElse Not Integer.TryParse(lParamString(0), lCh) OrElse lCh < 1 OrElse lCh > 64 Then Exit Sub
+                    Dim lCode(lParamString.Length - 1) As String
+                    lCode(lCh - 1) = lParamString(2)
+                    Dim lStatus As Array = If(lHeader = "GIS", CType(gStatus.Input, Array), gStatus.Monitor)
+                    Dim lKeep As Array = lStatus.Clone()
+                    If lHeader = "GIS" Then GetInputSignal(lCode, lCh) Else GetMonitorStatus(lCode, lCh)
+                    Array.Copy(lKeep, lStatus, lCh - 1)
                     Exit Sub
                 Case "GDG"
                     ' "@GDG,@BD,o,flag" is read as "@GBD,o,flag".
-                    If s(0) <> "@BD" Then Exit Sub
-                    msg = "@GBD" & Mid(msg, 9) : c = "BD"
+                    If lParamString(0) <> "@BD" Then Exit Sub
+                    pMsg = "@GBD" & Mid(pMsg, 9) : lItem = "BD"
             End Select
 
-            Dim v() As Integer = mGetValues(msg, 1)
-            If v Is Nothing Then Exit Sub
+            Dim lParam() As Integer = mGetValues(pMsg, 1)
+            If lParam Is Nothing Then Exit Sub
 
-            Select Case h
+            Select Case lHeader
                 Case "GIQ", "GDT", "GHE", "GAW", "GDU", "GAG", "GVF", "GED", "GEC", "GDI", "GHZ", "GSP"
-                    mSetList(c, gInputChannelMax, v)
+                    mSetList(lItem, gInputChannelMax, lParam)
                 Case "GEQ", "GDM", "GHM", "GMK", "GDO", "GDC", "GAM", "GDF", "GGO", "GBM", "GPB"
-                    mSetList(c, gOutputChannelMax, v)
+                    mSetList(lItem, gOutputChannelMax, lParam)
                 Case "GIG"
-                    mSetList(c, gInputChannelMax \ 4, v)
+                    mSetList(lItem, gInputChannelMax \ 4, lParam)
                 Case "GOG"
-                    mSetList(c, gOutputChannelMax \ 4, v)
+                    mSetList(lItem, gOutputChannelMax \ 4, lParam)
                 Case "GLO"
                     ' One value per video output, then the audio board outputs (slot x 12 + k).
-                    mSetList(c, gOutputChannelMax, v)
-                    For j As Integer = gOutputChannelMax To Math.Min(n, gOutputChannelMax + AudioSlotBoardStatus.OutputLipSync.Length) - 1
-                        AudioSlotBoardStatus.OutputLipSync(j - gOutputChannelMax) = v(j)
+                    mSetList(lItem, gOutputChannelMax, lParam)
+                    For lNo As Integer = gOutputChannelMax To Math.Min(lCount, gOutputChannelMax + AudioSlotBoardStatus.OutputLipSync.Length) - 1
+                        AudioSlotBoardStatus.OutputLipSync(lNo - gOutputChannelMax) = lParam(lNo)
                     Next
                 Case "GBS", "GST"
                     ' "@GBS,side,board,temp,volt[,tstat]"; on the DALSAVEL2 series "@GST,i,v" is the
                     ' input saturation.
-                    If h = "GST" AndAlso IsDALSAVEL2Series() Then
-                        mSetChannel(c, v)
-                    ElseIf n >= 4 Then
-                        Dim b() As tagBoard = Choose(v(0) + 1, gStatus.InBoard, gStatus.OutBoard, gStatus.AudioBoard)
-                        b(v(1) - 1).Temperature = v(2)
-                        b(v(1) - 1).Voltage = v(3)
-                        If n > 4 Then b(v(1) - 1).TemperatureStatus = v(4)
+                    If lHeader = "GST" AndAlso IsDALSAVEL2Series() Then
+                        mSetChannel(lItem, lParam)
+                    ElseIf lCount >= 4 Then
+                        Dim lBoard() As tagBoard = Choose(lParam(0) + 1, gStatus.InBoard, gStatus.OutBoard, gStatus.AudioBoard)
+                        lBoard(lParam(1) - 1).Temperature = lParam(2)
+                        lBoard(lParam(1) - 1).Voltage = lParam(3)
+                        If lCount > 4 Then lBoard(lParam(1) - 1).TemperatureStatus = lParam(4)
                     End If
                 Case "GIP", "SIP"
-                    If n = 4 Then gPort.LanPort.IPAddress = v
+                    If lCount = 4 Then gPort.LanPort.IPAddress = lParam
                 Case "GSB", "SSB"
-                    If n = 4 Then gPort.LanPort.SubNetMask = v
+                    If lCount = 4 Then gPort.LanPort.SubNetMask = lParam
                 Case "GGW", "SGW"
-                    If n = 4 Then gPort.LanPort.Gateway = v
+                    If lCount = 4 Then gPort.LanPort.Gateway = lParam
                 Case "GLP", "SLP"
-                    If n = 2 Then gPort.LanPort.TCPPortNo = v(0) : gPort.LanPort.HomePage = v(1)
+                    If lCount = 2 Then gPort.LanPort.TCPPortNo = lParam(0) : gPort.LanPort.HomePage = lParam(1)
                 Case "GLD", "SLD"
-                    If n = 2 AndAlso v(0) = 1 Then gPort.LanPort.AutomaticDisconnectionTime = v(1)
+                    If lCount = 2 AndAlso lParam(0) = 1 Then gPort.LanPort.AutomaticDisconnectionTime = lParam(1)
                 Case "GCT", "SCT"
-                    If n = 4 Then gPort.ComPort.Bps = v(0) : gPort.ComPort.DataBit = v(1) : gPort.ComPort.ParityBit = v(2) : gPort.ComPort.StopBit = v(3)
+                    If lCount = 4 Then gPort.ComPort.Bps = lParam(0) : gPort.ComPort.DataBit = lParam(1) : gPort.ComPort.ParityBit = lParam(2) : gPort.ComPort.StopBit = lParam(3)
                 Case "G++", "S++"
-                    gPort.ComPort.ChTransmission = v
+                    gPort.ComPort.ChTransmission = lParam
                 Case "G--", "S--"
-                    gPort.LanPort.ChTransmission = v
+                    gPort.LanPort.ChTransmission = lParam
                 Case "G+R", "S+R"
-                    If n = 1 Then gPort.ComPort.ChRecieve = v(0)
+                    If lCount = 1 Then gPort.ComPort.ChRecieve = lParam(0)
                 Case "G-R", "S-R"
-                    If n = 1 Then gPort.LanPort.ChRecieve = v(0)
+                    If lCount = 1 Then gPort.LanPort.ChRecieve = lParam(0)
                 Case "G+S", "S+S"
-                    If n = 1 Then gPort.ComPort.mode = v(0)
+                    If lCount = 1 Then gPort.ComPort.mode = lParam(0)
                 Case "G-S", "S-S"
-                    If n = 1 Then gPort.LanPort.mode = v(0)
+                    If lCount = 1 Then gPort.LanPort.mode = lParam(0)
                 Case "GLM", "SLM"
-                    If n = 3 Then Array.Copy(v, gOthers.KeyLock, 3)
+                    If lCount = 3 Then Array.Copy(lParam, gOthers.KeyLock, 3)
                 Case "GLS", "SLS"
-                    If n = 1 Then gOthers.KeyLockState = v(0)
+                    If lCount = 1 Then gOthers.KeyLockState = lParam(0)
                 Case "GZP", "GBT"
-                    If IsBitmap4FarmVersion() Then mSetChannel(c, v) Else mSetList(c, gOutputChannelMax, v)
+                    If IsBitmap4FarmVersion() Then mSetChannel(lItem, lParam) Else mSetList(lItem, gOutputChannelMax, lParam)
                 Case Else
-                    If Left(h, 1) = "G" OrElse Left(h, 1) = "S" Then mSetChannel(c, v)
+                    If Left(lHeader, 1) = "G" OrElse Left(lHeader, 1) = "S" Then mSetChannel(lItem, lParam)
             End Select
         Catch ex As Exception
-            Console.WriteLine("mCheckMessageSettings " & msg & " : " & ex.Message)
+            Console.WriteLine("mCheckMessageSettings " & pMsg & " : " & ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' A list over channels (or boards): item ch takes the values from ch x width on.
+    ''' A list over channels (or boards): item lCh takes the values from lCh x lWidth on.
     ''' </summary>
-    Private Sub mSetList(c As String, cnt As Integer, v() As Integer)
-        Dim w As Integer = mItemWidth(c)
-        If v.Length < cnt * w Then Exit Sub
-        For ch As Integer = 0 To cnt - 1
-            mSetItem(c, ch, v, ch * w)
+    Private Sub mSetList(pItem As String, pCount As Integer, pParam() As Integer)
+        Dim lWidth As Integer = mItemWidth(pItem)
+        If pParam.Length < pCount * lWidth Then Exit Sub
+        For lCh As Integer = 0 To pCount - 1
+            mSetItem(pItem, lCh, pParam, lCh * lWidth)
         Next
     End Sub
 
@@ -121,24 +121,24 @@ Partial Module Module1
     ''' "xx,ch,values" of one channel. Bitmap items also come for slots 1..4 at once
     ''' ("ch,v1..v4") or for one slot k ("ch,k,v").
     ''' </summary>
-    Private Sub mSetChannel(c As String, v() As Integer)
-        Dim w As Integer = mItemWidth(c)
-        Dim n As Integer = v.Length
-        If n < 2 Then Exit Sub
-        If c = "EF" AndAlso n = 2 AndAlso v(1) = -3 Then gInputTiming(v(0) - 1).Signal = False
-        If n = 1 + w Then mSetItem(c, v(0) - 1, v, 1)
-        If c = "ZP" OrElse c = "BT" OrElse c = "BB" Then
-            If n = 1 + 4 * w Then
-                For j As Integer = 0 To 3
-                    mSetItem(c, v(0) - 1, v, 1 + j * w, j)
+    Private Sub mSetChannel(pItem As String, pParam() As Integer)
+        Dim lWidth As Integer = mItemWidth(pItem)
+        Dim lCount As Integer = pParam.Length
+        If lCount < 2 Then Exit Sub
+        If pItem = "EF" AndAlso lCount = 2 AndAlso pParam(1) = -3 Then gInputTiming(pParam(0) - 1).Signal = False
+        If lCount = 1 + lWidth Then mSetItem(pItem, pParam(0) - 1, pParam, 1)
+        If pItem = "ZP" OrElse pItem = "BT" OrElse pItem = "BB" Then
+            If lCount = 1 + 4 * lWidth Then
+                For lSlot As Integer = 0 To 3
+                    mSetItem(pItem, pParam(0) - 1, pParam, 1 + lSlot * lWidth, lSlot)
                 Next
             End If
-            If n = 2 + w Then mSetItem(c, v(0) - 1, v, 2, v(1) - 1)
+            If lCount = 2 + lWidth Then mSetItem(pItem, pParam(0) - 1, pParam, 2, pParam(1) - 1)
         End If
     End Sub
 
-    Private Function mItemWidth(c As String) As Integer
-        Select Case c
+    Private Function mItemWidth(pItem As String) As Integer
+        Select Case pItem
             Case "AG", "GO", "PI", "SI" : Return 2
             Case "IC", "OC", "BB", "EB", "FC" : Return 3
             Case "OP", "QP" : Return 4
@@ -151,112 +151,112 @@ Partial Module Module1
     End Function
 
     ''' <summary>
-    ''' Stores item c of channel ch (0-based; a board index for IG/OG, an audio board parameter
-    ''' 301.. for LO/AS) from v(k) on.
+    ''' Stores item pItem of channel pCh (0-based; a board index for IG/OG, an audio board parameter
+    ''' 301.. for LO/AS) from pParam(pFirst) on.
     ''' </summary>
-    Private Sub mSetItem(c As String, ch As Integer, v() As Integer, k As Integer, Optional slot As Integer = 0)
-        Dim x As Integer = v(k)
-        Select Case c
-            Case "IQ" : gInput.InputPort(ch).Equlaizer = x
-            Case "DT" : gInput.InputPort(ch).SignalCheck = x
-            Case "HE" : gInput.InputPort(ch).HDCP = x
-            Case "AW" : gInput.InputPort(ch).AudioStableWait = x
-            Case "DU" : gInput.InputPort(ch).SDIDualStreamSelect = x
-            Case "IG" : gInput.InputPort(ch).SDIInputGearBoxMode = x
-            Case "AG" : gInput.InputPort(ch).SDIInputAudioGroup = New SDIInputAudioGroup(x, v(k + 1))
-            Case "VF", "ED" : gEDID.EDIDPort(ch).EdidData = x
-            Case "EC" : gEDID.EDIDPort(ch).External = x
-            Case "DI" : gEDID.EDIDPort(ch).DeepColor = x
-            Case "HZ" : gEDID.EDIDPort(ch).FrameRate = x
-            Case "SP" : gEDID.EDIDPort(ch).AudioChannel = x
+    Private Sub mSetItem(pItem As String, pCh As Integer, pParam() As Integer, pFirst As Integer, Optional pSlot As Integer = 0)
+        Dim lValue As Integer = pParam(pFirst)
+        Select Case pItem
+            Case "IQ" : gInput.InputPort(pCh).Equlaizer = lValue
+            Case "DT" : gInput.InputPort(pCh).SignalCheck = lValue
+            Case "HE" : gInput.InputPort(pCh).HDCP = lValue
+            Case "AW" : gInput.InputPort(pCh).AudioStableWait = lValue
+            Case "DU" : gInput.InputPort(pCh).SDIDualStreamSelect = lValue
+            Case "IG" : gInput.InputPort(pCh).SDIInputGearBoxMode = lValue
+            Case "AG" : gInput.InputPort(pCh).SDIInputAudioGroup = New SDIInputAudioGroup(lValue, pParam(pFirst + 1))
+            Case "VF", "ED" : gEDID.EDIDPort(pCh).EdidData = lValue
+            Case "EC" : gEDID.EDIDPort(pCh).External = lValue
+            Case "DI" : gEDID.EDIDPort(pCh).DeepColor = lValue
+            Case "HZ" : gEDID.EDIDPort(pCh).FrameRate = lValue
+            Case "SP" : gEDID.EDIDPort(pCh).AudioChannel = lValue
             Case "AF"
                 ' "0,pcm,1,ac3,...,6,truehd"
-                If Enumerable.Range(0, 7).Any(Function(j) v(k + 2 * j) <> j) Then Exit Sub
-                With gEDID.EDIDPort(ch)
-                    .LinearPCM = v(k + 1) : .AC3 = v(k + 3) : .AAC = v(k + 5) : .Dolby = v(k + 7)
-                    .DTS = v(k + 9) : .DTS_HD = v(k + 11) : .DolbyTrueHD = v(k + 13)
+                If Enumerable.Range(0, 7).Any(Function(j) pParam(pFirst + 2 * j) <> j) Then Exit Sub
+                With gEDID.EDIDPort(pCh)
+                    .LinearPCM = pParam(pFirst + 1) : .AC3 = pParam(pFirst + 3) : .AAC = pParam(pFirst + 5) : .Dolby = pParam(pFirst + 7)
+                    .DTS = pParam(pFirst + 9) : .DTS_HD = pParam(pFirst + 11) : .DolbyTrueHD = pParam(pFirst + 13)
                 End With
             Case "EF"
-                With gInputTiming(ch)
-                    .H_POS = x : .H_SIZE = v(k + 1) : .V_POS = v(k + 2) : .V_SIZE = v(k + 3) : .Aspect = v(k + 4)
-                    .ContrastR = v(k + 5) : .ContrastG = v(k + 6) : .ContrastB = v(k + 7) : .Brightness = v(k + 8)
-                    .Gamma = v(k + 9) : .Sharpness = v(k + 10) : .Hue = v(k + 11) : .Saturation = v(k + 12)
+                With gInputTiming(pCh)
+                    .H_POS = lValue : .H_SIZE = pParam(pFirst + 1) : .V_POS = pParam(pFirst + 2) : .V_SIZE = pParam(pFirst + 3) : .Aspect = pParam(pFirst + 4)
+                    .ContrastR = pParam(pFirst + 5) : .ContrastG = pParam(pFirst + 6) : .ContrastB = pParam(pFirst + 7) : .Brightness = pParam(pFirst + 8)
+                    .Gamma = pParam(pFirst + 9) : .Sharpness = pParam(pFirst + 10) : .Hue = pParam(pFirst + 11) : .Saturation = pParam(pFirst + 12)
                 End With
-            Case "PI" : gInputTiming(ch).H_POS = x : gInputTiming(ch).V_POS = v(k + 1)
-            Case "SI" : gInputTiming(ch).H_SIZE = x : gInputTiming(ch).V_SIZE = v(k + 1)
-            Case "AP" : gInputTiming(ch).Aspect = x
-            Case "IC" : gInputTiming(ch).ContrastR = x : gInputTiming(ch).ContrastG = v(k + 1) : gInputTiming(ch).ContrastB = v(k + 2)
-            Case "IB" : gInputTiming(ch).Brightness = x
-            Case "GM" : gInputTiming(ch).Gamma = x
-            Case "FL" : gInputTiming(ch).Sharpness = x
-            Case "HU" : gInputTiming(ch).Hue = x
-            Case "ST", "SR" : gInputTiming(ch).Saturation = x
-            Case "EQ" : gOutput.OutputPort(ch).Equalizer = x
-            Case "DM" : gOutput.OutputPort(ch).OutputMode = x
-            Case "HM" : gOutput.OutputPort(ch).OutputHDMIMode = x
-            Case "MK" : gOutput.OutputPort(ch).OutputHotPulgMask = x
-            Case "DO" : gOutput.OutputPort(ch).AudioDigitalOutput = x
-            Case "DC" : gOutput.OutputPort(ch).DeepColor = x
-            Case "AM" : gOutput.OutputPort(ch).Mute = x
-            Case "UY" : gOutput.OutputPort(ch).SyncOutput = x
-            Case "BO" : gOutput.OutputPort(ch).VideoOutput = x
-            Case "DF" : gOutput.OutputPort(ch).SDIFormatConvert = x
-            Case "OG" : gOutput.OutputPort(ch).SDIOutputMode = x
-            Case "GO" : gOutput.OutputPort(ch).SDIAudioGroup = New SDIOutputAudioGroup(x, v(k + 1))
+            Case "PI" : gInputTiming(pCh).H_POS = lValue : gInputTiming(pCh).V_POS = pParam(pFirst + 1)
+            Case "SI" : gInputTiming(pCh).H_SIZE = lValue : gInputTiming(pCh).V_SIZE = pParam(pFirst + 1)
+            Case "AP" : gInputTiming(pCh).Aspect = lValue
+            Case "IC" : gInputTiming(pCh).ContrastR = lValue : gInputTiming(pCh).ContrastG = pParam(pFirst + 1) : gInputTiming(pCh).ContrastB = pParam(pFirst + 2)
+            Case "IB" : gInputTiming(pCh).Brightness = lValue
+            Case "GM" : gInputTiming(pCh).Gamma = lValue
+            Case "FL" : gInputTiming(pCh).Sharpness = lValue
+            Case "HU" : gInputTiming(pCh).Hue = lValue
+            Case "ST", "SR" : gInputTiming(pCh).Saturation = lValue
+            Case "EQ" : gOutput.OutputPort(pCh).Equalizer = lValue
+            Case "DM" : gOutput.OutputPort(pCh).OutputMode = lValue
+            Case "HM" : gOutput.OutputPort(pCh).OutputHDMIMode = lValue
+            Case "MK" : gOutput.OutputPort(pCh).OutputHotPulgMask = lValue
+            Case "DO" : gOutput.OutputPort(pCh).AudioDigitalOutput = lValue
+            Case "DC" : gOutput.OutputPort(pCh).DeepColor = lValue
+            Case "AM" : gOutput.OutputPort(pCh).Mute = lValue
+            Case "UY" : gOutput.OutputPort(pCh).SyncOutput = lValue
+            Case "BO" : gOutput.OutputPort(pCh).VideoOutput = lValue
+            Case "DF" : gOutput.OutputPort(pCh).SDIFormatConvert = lValue
+            Case "OG" : gOutput.OutputPort(pCh).SDIOutputMode = lValue
+            Case "GO" : gOutput.OutputPort(pCh).SDIAudioGroup = New SDIOutputAudioGroup(lValue, pParam(pFirst + 1))
             Case "LO"
-                If ch < 300 Then
-                    gOutput.OutputPort(ch).LipSync = x
+                If pCh < 300 Then
+                    gOutput.OutputPort(pCh).LipSync = lValue
                 Else
-                    AudioSlotBoardStatus.UpdateLipSync(EmbeddedAudioCreator.GetEmbeddedAudio(gStatus.AudioWearing(0)).ConvertOutputParameterToIndex(ch + 1), x)
+                    AudioSlotBoardStatus.UpdateLipSync(EmbeddedAudioCreator.GetEmbeddedAudio(gStatus.AudioWearing(0)).ConvertOutputParameterToIndex(pCh + 1), lValue)
                 End If
             Case "AS"
-                If ch < 300 Then
-                    gOutput.OutputPort(ch).EmbeddedAudio = x
+                If pCh < 300 Then
+                    gOutput.OutputPort(pCh).EmbeddedAudio = lValue
                 Else
-                    AudioSlotBoardStatus.EmbeddedAudio(EmbeddedAudioCreator.GetEmbeddedAudio(gStatus.AudioWearing(0)).ConvertOutputParameterToIndex(ch + 1)) = x
+                    AudioSlotBoardStatus.EmbeddedAudio(EmbeddedAudioCreator.GetEmbeddedAudio(gStatus.AudioWearing(0)).ConvertOutputParameterToIndex(pCh + 1)) = lValue
                 End If
-            Case "FA" : gOutputTiming(ch).FadeOutIn = x
-            Case "EN" : gOutputTiming(ch).HDCPmode = x
-            Case "OB" : gOutputTiming(ch).Brightness = x
-            Case "OC" : gOutputTiming(ch).ContrastR = x : gOutputTiming(ch).ContrastG = v(k + 1) : gOutputTiming(ch).ContrastB = v(k + 2)
+            Case "FA" : gOutputTiming(pCh).FadeOutIn = lValue
+            Case "EN" : gOutputTiming(pCh).HDCPmode = lValue
+            Case "OB" : gOutputTiming(pCh).Brightness = lValue
+            Case "OC" : gOutputTiming(pCh).ContrastR = lValue : gOutputTiming(pCh).ContrastG = pParam(pFirst + 1) : gOutputTiming(pCh).ContrastB = pParam(pFirst + 2)
             Case "OA", "OH"
                 ' @GOA: resolution mode and code, aspect, test pattern, zoom H/V, position H/V, mask RGB,
                 ' back RGB, contrast RGB, brightness, fade, HDCP; @GOH adds the video wall (4) and sync.
-                With gOutputTiming(ch)
-                    .ResolutionMode = x : .Resolution = v(k + 1) : .Aspect = v(k + 2) : .TestPattern = v(k + 3)
-                    .H_Zoom = v(k + 4) : .V_Zoom = v(k + 5) : .H_Pos = v(k + 6) : .V_Pos = v(k + 7)
-                    .MaskColorR = v(k + 8) : .MaskColorG = v(k + 9) : .MaskColorB = v(k + 10)
-                    .BackColorR = v(k + 11) : .BackColorG = v(k + 12) : .BackColorB = v(k + 13)
-                    .ContrastR = v(k + 14) : .ContrastG = v(k + 15) : .ContrastB = v(k + 16)
-                    .Brightness = v(k + 17) : .FadeOutIn = v(k + 18) : .HDCPmode = v(k + 19)
-                    If c = "OH" Then
-                        .VideoWallHType = v(k + 20) : .VideoWallVType = v(k + 21) : .VideoWallHPosition = v(k + 22)
-                        .VideoWallVPosition = v(k + 23) : .VideoSyncProcessing = v(k + 24)
+                With gOutputTiming(pCh)
+                    .ResolutionMode = lValue : .Resolution = pParam(pFirst + 1) : .Aspect = pParam(pFirst + 2) : .TestPattern = pParam(pFirst + 3)
+                    .H_Zoom = pParam(pFirst + 4) : .V_Zoom = pParam(pFirst + 5) : .H_Pos = pParam(pFirst + 6) : .V_Pos = pParam(pFirst + 7)
+                    .MaskColorR = pParam(pFirst + 8) : .MaskColorG = pParam(pFirst + 9) : .MaskColorB = pParam(pFirst + 10)
+                    .BackColorR = pParam(pFirst + 11) : .BackColorG = pParam(pFirst + 12) : .BackColorB = pParam(pFirst + 13)
+                    .ContrastR = pParam(pFirst + 14) : .ContrastG = pParam(pFirst + 15) : .ContrastB = pParam(pFirst + 16)
+                    .Brightness = pParam(pFirst + 17) : .FadeOutIn = pParam(pFirst + 18) : .HDCPmode = pParam(pFirst + 19)
+                    If pItem = "OH" Then
+                        .VideoWallHType = pParam(pFirst + 20) : .VideoWallVType = pParam(pFirst + 21) : .VideoWallHPosition = pParam(pFirst + 22)
+                        .VideoWallVPosition = pParam(pFirst + 23) : .VideoSyncProcessing = pParam(pFirst + 24)
                     End If
                 End With
-            Case "BM" : gBitmapConfig(ch, 0).Status = x
-            Case "PB" : gBitmapConfig(ch, 0).PowerOnBitmap = x
-            Case "ZP" : gBitmapConfig(ch, slot).Position = x
-            Case "BT" : gBitmapConfig(ch, slot).Aspect = x
-            Case "BB" : gBitmapConfig(ch, slot).Red = x : gBitmapConfig(ch, slot).Green = v(k + 1) : gBitmapConfig(ch, slot).Blue = v(k + 2)
-            Case "WP" : MultiWindows(ch \ 4).Priorities(ch Mod 4) = x
+            Case "BM" : gBitmapConfig(pCh, 0).Status = lValue
+            Case "PB" : gBitmapConfig(pCh, 0).PowerOnBitmap = lValue
+            Case "ZP" : gBitmapConfig(pCh, pSlot).Position = lValue
+            Case "BT" : gBitmapConfig(pCh, pSlot).Aspect = lValue
+            Case "BB" : gBitmapConfig(pCh, pSlot).Red = lValue : gBitmapConfig(pCh, pSlot).Green = pParam(pFirst + 1) : gBitmapConfig(pCh, pSlot).Blue = pParam(pFirst + 2)
+            Case "WP" : MultiWindows(pCh \ 4).Priorities(pCh Mod 4) = lValue
             Case "OP", "QP", "WA", "EB", "BD", "SE", "WV", "TO", "TS", "FW", "FC", "EW"
                 ' Multi-window, per output: OP window and QP image "h,v,width,height", EB back and FC
                 ' border colour "r,g,b", the others one value.
-                With MultiWindows(ch \ 4).Windows(ch Mod 4)
-                    Select Case c
-                        Case "OP" : .Position = New BRIVIRIO.VideoPosition(x, v(k + 1)) : .Size = New BRIVIRIO.VideoSize(v(k + 2), v(k + 3))
-                        Case "QP" : .ImagePosition = New BRIVIRIO.VideoPosition(x, v(k + 1)) : .ImageSize = New BRIVIRIO.VideoSize(v(k + 2), v(k + 3))
-                        Case "EB" : .BackColor = New BRIVIRIO.RGBColor(x, v(k + 1), v(k + 2))
-                        Case "FC" : .BorderColor = New BRIVIRIO.RGBColor(x, v(k + 1), v(k + 2))
-                        Case "WA" : .Aspect = x
-                        Case "BD" : .BackColorOff = x
-                        Case "SE" : .VideoSwitchingEffect = x
-                        Case "WV" : .Enabled = x
-                        Case "TO" : .OverlayTextPosition = x
-                        Case "TS" : .OverlayTextSize = x
-                        Case "FW" : .BorderSize = x
-                        Case "EW" : .VideoSync = x
+                With MultiWindows(pCh \ 4).Windows(pCh Mod 4)
+                    Select Case pItem
+                        Case "OP" : .Position = New BRIVIRIO.VideoPosition(lValue, pParam(pFirst + 1)) : .Size = New BRIVIRIO.VideoSize(pParam(pFirst + 2), pParam(pFirst + 3))
+                        Case "QP" : .ImagePosition = New BRIVIRIO.VideoPosition(lValue, pParam(pFirst + 1)) : .ImageSize = New BRIVIRIO.VideoSize(pParam(pFirst + 2), pParam(pFirst + 3))
+                        Case "EB" : .BackColor = New BRIVIRIO.RGBColor(lValue, pParam(pFirst + 1), pParam(pFirst + 2))
+                        Case "FC" : .BorderColor = New BRIVIRIO.RGBColor(lValue, pParam(pFirst + 1), pParam(pFirst + 2))
+                        Case "WA" : .Aspect = lValue
+                        Case "BD" : .BackColorOff = lValue
+                        Case "SE" : .VideoSwitchingEffect = lValue
+                        Case "WV" : .Enabled = lValue
+                        Case "TO" : .OverlayTextPosition = lValue
+                        Case "TS" : .OverlayTextSize = lValue
+                        Case "FW" : .BorderSize = lValue
+                        Case "EW" : .VideoSync = lValue
                     End Select
                 End With
         End Select
