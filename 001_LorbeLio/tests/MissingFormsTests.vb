@@ -140,7 +140,7 @@ Public Class MissingFormsTests
         Ui.Run(Sub()
                    Using s As New StandIn()
                        Dim main = s.OpenMainPanel()
-                       Dim edited As String = Nothing
+                       Dim edited As String = Nothing, format As Object = Nothing
                        OnForm(Of frmVideoOutputSetting)(
                            Sub(l)
                                l.grdOutput.Rows(1).Selected = True
@@ -153,11 +153,12 @@ Public Class MissingFormsTests
                                        ed.btnFOK.PerformClick()
                                    End Sub)
                                l.btnEdit.PerformClick()
-                               Assert.Equal(Global.LorbeLio.My.Resources.STR_HDMI444, l.grdOutput.Rows(1).Cells("clmFormat").Value)
+                               format = l.grdOutput.Rows(1).Cells("clmFormat").Value
                                l.Close()
                            End Sub)
                        StandIn.Click(main, "ToolStripMenuItemOutputSetting")
                        Assert.EndsWith(" 2", edited)
+                       Assert.Equal(Global.LorbeLio.My.Resources.STR_HDMI444, format)
                        Assert.Equal("2", s.Values("@GDM")(1))
                    End Using
                End Sub)
@@ -168,23 +169,24 @@ Public Class MissingFormsTests
         Ui.Run(Sub()
                    Using s As New StandIn()
                        Dim main = s.OpenMainPanel()
-                       Dim done As Boolean
+                       Dim strip As String = Nothing, aspect As Object = Nothing
                        OnForm(Of frmVideoOutputTiming)(
                            Sub(l)
                                OnForm(Of frmVideoOutputTimingEdit)(
                                    Sub(ed)
                                        ed.cmbAspect.SelectedIndex = 5
                                        ed.NumBackG.Value = 77
-                                       Assert.Equal("", ed.OutputTimingStrip.Text)
+                                       strip = ed.OutputTimingStrip.Text
                                        ed.Close()
                                    End Sub)
                                l.btnEdit.PerformClick()
-                               Assert.Equal("16:9", l.grdOutput.Rows(0).Cells("clmAspect").Value)
+                               aspect = l.grdOutput.Rows(0).Cells("clmAspect").Value
                                l.Close()
-                               done = True
                            End Sub)
                        StandIn.Click(main, "ToolStripMenuItemOutputTiming")
-                       WaitFor(Function() done)
+                       WaitFor(Function() aspect IsNot Nothing)
+                       Assert.Equal("", strip)
+                       Assert.Equal("16:9", aspect)
                        StandIn.Invoke(main, "LoadOutputTiming")
                        Assert.Equal(5, gOutputTiming(0).Aspect)
                        Assert.Equal(77, gOutputTiming(0).BackColorG)
@@ -225,6 +227,7 @@ Public Class MissingFormsTests
         Ui.Run(Sub()
                    Using s As New StandIn()
                        Dim main = s.OpenMainPanel()
+                       Dim flagged As Boolean
                        OnForm(Of frmBmpList)(
                            Sub(l)
                                OnForm(Of frmBmp)(
@@ -235,10 +238,11 @@ Public Class MissingFormsTests
                                        b.btnFOK.PerformClick()
                                    End Sub)
                                l.btnEdit.PerformClick()
-                               Assert.True(gSetFlag(26))
+                               flagged = gSetFlag(26)
                                l.Close()
                            End Sub)
                        StandIn.Click(main, "BitmapSettingsToolStripMenuItem")
+                       Assert.True(flagged)
                        Assert.Equal("99", s.Values("@GBB,1")(1))
                        Assert.Equal("3", s.Values("@GZP,1")(0))
                    End Using
