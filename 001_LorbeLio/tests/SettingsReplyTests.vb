@@ -111,7 +111,7 @@ Public Class SettingsReplyTests
 
     ' Jobs against the stand-in: the main window's loader fills the globals from the unit, the form
     ' shows them and its own code sends the change (the echo updates the globals); copy/paste and
-    ' reset go through the list form's SaveMe as its buttons do after their confirmation.
+    ' reset press the list form's buttons.
     Private Shared Sub Job(body As Action(Of StandIn, frmMainPanel), Optional model As String = "DALSAVEL-S32")
         Using s As New StandIn(model)
             Ui.Run(Sub() body(s, s.OpenMainPanel()))
@@ -120,22 +120,6 @@ Public Class SettingsReplyTests
 
     Private Shared Function Row(s As StandIn, command As String, first As Integer, count As Integer) As String
         Return String.Join(",", s.Values(command).Skip(first).Take(count))
-    End Function
-
-    ''' <summary>Answers every message box with OK while the action runs; returns their texts (Mono's MessageBoxForm).</summary>
-    Private Shared Function Confirmed(act As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToList()
-                                       texts.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                                       f.DialogResult = DialogResult.OK
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
-        Return texts
     End Function
 
     <Fact>
@@ -157,7 +141,7 @@ Public Class SettingsReplyTests
     <Fact>
     Public Sub Job2_InputSettingsEditCopyReset()
         Job(Sub(s, main)
-                s.Ask("@SDT,1,10")
+                s.Ask("@SDT,1,5,2,5")
                 s.Ask("@SHE,1,2")
                 Assert.True(StandIn.Invoke(main, "LoadInput"))
                 Dim l As New frmVideoInputSetting
@@ -167,18 +151,18 @@ Public Class SettingsReplyTests
                 ed.Show()
                 Assert.Equal(2, ed.cmbHDCP.SelectedIndex)
                 ed.cmbHDCP.SelectedIndex = 0
-                Assert.True(StandIn.Invoke(ed, "SaveMe"))
-                gInput.InputPort(2).Copy(gInput.InputPort(0), gInput.InputPort(2))
-                gInput.InputPort(1).Clear()
-                Assert.True(StandIn.Invoke(l, "SaveMe", 3) And StandIn.Invoke(l, "SaveMe", 2))
-                Assert.Equal("0,1,0|10,10,10", Row(s, "@GHE", 0, 3) & "|" & Row(s, "@GDT", 0, 3))
+                Confirmed(AddressOf ed.btnFOK.PerformClick)
+                Press(l.grdInput, 0, l.btnCopy)
+                Press(l.grdInput, 2, l.btnPaste)
+                Press(l.grdInput, 1, l.btnDelete)
+                Assert.Equal("0,1,0|5,10,5", Row(s, "@GHE", 0, 3) & "|" & Row(s, "@GDT", 0, 3))
             End Sub)
     End Sub
 
     <Fact>
     Public Sub Job3_InputTimingAdjustCopyReset()
         Job(Sub(s, main)
-                s.Ask("@SIB,1,120")
+                s.Ask("@SIB,1,120,3,120")
                 Assert.True(StandIn.Invoke(main, "LoadInputTiming"))
                 Dim l As New frmVideoInputTiming
                 l.Show()
@@ -187,9 +171,9 @@ Public Class SettingsReplyTests
                 ed.Show()
                 Assert.Equal(120D, ed.NumBrightness.Value)
                 ed.NumBrightness.Value = 90
-                gInputTiming(1).Copy(gInputTiming(0), gInputTiming(1))
-                gInputTiming(2).Clear()
-                Assert.True(StandIn.Invoke(l, "SaveMe", 2) And StandIn.Invoke(l, "SaveMe", 3))
+                Press(l.grdInput, 0, l.btnCopy)
+                Press(l.grdInput, 1, l.btnPaste)
+                Press(l.grdInput, 2, l.btnDelete)
                 Assert.Equal("90,90,100", String.Join(",", {1, 2, 3}.Select(Function(i) s.Values("@GEF," & i)(8))))
             End Sub)
     End Sub
@@ -206,10 +190,10 @@ Public Class SettingsReplyTests
                 ed.Show()
                 Assert.Equal(5, ed.cmbEDID.SelectedValue)
                 ed.cmbEDID.SelectedValue = 40
-                Assert.True(StandIn.Invoke(ed, "SaveMe"))
-                gEDID.EDIDPort(1).Copy(gEDID.EDIDPort(0), gEDID.EDIDPort(1))
-                gEDID.EDIDPort(2).Clear()
-                Assert.True(StandIn.Invoke(l, "SaveMe", 2) And StandIn.Invoke(l, "SaveMe", 3))
+                Confirmed(AddressOf ed.btnFOK.PerformClick)
+                Press(l.grdEdid, 0, l.btnCopy)
+                Press(l.grdEdid, 1, l.btnPaste)
+                Press(l.grdEdid, 2, l.btnDelete)
                 Assert.Equal("40,40,5", Row(s, "@GVF", 0, 3))
                 s.Ask("#MON,4,00000")
                 l.numCopyNo.Value = 2
@@ -226,14 +210,14 @@ Public Class SettingsReplyTests
     Public Sub Job6_BitmapCopyReset()
         Job(Sub(s, main)
                 s.Ask("@SBB,1,1,10,20,30")
-                s.Ask("@SPB,1,1")
+                s.Ask("@SPB,1,1,3,1")
                 Assert.True(main.GetBitmapCommand())
                 Dim l As New frmBmpList
                 l.Show()
                 Assert.Equal("10,20,30", String.Join(",", gBitmapConfig(0, 0).Red, gBitmapConfig(0, 0).Green, gBitmapConfig(0, 0).Blue))
-                gBitmapConfig(1, 0).Copy(gBitmapConfig(0, 0))
-                gBitmapConfig(2, 0).Clear()
-                Assert.True(StandIn.Invoke(l, "SaveMe", 2) And StandIn.Invoke(l, "SaveMe", 3))
+                Press(l.grdOutput, 0, l.btnCopy)
+                Press(l.grdOutput, 1, l.btnPaste)
+                Press(l.grdOutput, 2, l.btnDelete)
                 Assert.Equal("10,20,30|1,1,0", Row(s, "@GBB,2", 9, 3) & "|" & Row(s, "@GPB", 0, 3))
             End Sub)
     End Sub
@@ -250,9 +234,9 @@ Public Class SettingsReplyTests
                 ed.UpdateDisplay()
                 Assert.Equal(40D, ed.numLipSync.Value)
                 ed.numLipSync.Value = 50
-                AudioSlotBoardStatus.Copy(1, 2)
-                AudioSlotBoardStatus.Clear(3)
-                Assert.True(StandIn.Invoke(l, "SaveMe", 3) And StandIn.Invoke(l, "SaveMe", 4))
+                Press(l.grdOutput, 1, l.btnCopy)
+                Press(l.grdOutput, 2, l.btnPaste)
+                Press(l.grdOutput, 3, l.btnDelete)
                 Assert.Equal("50,50,0|5,1", Row(s, "@GLO", 33, 3) & "|" & s.Values("@GAS,303")(0) & "," & s.Values("@GAS,304")(0))
             End Sub)
     End Sub

@@ -172,6 +172,28 @@ Public Module Ui
         Return seen
     End Function
 
+    ''' <summary>Answers every message box with OK while the action runs; returns their texts (Mono's MessageBoxForm).</summary>
+    Public Function Confirmed(act As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Using t As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso IsBox(x)).ToList()
+                                       texts.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                       f.DialogResult = DialogResult.OK
+                                   Next
+                               End Sub
+            t.Start()
+            act()
+        End Using
+        Return texts
+    End Function
+
+    ''' <summary>Selects a row of a list form's grid and presses one of its buttons, answering its questions with OK.</summary>
+    Public Sub Press(grid As DataGridView, row As Integer, button As Button)
+        grid.CurrentCell = grid.Item(0, row)
+        Confirmed(AddressOf button.PerformClick)
+    End Sub
+
     ''' <summary>The main window in demo mode (serial, port 0) after its first paint; the connect dialog it opens is cancelled.</summary>
     Public Function OpenDemo() As frmMainPanel
         With Global.LorbeLio.My.MySettings.Default
