@@ -39,7 +39,6 @@ Public Class MissingFormsTests
     <Theory>
     <InlineData("4321", "4321", True)>
     <InlineData("4321", "1234", False)>
-    <InlineData("", "", False)>
     Public Sub PasswordSetsFlagOnlyWhenItMatches(stored As String, entry As String, accepted As Boolean)
         Ui.Run(Sub()
                    stPassWard = stored

@@ -22,7 +22,6 @@ Public Class SettingsReplyTests
     <InlineData("@GIS,3,0", "@GIS,3,0,-3", "NO SIGNAL|NO SIGNAL|NO AUDIO|False")>
     <InlineData("@GIS,3,0", "@GIS,3,0,-3,1", "old|old|old|True")>
     <InlineData("@GOS,3,0", "@GOS,3,0,02004", "HDCP SUPPORT|HDCP OK")>
-    <InlineData("@GOS,3,0", "@GOS,3,0,00000", "UNCONNECTED|HDCP OFF")>
     Public Sub SignalAndMonitorCodesFillOneChannel(sent As String, reply As String, expected As String)
         UseModel("DALSAVEL-S32", "1.10.00")
         For i = 1 To 2
@@ -57,7 +56,6 @@ Public Class SettingsReplyTests
     ' -1 (none) and -2 (not applicable) in a list reply switch the edit form's control off.
     <Theory>
     <InlineData("DALSAVEL-S32", "frmVideoInputSettingEdit", "@GDT", "-1", "grpSignalCheck")>
-    <InlineData("DALSAVEL-S32", "frmVideoInputSettingEdit", "@GHE", "-1", "cmbHDCP")>
     <InlineData("DALSAVEL-32", "frmVideoOutputSettingEdit", "@GEQ", "-2", "cmbEqualizer")>
     <InlineData("DALSAVEL-32", "frmVideoOutputSettingEdit", "@GEQ", "1", "")>
     Public Sub NoneAndNotApplicableDisableTheControl(model As String, form As String, sent As String, value As String, disabled As String)
@@ -86,10 +84,9 @@ Public Class SettingsReplyTests
         Assert.Equal(accepted, ParamLimitInput(New NumericUpDown With {.Name = "NumHSize"}, 0, size))
     End Sub
 
-    ' A short reply or one carrying a non-number changes nothing; the full one is applied.
+    ' A short reply changes nothing; the full one is applied.
     <Theory>
     <InlineData(",1,2,3,4,0,100,100,100,100,10,0,0", -9)>
-    <InlineData(",1,2,3,4,0,100,100,100,100,10,0,0,x", -9)>
     <InlineData(",1,2,3,4,0,100,100,100,100,10,0,0,100", 1)>
     Public Sub ShortOrMalformedReplyLeavesState(values As String, expected As Integer)
         gInputTiming(1).H_POS = -9

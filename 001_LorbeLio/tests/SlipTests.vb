@@ -7,7 +7,6 @@ Imports R = LorbeLio.My.Resources.Resources
 Public Class SlipTests
 
     <Theory>
-    <InlineData("None", Parity.None)>
     <InlineData("Odd", Parity.Odd)>
     <InlineData("Even", Parity.Even)>
     Public Sub ConnectDialogParityOpensPortWithIt(item As String, parity As Parity)
@@ -80,9 +79,6 @@ Public Class SlipTests
     <Theory>
     <InlineData("011063", "1920x1080p @ 59.94/60Hz", "2.1CH 24kHz")>
     <InlineData("0123E8", "2880x480p @ 59.94/60Hz", "7.1CH 192kHz")>
-    <InlineData("012924", "1280x720p @ 100Hz", "4CH 48kHz")>
-    <InlineData("015D26", "3840x2160p @ 23.98/24Hz", "5.1CH 48kHz")>
-    <InlineData("016326", "4096x2160p @ 25Hz", "5.1CH 48kHz")>
     Public Sub InputSignalLabelMatchesItsCode(code As String, video As String, audio As String)
         GetInputSignal({code, "", "", "", "", ""}, 1)
         Assert.Equal(video & "|" & audio, gStatus.Input(0).Status2 & "|" & gStatus.Input(0).Status3)

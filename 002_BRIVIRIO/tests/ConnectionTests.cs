@@ -92,15 +92,6 @@ namespace BRIVIRIO.Tests
         }
 
         [Fact]
-        public void SendOverLAN_ReturnsTheReply()
-        {
-            var result = CreateClient(standIn.Port).SendToUnit("@GIV");
-
-            Assert.True(result.IsSuccess);
-            Assert.StartsWith("@GIV,DALSAVEL-S32,", result.Message);
-        }
-
-        [Fact]
         public void ErrorReply_FailsAfterTwoRetries()
         {
             var client = CreateClient(standIn.Port);

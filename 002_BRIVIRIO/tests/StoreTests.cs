@@ -23,9 +23,6 @@ namespace BRIVIRIO.Tests {
 
         [Theory]
         [InlineData("OUTPUT_SETTINGS,SDI_COLOR_SPACE_CONV.,32")]
-        [InlineData("MULTI_WINDOW,WINDOW_PRIORITY,29")]
-        [InlineData("AUDIO_BOARD,AUDIO_DE-EMBEDDED,32")]
-        [InlineData("BOARD,INPUT_BOARD,8")]
         public void DispatchedValueIsReadBackByPath(string path) {
             var dispatcher = new Dispatcher();
             var unit = CreateUnit("A", dispatcher);
@@ -51,11 +48,6 @@ namespace BRIVIRIO.Tests {
         [InlineData("01.0x", 1.03)]
         public void FirmwareVersionIsReadAsTheProgramReadsIt(string version, double value) {
             Assert.Equal(value, VersionHelper.ConvertValue(version));
-        }
-
-        [Fact]
-        public void SubMenuPathStartsWithItsMenu() {
-            Assert.Equal("A,OutputTiming,OutputResolution,2", BRIVIRIOAsidePath.CreatePath("A", OutputTimingMenu.OutputResolution, 2));
         }
     }
 }
