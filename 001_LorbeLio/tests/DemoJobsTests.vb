@@ -81,4 +81,32 @@ Public Class DemoJobsTests
                End Sub)
     End Sub
 
+    ''' <summary>Settings > Exit closes the main window, which ends the program; the settings are then on disk.</summary>
+    <Fact>
+    Public Sub ExitEndsTheProgramAndSavesItsSettings()
+        Ui.Run(Sub()
+                   With Global.LorbeLio.My.MySettings.Default
+                       .ConnectFlag = True : .ComPortNo = 0 : .InitFlag = False : .FLAG4 = True : .SwitchingMode = 0
+                   End With
+                   Dim ended = False
+                   OnForm(Of frmConnect)(Sub(c) c.Cancel_Button.PerformClick())
+                   OnForm(Function(x) TypeOf x Is frmMainPanel AndAlso CType(x, frmMainPanel).LoadFlag = 2,
+                          Sub(x)
+                              Dim f As frmMainPanel = x
+                              f.btnAudio.PerformClick()
+                              f.終了ToolStripMenuItem.PerformClick()
+                              ended = f.IsDisposed
+                              f.Dispose()   ' ends the run also when Exit did nothing
+                          End Sub)
+                   Global.LorbeLio.My.MyProject.Application.Run({})
+                   With Global.LorbeLio.My.MySettings.Default
+                       .Reload()
+                       Dim saved = .SwitchingMode
+                       .Reset()
+                       Assert.True(ended)
+                       Assert.Equal(2, saved)
+                   End With
+               End Sub)
+    End Sub
+
 End Class
