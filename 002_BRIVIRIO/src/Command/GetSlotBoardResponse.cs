@@ -92,14 +92,14 @@ public class GetSlotBoardResponse : IResponse
 
                 // Negative values are rejected here, unlike the -2 lower bound used by the other
                 // replies.
-                if (number < 0)
+                if (number < 0 || board < 0 || board > 2)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // Dispatching happens one slot at a time. A bad later field leaves the earlier
-                // slots stored. A board type other than 0, 1 or 2 throws here on the first slot
-                // instead of returning a parameter error.
+                // slots stored. A board type other than 0, 1 or 2 returns a parameter error on the
+                // first slot.
                 APIData apid = new APIData(GetBoardPath(board, i), number);
                 Dispatcher.Dispatch(apid);
             }
