@@ -53,14 +53,13 @@ namespace BRIVIRIO {
             if ((value is int) == false) {
                 return false;
             }
-            // In Emulate mode only 0 and 3 to 15 pass, so the default of 1 and the value 2 fail
-            // there.
+            // In Emulate mode only 0 to 15 pass.
             if (ApplicationMode.CurrentMode == ApplicationModeType.Emulate) {
                 int number = (int)value;
                 if (number == 0) {
                     return true;
                 }
-                else if (3 <= number && number <= 15) {
+                else if (1 <= number && number <= 15) {
                     return true;
                 }
                 return false;
