@@ -120,6 +120,29 @@ namespace BRIVIRIO.Tests
         }
 
         [Fact]
+        public void ReplyInTwoPieces_IsReadToItsLineEnd()
+        {
+            var listener = new TcpListener(IPAddress.Loopback, 0);
+            listener.Start();
+            var unitSide = System.Threading.Tasks.Task.Run(() =>
+            {
+                using (var socket = listener.AcceptSocket())
+                {
+                    socket.Receive(new byte[64]);
+                    socket.Send(System.Text.Encoding.ASCII.GetBytes("@GSS,0,1"));
+                    System.Threading.Thread.Sleep(500);
+                    socket.Send(System.Text.Encoding.ASCII.GetBytes(",2\r\n"));
+                }
+            });
+
+            var result = CreateClient(((IPEndPoint)listener.LocalEndpoint).Port).SendToUnit("@GSS,0");
+
+            unitSide.Wait();
+            listener.Stop();
+            Assert.Equal("@GSS,0,1,2", result.Message);
+        }
+
+        [Fact]
         public void SerialDeviceThatCannotOpen_GivesAFailedResult()
         {
             // COM7 is opened relative to the working folder, where no such device is.

@@ -248,24 +248,20 @@ namespace BRIVIRIO.IO
                     Int32 pStt = MsgIn.IndexOf("@");
                     if (pStt >= 0)
                     {
-                        // pEnd is counted from pStt, yet it is compared against pStt and used as a
-                        // length below.
+                        // pEnd is counted from pStt and used as a length below.
                         Int32 pEnd = MsgIn.Substring(pStt).IndexOf("\r\n");
-                        if (pEnd - pStt > 0)
+                        if (pEnd > 0)
                         {
+                            // A set's reply is its exact echo and a get's reply begins with the
+                            // sent text, so the first complete line is the reply.
                             MsgIn = MsgIn.Substring(pStt, pEnd);
-                            // With checking on, a reply that begins with the sent text is treated
-                            // as an echo and the loop waits for more.
-                            if (!pChkFlag || MsgIn.IndexOf(message) != 0)
-                            {
-                                break;
-                            }
+                            break;
                         }
                     }
                 }
-            } while (MsgIn.IndexOf("@") < 0 & MsgIn.IndexOf("\r\n") < 0);
+            } while (true);
             Console.WriteLine("ReceiveMessage!!! :" + MsgIn);
-            // A reply ends with a success result even if the echo check never broke the loop.
+            // The loop ends here only once a complete reply line has been taken.
             return MessageResult.CreateReceiveMessageResult(MsgIn, true, new LANConnectionSettings(this.HostName, this.PortNumber));
         }
 
