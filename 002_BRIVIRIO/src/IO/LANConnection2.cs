@@ -211,6 +211,7 @@ namespace BRIVIRIO.IO
         private MessageResult WaitReceiveMessage(string message, int timeoutSecound, ReceiveMessageDetectRuleset ruleset)
         {
             var receiveMesseage = "";
+            var receiveLine = "";
             //受信タイムアウト
             stream.ReadTimeout = timeoutSecound * 1000;
             // The deadline is checked only at the top of the loop, so a blocking Read can run past
@@ -239,14 +240,18 @@ namespace BRIVIRIO.IO
                     // A read of 0 bytes, as happens after the peer closes, adds nothing, and the
                     // loop keeps going until the deadline.
                     byte[] bNet = new byte[1024];
-                    //応答を受信する準備をする
-                    Int32 bytes = stream.Read(bNet, 0, bNet.Length);
-                    // Text builds up across reads, because one reply can arrive in several chunks.
-                    receiveMesseage += System.Text.Encoding.Default.GetString(bNet, 0, bytes);
-
                     // The reply starts at the first '@'. Any bytes before it are dropped once a
                     // full line is found.
                     var indexOfAtmark = receiveMesseage.IndexOf("@");
+                    // A full line still held from an earlier read is parsed before reading again.
+                    if (indexOfAtmark < 0 || receiveMesseage.IndexOf("\r\n", indexOfAtmark) < 0)
+                    {
+                        //応答を受信する準備をする
+                        Int32 bytes = stream.Read(bNet, 0, bNet.Length);
+                        // Text builds up across reads, because one reply can arrive in several chunks.
+                        receiveMesseage += System.Text.Encoding.Default.GetString(bNet, 0, bytes);
+                        indexOfAtmark = receiveMesseage.IndexOf("@");
+                    }
                     if (indexOfAtmark >= 0)
                     {
                         var indexOfCRLF =
@@ -254,12 +259,13 @@ namespace BRIVIRIO.IO
 
                         if (indexOfCRLF > 0)
                         {
-                            // For example, "xx@GOT,1\r\n" becomes "@GOT,1". Later reads append to
-                            // this trimmed text.
-                            receiveMesseage = receiveMesseage.Substring(indexOfAtmark, indexOfCRLF);
+                            // For example, "xx@GOT,1\r\n" becomes "@GOT,1". Text after the line is
+                            // kept for the next lines.
+                            receiveLine = receiveMesseage.Substring(indexOfAtmark, indexOfCRLF);
+                            receiveMesseage = receiveMesseage.Substring(indexOfAtmark + indexOfCRLF + 2);
                             // The DTO stays null until a full line has arrived, so Validate has to
                             // accept null.
-                            ruleSetDto = new ReceiveMessageDetectRulesetDto(message, receiveMesseage);
+                            ruleSetDto = new ReceiveMessageDetectRulesetDto(message, receiveLine);
                             
                             
                         }
@@ -271,8 +277,8 @@ namespace BRIVIRIO.IO
             } while (!ruleset.Validate(ruleSetDto));
 
 
-            Console.WriteLine("ReceiveMessage!!! :" + receiveMesseage);
-            return MessageResult.CreateReceiveMessageResult(receiveMesseage, true, new LANConnectionSettings(HostName, PortNumber));
+            Console.WriteLine("ReceiveMessage!!! :" + receiveLine);
+            return MessageResult.CreateReceiveMessageResult(receiveLine, true, new LANConnectionSettings(HostName, PortNumber));
         }
 
         private bool DisposeStream()
