@@ -40,8 +40,9 @@ namespace BRIVIRIO.IO
                 return false;
             }
 
-            // Decodes only the first readSize bytes as UTF-8.
-            message = Encoding.UTF8.GetString(ReceiveDataStream.ToArray(), 0, readSize);
+            // Decodes all bytes received for this message as UTF-8.
+            message = Encoding.UTF8.GetString(ReceiveDataStream.ToArray());
+            InitReceiveDataStream();
             return true;
         }
 
@@ -52,8 +53,7 @@ namespace BRIVIRIO.IO
 
         private void WriteReceiveDataToStream(int readSize)
         {
-            // The stream is recreated before every write, so it only ever holds the latest chunk.
-            InitReceiveDataStream();
+            // Appends the latest chunk to the data received so far for the current message.
             byte[] receiveData = new byte[readSize];
             Array.Copy(Buffer, receiveData, readSize);
             ReceiveDataStream.Write(Buffer, 0, readSize);
