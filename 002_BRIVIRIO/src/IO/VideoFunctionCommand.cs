@@ -12,9 +12,9 @@ namespace BRIVIRIO.IO
         {
             var path = BRIVIRIOAsidePath.CreatePath(unit.ProductID, VideoFunctionMenu.VideoFunctionMode);
             var mode = (VideoFunctionMode)unit.GetValue(path);
-            // Enum.ToString writes the member name, not its number. The VideoFunctionMode overload
-            // of CreateSendCommand sends the number instead.
-            return "@SOR" + "," + mode.ToString();
+            // The cast sends the enum's underlying integer, as the VideoFunctionMode overload
+            // of CreateSendCommand does.
+            return "@SOR" + "," + (int)mode;
         }
 
         /// <summary>
