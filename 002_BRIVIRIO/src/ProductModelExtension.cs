@@ -1067,9 +1067,9 @@ namespace BRIVIRIO
                 case ProductModel.DALSAVEL_S64U:
                 case ProductModel.DALSAVEL_S32:
                 case ProductModel.DALSAVEL_S32U:
-                    // This always uses the "1.00" table, whatever version the caller passes, and
+                    // This uses the table for the version the caller passes, and
                     // drops its first entry, index 1.
-                    var ver = GetResolutionValues(model, "1.00");
+                    var ver = GetResolutionValues(model, version);
                     ver.RemoveAt(0);
                     values.AddRange(ver);
                     return values;
