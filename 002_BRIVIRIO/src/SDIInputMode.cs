@@ -39,7 +39,7 @@ namespace BRIVIRIO {
         }
 
         /// <summary>
-        /// In Emulate mode -2 and 0 to 3 pass; 4 fails even though it converts to Quad3G.
+        /// In Emulate mode -1 and 0 to 3 pass; 4 fails even though it converts to Quad3G.
         /// </summary>
         private static bool IsValidValue(object value) {
             if ((value is int) == false) {
@@ -47,7 +47,7 @@ namespace BRIVIRIO {
             }
             if (ApplicationMode.CurrentMode == ApplicationModeType.Emulate) {
                 int number = (int)value;
-                if (number == -2) {
+                if (number == -1) {
                     return true;
                 }
                 if (number < 0) {
@@ -85,7 +85,7 @@ namespace BRIVIRIO {
         }
 
         /// <summary>
-        /// -1 shows as "--", but the -2 accepted by IsValidValue throws here.
+        /// -1 shows as "--"; any other unknown value throws here.
         /// </summary>
         public static string ConvertToStringInDALSAVEL2Series(int value) {
             switch (value) {
