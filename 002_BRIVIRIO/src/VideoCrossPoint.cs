@@ -39,17 +39,16 @@ namespace BRIVIRIO {
             if ((value is int) == false) {
                 return false;
             }
-            // In Emulate mode every branch returns false, so no value passes there; outside
-            // Emulate any int passes.
+            // In Emulate mode -1, 0 (off) and input numbers pass; outside Emulate any int passes.
             if (ApplicationMode.CurrentMode == ApplicationModeType.Emulate) {
                 int number = (int)value;
                 if (number == -1) {
-                    return false;
+                    return true;
                 }
                 if (number == 0) {
-                    return false;
+                    return true;
                 }
-                return false;
+                return 0 < number;
             }
             return true;
         }
