@@ -38,13 +38,13 @@ namespace BRIVIRIO {
 			if ((value is int) == false) {
 				return false;
 			}
-			// In Emulate mode only 0 and 1 pass, yet ConvertToString rejects 0 and accepts 2.
+			// In Emulate mode only 1 and 2 pass, matching the values ConvertToString accepts from Parse.
 			if (ApplicationMode.CurrentMode == ApplicationModeType.Emulate) {
 				int number = (int)value;
-				if (number < 0) {
+				if (number < 1) {
 					return false;
 				}
-				else if (1 < number) {
+				else if (2 < number) {
 					return false;
 				}
 			}
