@@ -1,4 +1,4 @@
-' Demo-mode jobs of the Tools and Settings menus (issue 10), each through the program's own forms.
+' Demo-mode jobs of the Tools and Settings menus, each through the program's own forms.
 Public Class DemoJobsTests
 
     <Fact>

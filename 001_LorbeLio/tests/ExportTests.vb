@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports ClosedXML.Excel
 Imports R = LorbeLio.My.Resources.Resources
 
-' Issue 11: Unit data > Export against the stand-in, through the main window's menu, the file dialog and the message box.
+' Unit data > Export against the stand-in, through the main window's menu, the file dialog and the message box.
 Public Class ExportTests
 
     Private Shared Function Field(o As Object, name As String) As Object

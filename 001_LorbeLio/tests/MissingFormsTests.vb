@@ -1,4 +1,4 @@
-' Jobs of the nine forms the main window opens (issue 7), each driven through the form's own code.
+' Jobs of the nine forms the main window opens, each driven through the form's own code.
 Imports System.IO
 
 Public Class MissingFormsTests

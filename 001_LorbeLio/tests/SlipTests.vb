@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports R = LorbeLio.My.Resources.Resources
 
-' Issue 12: the slips (parity, reply cutting, switch reply check, audio route, input labels) and the demo key job.
+' The slips (parity, reply cutting, switch reply check, audio route, input labels) and the demo key job.
 Public Class SlipTests
 
     <Theory>
