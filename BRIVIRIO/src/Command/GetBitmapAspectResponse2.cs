@@ -93,32 +93,32 @@ public class GetBitmapAspectResponse2 : IResponse
             // is still dispatched.
             for( int i = 1; i <= messageSpilitCount-1; i++)
             {
-                int port;
-                if(!int.TryParse(messageSpilit[i], out port))
+                int aspect;
+                if(!int.TryParse(messageSpilit[i], out aspect))
                 {
 		    return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // Each value must be between -2 and 2. The first out-of-range value rejects the
                 // whole reply, and nothing is dispatched.
-                if(port < -2)
+                if(aspect < -2)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
                 Console.WriteLine("h1");
 
-                if(2 < port)
+                if(2 < aspect)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
                 Console.WriteLine("h2");
 
-                pictureAspect.Add(port);
+                pictureAspect.Add(aspect);
             }
             // The full list is built before dispatching, so a reply is either stored whole or not
             // at all.
-            BitmapAspect backgroundColor = new BitmapAspect(pictureAspect);
-	    APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "ASPECT", number.ToString()), backgroundColor);
+            BitmapAspect bitmapAspect = new BitmapAspect(pictureAspect);
+	    APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "ASPECT", number.ToString()), bitmapAspect);
 	    Dispatcher.Dispatch(apid);
 
 	    return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.Success);

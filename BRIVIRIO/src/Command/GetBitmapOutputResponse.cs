@@ -79,21 +79,21 @@ public class GetBitmapOutputResponse : IResponse
             // example, the first field goes to BITMAP_OUTPUT/1.
             for( int i = 1; i <= messageSpilitCount; i++)
             {
-                int port;
-                if(!int.TryParse(messageSpilit[i-1], out port))
+                int status;
+                if(!int.TryParse(messageSpilit[i-1], out status))
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // Only a lower bound of -2 is checked; there is no upper bound.
-                if(port < -2)
+                if(status < -2)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // Each value is dispatched as soon as it passes. If a later field fails, the
                 // earlier outputs have already been stored.
-                APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "BITMAP_OUTPUT", i.ToString()), port);
+                APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "BITMAP_OUTPUT", i.ToString()), status);
                 Dispatcher.Dispatch(apid);
             }
 

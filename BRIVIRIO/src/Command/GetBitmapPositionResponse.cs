@@ -79,29 +79,29 @@ public class GetBitmapPositionResponse : IResponse
             for( int i = 1; i <= messageSpilitCount; i++)
             {
                 // A new list is made on each pass, so each BitmapPosition holds exactly one value.
-                List<int> pictureAspect = new List<int>();
-                int port;
-                if(!int.TryParse(messageSpilit[i-1], out port))
+                List<int> positions = new List<int>();
+                int position;
+                if(!int.TryParse(messageSpilit[i-1], out position))
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // Each value must be between -2 and 4.
-                if(port < -2)
+                if(position < -2)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
-                if(4 < port )
+                if(4 < position )
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
-                pictureAspect.Add(port);
+                positions.Add(position);
 
-                BitmapPosition backgroundColor = new BitmapPosition(pictureAspect);
+                BitmapPosition bitmapPosition = new BitmapPosition(positions);
                 // Dispatching happens inside the loop. If a later field is rejected, the earlier
                 // positions stay stored even though an error is returned.
-                APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "POSITION", i.ToString()), backgroundColor);
+                APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "POSITION", i.ToString()), bitmapPosition);
                 Dispatcher.Dispatch(apid);
             }
 

@@ -84,39 +84,39 @@ public class GetBitmapPositionResponse2 : IResponse
                 return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
             }
 
-            List<int> pictureAspect = new List<int>();
+            List<int> positions = new List<int>();
             // Reads fields 1 to count-1. If the reply has only the number, an empty position list
             // is stored.
             for( int i = 1; i <= messageSpilitCount-1; i++)
             {
-                int port;
-                if(!int.TryParse(messageSpilit[i], out port))
+                int position;
+                if(!int.TryParse(messageSpilit[i], out position))
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // Each value must be between -2 and 4. Any value outside that range rejects the
                 // reply before anything is dispatched.
-                if(port < -2)
+                if(position < -2)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 		Console.WriteLine("g1");
 
-                if(4 < port )
+                if(4 < position )
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 		Console.WriteLine("g2");
 
-                pictureAspect.Add(port);
+                positions.Add(position);
             }
             
-            BitmapPosition backgroundColor = new BitmapPosition(pictureAspect);
+            BitmapPosition bitmapPosition = new BitmapPosition(positions);
             Console.WriteLine("g3");
 
 	    // A single dispatch stores the whole list under BITMAP/POSITION/<number>.
-	    APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "POSITION", number.ToString()), backgroundColor);
+	    APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "POSITION", number.ToString()), bitmapPosition);
 	    Dispatcher.Dispatch(apid);
 
 	    return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.Success);

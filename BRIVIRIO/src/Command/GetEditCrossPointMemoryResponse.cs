@@ -85,29 +85,29 @@ public class GetEditCrossPointMemoryResponse : IResponse
                 return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
             }
             
-            List<int> numberSize = new List<int>();
+            List<int> videoInputs = new List<int>();
             // Fields 1 to count-1 are collected in reply order. If there is only the number, the
             // list is empty.
             for( int i = 1; i <= messageSpilitCount-1; i++)
             {              
-                int size;
-                if(!int.TryParse(messageSpilit[i], out size))
+                int videoInput;
+                if(!int.TryParse(messageSpilit[i], out videoInput))
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // Only a lower bound of -2 is checked; there is no upper bound.
-                if(size < -2)
+                if(videoInput < -2)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
-                numberSize.Add(size);
+                videoInputs.Add(videoInput);
             }
 
             string presetMemoryPath = BRIVIRIOAsidePath.CreatePath(this.ProductID, "PRESET_MEMORY", "EDIT_CROSS_POINT", number.ToString());
 	    // The memory is always created with an empty second argument, because this reply does not
 	    // carry a name.
-	    CrossPointMemory editCrossPointMemory = new CrossPointMemory(numberSize, "");
+	    CrossPointMemory editCrossPointMemory = new CrossPointMemory(videoInputs, "");
 	    APIData apid = new APIData(presetMemoryPath, editCrossPointMemory);
 	    Dispatcher.Dispatch(apid);
 

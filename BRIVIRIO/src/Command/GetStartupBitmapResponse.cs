@@ -77,26 +77,26 @@ public class GetStartupBitmapResponse : IResponse
            
             for( int i = 1; i <= messageSpilitCount; i++)
             {
-                int count;
-                if(!int.TryParse(messageSpilit[i-1], out count))
+                int powerOnBitmap;
+                if(!int.TryParse(messageSpilit[i-1], out powerOnBitmap))
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // The accepted range is -2 to 1.
-                if(count < -2)
+                if(powerOnBitmap < -2)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
-                if(1 < count)
+                if(1 < powerOnBitmap)
                 {
                     return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.PARAMETER_ERROR);
                 }
 
                 // Values are dispatched one at a time. A later bad field returns an error after
                 // the earlier values have been stored.
-                APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "POWER_ON_BITMAP", i.ToString()), count);
+                APIData apid = new APIData(BRIVIRIOAsidePath.CreatePath(this.ProductID, "BITMAP", "POWER_ON_BITMAP", i.ToString()), powerOnBitmap);
                 Dispatcher.Dispatch(apid);
             }
 
