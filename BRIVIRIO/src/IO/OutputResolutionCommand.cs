@@ -25,7 +25,6 @@ namespace BRIVIRIO.IO
         public static string Create(string path, int number, ProductModelUnit unit)
         {
             var dalsavelResolution = (DALSAVELResolution)unit.GetValue(path);
-            var auto = dalsavelResolution.IsAuto;
             return CreateSendCommand(number, dalsavelResolution);
         }
 

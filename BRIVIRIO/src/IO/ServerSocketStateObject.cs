@@ -54,8 +54,6 @@ namespace BRIVIRIO.IO
         private void WriteReceiveDataToStream(int readSize)
         {
             // Appends the latest chunk to the data received so far for the current message.
-            byte[] receiveData = new byte[readSize];
-            Array.Copy(Buffer, receiveData, readSize);
             ReceiveDataStream.Write(Buffer, 0, readSize);
         }
 
