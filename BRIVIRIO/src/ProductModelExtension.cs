@@ -1069,9 +1069,9 @@ namespace BRIVIRIO
                 case ProductModel.DALSAVEL_S32U:
                     // This uses the table for the version the caller passes, and
                     // drops its first entry, index 1.
-                    var ver = GetResolutionValues(model, version);
-                    ver.RemoveAt(0);
-                    values.AddRange(ver);
+                    var resolutions = GetResolutionValues(model, version);
+                    resolutions.RemoveAt(0);
+                    values.AddRange(resolutions);
                     return values;
             }
 

@@ -14,11 +14,11 @@ namespace BRIVIRIO.IO
         /// <summary>
         /// BRIVIRIO2KLaserS用オーディオ入力選択のSET用コマンドを取得する
         /// </summary>
-        public static string CreateSetCommand(int number, int outputConnector)
+        public static string CreateSetCommand(int number, int audioInput)
         {
             // The same header that EmbeddedAudioCommand builds. For example, 1 and 2 give
             // "@SAS,1,2".
-            return string.Join(",", "@SAS", number, outputConnector);
+            return string.Join(",", "@SAS", number, audioInput);
         }
 
         /// <summary>

@@ -41,14 +41,14 @@ namespace BRIVIRIO.IO
             var secoundOctet = Convert.ToInt32(Math.Floor(secoundOctet_OctetBorder / (Math.Pow(256, 2))));
 
             // 第二オクテットをvalueから減算し、第三オクテットを取得
-            var lastOctet_OctetBorder = secoundOctet_OctetBorder - (secoundOctet * (Math.Pow(256, 2)));
-            // The remainder 66314 gives a third octet of 1 and leaves 10 for the last octet.
-            var lastOctet = Convert.ToInt32(Math.Floor(lastOctet_OctetBorder / (Math.Pow(256, 1))));
+            var thirdOctet_OctetBorder = secoundOctet_OctetBorder - (secoundOctet * (Math.Pow(256, 2)));
+            // The remainder 66314 gives a third octet of 1 and leaves 10 for the fourth octet.
+            var thirdOctet = Convert.ToInt32(Math.Floor(thirdOctet_OctetBorder / (Math.Pow(256, 1))));
 
             // 第三オクテットをvalueから減算し、第四オクテットを取得
-            int last = Convert.ToInt32(Math.Floor(lastOctet_OctetBorder - Math.Pow(256, 1) * lastOctet));
+            int fourthOctet = Convert.ToInt32(Math.Floor(thirdOctet_OctetBorder - Math.Pow(256, 1) * thirdOctet));
 
-            return firstOctet.ToString() + "." + secoundOctet.ToString() + "." + lastOctet.ToString() + "." + last.ToString();
+            return firstOctet.ToString() + "." + secoundOctet.ToString() + "." + thirdOctet.ToString() + "." + fourthOctet.ToString();
         }
 
         /// <summary>

@@ -14,10 +14,10 @@ namespace BRIVIRIO.IO
         /// <summary>
         /// BRIVIRIO2KLaserS用リップシンクの取得する
         /// </summary>
-        public static string CreateSetCommand(int number, int outputConnector)
+        public static string CreateSetCommand(int number, int lipSync)
         {
             // For example, number 1 and value 40 give "@SLY,1,40".
-            return string.Join(",", "@SLY", number, outputConnector);
+            return string.Join(",", "@SLY", number, lipSync);
         }
 
         /// <summary>

@@ -14,10 +14,10 @@ namespace BRIVIRIO.IO
         /// <summary>
         /// BRIVIRIO2KLaserS用入力オフセットの取得する
         /// </summary>
-        public static string CreateSetCommand(int number, int outputConnector)
+        public static string CreateSetCommand(int number, int offset)
         {
             // For example, number 2 and value 5 give "@SSO,2,5".
-            return string.Join(",", "@SSO", number, outputConnector);
+            return string.Join(",", "@SSO", number, offset);
         }
 
         /// <summary>

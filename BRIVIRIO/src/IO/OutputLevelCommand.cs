@@ -35,18 +35,18 @@ namespace BRIVIRIO.IO
         /// </summary>
         public static string Create(string path, int number, ProductModelUnit unit)
         {
-            var isOn = (int)unit.GetValue(path);
+            var level = (int)unit.GetValue(path);
             // Goes through the two-argument overload, so the text is "@SSL,number,level".
-            return CreateSetCommand(number, isOn);
+            return CreateSetCommand(number, level);
         }
 
         /// <summary>
         /// BRIVIRIO2KLaserS用出力レベルのSET用コマンドを取得する
         /// </summary>
-        public static string CreateSetCommand(int number, int outputConnector)
+        public static string CreateSetCommand(int number, int outputLevel)
         {
             // For example, number 1 and level 10 give "@SSL,1,10".
-            return string.Join(",", "@SSL", number, outputConnector);
+            return string.Join(",", "@SSL", number, outputLevel);
         }
 
         /// <summary>

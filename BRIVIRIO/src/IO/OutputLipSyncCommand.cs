@@ -11,8 +11,8 @@ namespace BRIVIRIO.IO
         {
             // Reads the single unnumbered entry for this product.
             var path = BRIVIRIOAsidePath.CreatePath(unit.ProductID, AudioMenu.OutputLipSync);
-            var isOn = (int)unit.GetValue(path);
-            var command = "@SLO" + "," + isOn;
+            var lipSync = (int)unit.GetValue(path);
+            var command = "@SLO" + "," + lipSync;
             return command;
         }
 
@@ -23,9 +23,9 @@ namespace BRIVIRIO.IO
         /// </summary>
         public static string Create(string path, int number, ProductModelUnit unit)
         {
-            int isOn = (int)unit.GetValue(path);
+            int lipSync = (int)unit.GetValue(path);
             // Goes through the numbered overload, so the text is "@SLO,number,value".
-            return CreateSendCommand(number, isOn);
+            return CreateSendCommand(number, lipSync);
         }
 
 

@@ -15,10 +15,10 @@ namespace BRIVIRIO.IO
         /// <summary>
         /// BRIVIRIO2KLaserS用サンプリング周波数の取得する
         /// </summary>
-        public static string CreateSetCommand(int number, int outputConnector)
+        public static string CreateSetCommand(int number, int samplingFrequency)
         {
             // For example, number 1 and value 2 give "@SSF,1,2".
-            return string.Join(",", "@SSF", number, outputConnector);
+            return string.Join(",", "@SSF", number, samplingFrequency);
         }
 
         /// <summary>

@@ -79,10 +79,10 @@ namespace BRIVIRIO.IO
         /// <param name="comPort">COMポート番号</param>
         public bool Contains(int comPort)
         {
-            foreach (var socket in this.Connections)
+            foreach (var connection in this.Connections)
             {
                 // Matching is by port number only, so one connection per COM port.
-                if (socket.ComPortNo == comPort) { return true; }
+                if (connection.ComPortNo == comPort) { return true; }
             }
 
             return false;
@@ -93,9 +93,9 @@ namespace BRIVIRIO.IO
         /// </summary>
         public void Clear()
         {
-            foreach (var socket in this.Connections)
+            foreach (var connection in this.Connections)
             {
-                socket.Close();
+                connection.Close();
             }
 
             // Connections are closed before the list is emptied, so none is dropped while still
@@ -111,11 +111,11 @@ namespace BRIVIRIO.IO
         /// <returns>RS232C通信クラス</returns>
         private RSConnection Search(int portNumber)
         {
-            foreach (var socket in this.Connections)
+            foreach (var connection in this.Connections)
             {
-                if (socket.ComPortNo == portNumber)
+                if (connection.ComPortNo == portNumber)
                 {
-                    return socket;
+                    return connection;
                 }
             }
 
@@ -149,7 +149,7 @@ namespace BRIVIRIO.IO
         #endregion
 
 
-        #region IDaisposableの実装
+        #region IDisposableの実装
         // 重複する呼び出しを検出するには
         private bool disposedValue = false;
 
@@ -164,9 +164,9 @@ namespace BRIVIRIO.IO
                 // Closes the pooled connections but leaves them in the list, unlike Clear.
                 if (disposing)
                 {
-                    foreach (var socket in this.Connections)
+                    foreach (var connection in this.Connections)
                     {
-                        socket.Close();
+                        connection.Close();
                     }
                 }
                 // Set even when disposing is false, so a later call does nothing.
