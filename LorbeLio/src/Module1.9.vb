@@ -232,7 +232,7 @@ Partial Module Module1
         Public Sub Clear()
 
             ResolutionMode = 1      '--Light
-            Resolution = TASK_BITMAP
+            Resolution = 25
             Aspect = 0
             TestPattern = 0
             H_Zoom = 1000
@@ -709,7 +709,7 @@ Partial Module Module1
             HomePage = 1
 
             '*** 20170830 Change Start ***
-            AutomaticDisconnectionTime = DeepColorPattern2
+            AutomaticDisconnectionTime = 30
             '*** 20170830 Change End   ***
 
         End Sub
