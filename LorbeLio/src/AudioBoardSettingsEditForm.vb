@@ -116,11 +116,11 @@ Public Class AudioBoardSettingsEditForm
     Private Sub UpdateOutputLipSync(sender As Object, e As EventArgs)
         SLOSend(Channel, numLipSync.Value)
         ' Marks that a setting was sent. Load clears this flag.
-        gSetFlag(28) = True
+        gSetFlag(TASK_AUDIO_BOARD_SETTING_EDIT) = True
     End Sub
     Private Sub UpdateEmbeddedAudio(sender As Object, e As EventArgs)
         SASSend(Channel, cmbEmbeddedAudio.SelectedValue)
-        gSetFlag(28) = True
+        gSetFlag(TASK_AUDIO_BOARD_SETTING_EDIT) = True
     End Sub
 #End Region
 
@@ -198,11 +198,11 @@ Public Class AudioBoardSettingsEditForm
     Private Sub AudioBoardSettingsEditForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Text = My.Resources.STR_OUT & " " & Number
         ' Set while the dialog is open and cleared again in Disposed.
-        gTaskFlag(28) = True
-        gSetFlag(28) = False
+        gTaskFlag(TASK_AUDIO_BOARD_SETTING_EDIT) = True
+        gSetFlag(TASK_AUDIO_BOARD_SETTING_EDIT) = False
     End Sub
     Private Sub AudioBoardSettingsEditForm_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(28) = False
+        gTaskFlag(TASK_AUDIO_BOARD_SETTING_EDIT) = False
     End Sub
 #End Region
 

@@ -14,7 +14,7 @@ Public Class AudioBoardSettingsForm
         End Get
     End Property
     Private Sub frmVideoOutput_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        gTaskFlag(27) = False
+        gTaskFlag(TASK_AUDIO_BOARD_SETTING) = False
     End Sub
 
     Private Sub DisplayMe()
@@ -186,7 +186,7 @@ Public Class AudioBoardSettingsForm
 
         LoadFlag = 2
         ' Set while the form is open and cleared when it is disposed.
-        gTaskFlag(27) = True
+        gTaskFlag(TASK_AUDIO_BOARD_SETTING) = True
 
     End Sub
 
@@ -346,7 +346,7 @@ ExitSub:
 
         ' Cleared before the dialog opens; the grid is redrawn only if it has been set again when
         ' the dialog closes.
-        gSetFlag(28) = False
+        gSetFlag(TASK_AUDIO_BOARD_SETTING_EDIT) = False
 
         ' 1-based output number; it defaults to the first output when nothing is selected.
         iRow2 = 1
@@ -363,7 +363,7 @@ ExitSub:
         wForm.ShowDialogResult(iRow2)
         wForm.Dispose()
 
-        If gSetFlag(28) Then
+        If gSetFlag(TASK_AUDIO_BOARD_SETTING_EDIT) Then
             Call DisplayMe()
 
             grdOutput.Rows(iRow2 - 1).Selected = True

@@ -234,8 +234,8 @@ Public Class DALSAVEL2SeriesOutputPictureAdjustmentPanel
                     mClose()
 
                 End If
-                ' gSetFlag(24) is set only after an acknowledged send.
-                gSetFlag(24) = True
+                ' gSetFlag(TASK_OUTPUTTIMING_EDIT) is set only after an acknowledged send.
+                gSetFlag(TASK_OUTPUTTIMING_EDIT) = True
                 CDA = True
             End If
         Catch ex As Exception

@@ -493,8 +493,8 @@ Partial Module Module1
     ''' </summary>
     Public Sub ToolStripStatusSelect()
         Try
-            If (Not gTaskFlag(22)) Then
-                If Not gTaskFlag(24) Then
+            If (Not gTaskFlag(TASK_INPUTTIMING_EDIT)) Then
+                If Not gTaskFlag(TASK_OUTPUTTIMING_EDIT) Then
                     ToolStripMainPanel()
                 Else
                     ToolStripOutputTimingEdit()

@@ -3,11 +3,11 @@ Imports System.IO
 Public Class frmBackup
 
     Private Sub frmBackup_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(15) = False
+        gTaskFlag(TASK_BACKUP) = False
     End Sub
 
     Private Sub frmBackup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        gTaskFlag(15) = True
+        gTaskFlag(TASK_BACKUP) = True
         txFileName.Text = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "backup.txt"
     End Sub
 

@@ -9,12 +9,12 @@ Public Class frmBmp
     Private wSlot As Integer
 
     Private Sub frmBmp_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(26) = False
+        gTaskFlag(TASK_BMPDISP) = False
     End Sub
 
     Private Sub frmBmp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadFlag = 0
-        gTaskFlag(26) = True
+        gTaskFlag(TASK_BMPDISP) = True
         Me.Text = My.Resources.STR_OUT & " " & gChannelNo
         cmbBitmap.Items.AddRange(New Object() {My.Resources.STR_OFF, My.Resources.Bitmap1})
         If IsBitmap4FarmVersion() Then
@@ -99,7 +99,7 @@ Public Class frmBmp
         For k As Integer = 0 To 3
             gBitmapConfig(gChannelNo - 1, k) = wCfg(k)
         Next
-        gSetFlag(26) = True
+        gSetFlag(TASK_BMPDISP) = True
         MsgBox(My.Resources.STR002, MsgBoxStyle.Information)
         Me.Close()
     End Sub

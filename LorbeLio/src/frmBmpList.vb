@@ -6,7 +6,7 @@ Public Class frmBmpList
     Private Const grdOutputParameterCount As Integer = 12
 
     Private Sub frmVideoOutput_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(25) = False
+        gTaskFlag(TASK_BITMAP) = False
     End Sub
     ''' <summary>
     ''' Rebuilds every row from gBitmapConfig, one row per output channel. Row i is channel i+1 and
@@ -150,7 +150,7 @@ Public Class frmBmpList
         stCopyRow = -1
         LoadFlag = 2
         ' Flag 25 stays true while this form exists; the Disposed handler clears it.
-        gTaskFlag(25) = True
+        gTaskFlag(TASK_BITMAP) = True
     End Sub
 
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
@@ -160,7 +160,7 @@ Public Class frmBmpList
         End If
         ' This is reset before the dialog, and the grid is rebuilt only if it is true after the
         ' dialog closes.
-        gSetFlag(26) = False
+        gSetFlag(TASK_BMPDISP) = False
         ' MultiSelect is off and rows are selected whole, so every cell has the same row;
         ' gChannelNo ends 1-based and is shared with frmBmp.
         For Each c As DataGridViewCell In grdOutput.SelectedCells
@@ -179,7 +179,7 @@ Public Class frmBmpList
         Else
             Exit Sub
         End If
-        If gSetFlag(26) Then
+        If gSetFlag(TASK_BMPDISP) Then
             DisplayMe()
             grdOutput.Rows(gChannelNo - 1).Selected = True
             ChangeEnableToButtons(gChannelNo - 1)

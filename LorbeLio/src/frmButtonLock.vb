@@ -46,7 +46,7 @@ Public Class frmButtonLock
     End Sub
 
     Private Sub frmEtc_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(12) = False                                           'フォームはFalse
+        gTaskFlag(TASK_KEYLOCK) = False                                           'フォームはFalse
     End Sub
 
     Private Sub frmEtc_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -105,8 +105,8 @@ Public Class frmButtonLock
 
         ' From here on, checkbox changes and button clicks are acted on.
         LoadFlag = 2
-        ' gTaskFlag(12) stays True while this dialog is open and is reset on Disposed.
-        gTaskFlag(12) = True
+        ' gTaskFlag(TASK_KEYLOCK) stays True while this dialog is open and is reset on Disposed.
+        gTaskFlag(TASK_KEYLOCK) = True
     End Sub
 
     Private Function SaveMe() As Boolean

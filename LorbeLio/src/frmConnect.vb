@@ -47,7 +47,7 @@ Public Class frmConnect
     End Function
 
     Private Sub frmConnect_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        gTaskFlag(1) = False
+        gTaskFlag(TASK_CONNECT) = False
     End Sub
 
     Private Sub frmConnect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -93,7 +93,7 @@ Public Class frmConnect
         ' text.
         LoadFlag = 2
         ' True while this form is loaded and cleared again in frmConnect_Disposed.
-        gTaskFlag(1) = True
+        gTaskFlag(TASK_CONNECT) = True
         ' Moves focus forward one control after load.
         SendKeys.Send("{TAB}")
     End Sub
@@ -172,7 +172,7 @@ Public Class frmConnect
 
         Console.Write("stPortConfigNo=" & stPortConfigNo)
 
-        gSetFlag(1) = True
+        gSetFlag(TASK_CONNECT) = True
         mSaveMe()
 
         Me.Close()

@@ -6,7 +6,7 @@ Public Class frmFrontPowerKey
 
 
     Private Sub frmFrontPowerKey_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(13) = False
+        gTaskFlag(TASK_FRONT_POWER_KEY) = False
     End Sub
 
     Private Sub DisplayFrontPowerKey(ByVal pStatus As Integer)
@@ -35,7 +35,7 @@ Public Class frmFrontPowerKey
         TimerFrontPower.Enabled = False
         LoadFlag = 1
 
-        gTaskFlag(13) = True
+        gTaskFlag(TASK_FRONT_POWER_KEY) = True
         DisplayFrontPowerKey(gStatus.FrontPowerKey)
         ProgressBar1.Visible = False
         TimerFrontPower.Enabled = True
@@ -82,10 +82,10 @@ Public Class frmFrontPowerKey
         mTime(3)
         ProgressBar1.Visible = False
 
-        ' gSetFlag(13) is set between mClose and mOpen, and the timer is re-enabled before mOpen.
+        ' gSetFlag(TASK_FRONT_POWER_KEY) is set between mClose and mOpen, and the timer is re-enabled before mOpen.
         mClose()
 
-        gSetFlag(13) = True
+        gSetFlag(TASK_FRONT_POWER_KEY) = True
 
         TimerFrontPower.Enabled = True
 

@@ -309,7 +309,7 @@ Public Class frmIP
     ''' </summary>
     Private Sub frmIP_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
         '他にフォームが開いてない時に呼ばれます
-        gTaskFlag(11) = False
+        gTaskFlag(TASK_IP) = False
     End Sub
 
     '表示フォームの内容表示
@@ -443,7 +443,7 @@ Public Class frmIP
         LoadFlag = 0
 
         ' Marks this dialog as open. frmIP_Disposed clears it again.
-        gTaskFlag(11) = True
+        gTaskFlag(TASK_IP) = True
 
         LoadMe()
 

@@ -184,10 +184,10 @@ Partial Public Class frmMainPanel
     Private Sub frmMainPanel_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Try
             ' Flags are cleared before the settings are saved and the port is closed, so handlers
-            ' gated on LoadFlag or gTaskFlag(0) stop acting during teardown.
+            ' gated on LoadFlag or gTaskFlag(TASK_MAINPANEL) stop acting during teardown.
             LoadFlag = 0
             gBusyFlag = False
-            gTaskFlag(0) = False
+            gTaskFlag(TASK_MAINPANEL) = False
             mSaveMe()
             mClose()
             If stCommonSettingFlag Then
@@ -501,7 +501,7 @@ EXIT_SUB:
                 If mOpen() Then
                     If Not OpenInitCommand() Then
                         ' If the startup query fails, the handler returns before LoadFlag and
-                        ' gTaskFlag(0) are set.
+                        ' gTaskFlag(TASK_MAINPANEL) are set.
                         Exit Sub
                     End If
                 Else
@@ -523,7 +523,7 @@ EXIT_SUB:
             ' LoadFlag becomes 1 here. Handlers that require LoadFlag 2 stay inactive until it is
             ' raised.
             LoadFlag = 1
-            gTaskFlag(0) = True
+            gTaskFlag(TASK_MAINPANEL) = True
 
             If IsDALSAVEL2Series() Then
                 ExportToolStripMenuItem.Enabled = True
@@ -562,18 +562,18 @@ EXIT_SUB:
         Try
             ' Ignored while a send is in progress.
             If gSendFlag Then Exit Sub
-            gTaskFlag(1) = True
+            gTaskFlag(TASK_CONNECT) = True
             If Not stDemoFlag Then
                 mClose()
             End If
             btnCrossPoint.Enabled = False
-            gTaskFlag(1) = False
-            ' gSetFlag(1) is cleared before the dialog. Only if the dialog sets it are the port
+            gTaskFlag(TASK_CONNECT) = False
+            ' gSetFlag(TASK_CONNECT) is cleared before the dialog. Only if the dialog sets it are the port
             ' and demo mode re-evaluated.
-            gSetFlag(1) = False
+            gSetFlag(TASK_CONNECT) = False
             frmConnect.ShowDialog()
             frmConnect.Dispose()
-            If gSetFlag(1) Then
+            If gSetFlag(TASK_CONNECT) Then
                 If stConnectFlag And (stComPortNo = 0) Then
                     stDemoFlag = True
                 Else

@@ -169,9 +169,9 @@ Partial Public Class frmMainPanel
             If stDemoFlag = True Then Exit Sub
             If gSendFlag = True Then Exit Sub
 
-            If gTaskFlag(15) = True Then Exit Sub
-            If gTaskFlag(16) = True Then Exit Sub
-            If gTaskFlag(19) = True Then Exit Sub
+            If gTaskFlag(TASK_BACKUP) = True Then Exit Sub
+            If gTaskFlag(TASK_RESTORE) = True Then Exit Sub
+            If gTaskFlag(TASK_SETTINGFILE) = True Then Exit Sub
 
             ' No poll runs while any task flag from 1 to 28 is set.
             For I = 1 To 28
@@ -462,7 +462,7 @@ Partial Public Class frmMainPanel
                 Call .Dispose()
 
                 ' Option 17 changed means the menu bar and form layout must be redrawn.
-                If gSetFlag(17) = True Then
+                If gSetFlag(TASK_OPTION) = True Then
                     DisplayMenuBar()
                     DisplayMe()
                 End If

@@ -267,9 +267,9 @@ Partial Public Class frmMainPanel
             If gStatus.FrontPowerKey = 0 Then Exit Sub
             If gTimeOutFlag = True Then Exit Sub
             If gSendFlag = True Then Exit Sub
-            ' Besides the shared guards, the EDID dialog is also blocked while gTaskFlag(6) is
+            ' Besides the shared guards, the EDID dialog is also blocked while gTaskFlag(TASK_EDID) is
             ' set.
-            If gTaskFlag(6) Then Exit Sub
+            If gTaskFlag(TASK_EDID) Then Exit Sub
 
             '通信切断
             If stDemoFlag = False Then

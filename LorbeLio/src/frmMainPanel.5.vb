@@ -415,14 +415,14 @@ Partial Public Class frmMainPanel
             If gSendFlag = True Then
                 Exit Sub
             End If
-            ' The connection and LED view are closed before the share dialog opens. gSetFlag(19)
+            ' The connection and LED view are closed before the share dialog opens. gSetFlag(TASK_SETTINGFILE)
             ' is cleared first, so only a True set during the dialog causes a reconnect.
             mClose()
             mfrmLedViewClose()
-            gSetFlag(19) = False
+            gSetFlag(TASK_SETTINGFILE) = False
             frmUserShare.ShowDialog()
             frmUserShare.Dispose()
-            If gSetFlag(19) = True Then
+            If gSetFlag(TASK_SETTINGFILE) = True Then
                 stfrmLedView = False
                 If gfrmLedView = True Then
                     frmLEDView.Close()

@@ -506,14 +506,14 @@ Partial Public Class frmMainPanel
 
             ' The flag is cleared before the dialog, so only a set made during this dialog shows
             ' the STR000 message.
-            gSetFlag(13) = False
+            gSetFlag(TASK_FRONT_POWER_KEY) = False
 
             With frmFrontPowerKey
                 .ShowDialog()
                 .Dispose()
             End With
 
-            If gSetFlag(13) = True Then
+            If gSetFlag(TASK_FRONT_POWER_KEY) = True Then
                 Call mToolStripStatusMsg(Color.Blue, My.Resources.STR000)
             End If
 
@@ -540,7 +540,7 @@ Partial Public Class frmMainPanel
 
             If gTimeOutFlag = True Then Exit Sub
             If gSendFlag Then Exit Sub
-            If gTaskFlag(14) Then Exit Sub
+            If gTaskFlag(TASK_STATUS) Then Exit Sub
 
             ' The connection and LED view are closed only after LoadStatus succeeds, so a failed
             ' load leaves both in place.

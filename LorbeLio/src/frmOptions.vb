@@ -9,7 +9,7 @@ Public Class frmOptions
     Private Sub frmDisplay_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
         Try
 
-            gTaskFlag(17) = False
+            gTaskFlag(TASK_OPTION) = False
 
         Catch ex As Exception
             Console.Write("frmDisplay_Disposed Error = " & ex.Message)
@@ -152,7 +152,7 @@ Public Class frmOptions
             stCheck(19) = chkTName.Checked
             mSaveMe()
             ' Load clears this flag; it is set only after the values have been written and saved.
-            gSetFlag(17) = True
+            gSetFlag(TASK_OPTION) = True
         Catch ex As Exception
             Console.Write("DisplaySave Error = " & ex.Message)
         End Try
@@ -193,9 +193,9 @@ Public Class frmOptions
         Try
             LoadFlag = 0
             DisplayLoad()
-            ' gTaskFlag(17) stays True while the form is open, and the Disposed handler clears it.
-            gTaskFlag(17) = True
-            gSetFlag(17) = False
+            ' gTaskFlag(TASK_OPTION) stays True while the form is open, and the Disposed handler clears it.
+            gTaskFlag(TASK_OPTION) = True
+            gSetFlag(TASK_OPTION) = False
             LoadFlag = 2
 
             ' This runs after LoadFlag is 2, so if it fails, the buttons still work.

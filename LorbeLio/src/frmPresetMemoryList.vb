@@ -92,7 +92,7 @@ Public Class frmPresetMemoryList
     ''' Load sets this flag True, so it is True only while this form exists.
     ''' </summary>
     Private Sub frmPattenList_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
-        gTaskFlag(9) = False
+        gTaskFlag(TASK_PRESETMEMORY_LIST) = False
     End Sub
     Private Sub コピーToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         btnCopy.PerformClick()
@@ -136,7 +136,7 @@ Public Class frmPresetMemoryList
         '-------------------------------
         '   読み込み開始
         '-------------------------------
-        gTaskFlag(9) = True
+        gTaskFlag(TASK_PRESETMEMORY_LIST) = True
 
         Call DisplayMe()
 
@@ -210,7 +210,7 @@ Public Class frmPresetMemoryList
 
     ''' <summary>
     ''' Reads the selected memory from the device, except in demo mode, then opens the edit form.
-    ''' The list is rebuilt only when gSetFlag(10) is True after the dialog closes, so the flag is
+    ''' The list is rebuilt only when gSetFlag(TASK_PRESETMEMORY_EDIT) is True after the dialog closes, so the flag is
     ''' reset first.
     ''' </summary>
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
@@ -218,7 +218,7 @@ Public Class frmPresetMemoryList
         '-------------------------------
         '   編集
         '-------------------------------
-        gSetFlag(10) = False
+        gSetFlag(TASK_PRESETMEMORY_EDIT) = False
 
         For Each objCell As DataGridViewCell In grdPresetMemory.SelectedCells
             gPresetMemoryNo = objCell.RowIndex + 1
@@ -248,7 +248,7 @@ STR_EDIT:
         End With
 
         ' DisplayMe clears all rows, so the selection and scroll position are restored afterwards.
-        If gSetFlag(10) = True Then
+        If gSetFlag(TASK_PRESETMEMORY_EDIT) = True Then
             Call DisplayMe()
             EscapeFlag()
             '==================================================

@@ -105,12 +105,12 @@ Public Class frmRestore
 
 
     Private Sub frmRestore_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        gTaskFlag(16) = False '0=ファイル処理中ではない
+        gTaskFlag(TASK_RESTORE) = False '0=ファイル処理中ではない
     End Sub
 
     Private Sub frmRestore_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Cleared in Disposed, so the flag resets however the dialog closes.
-        gTaskFlag(16) = True 'flag for Off-Timer
+        gTaskFlag(TASK_RESTORE) = True 'flag for Off-Timer
 
         txFileName.Text = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "backup.txt"
 

@@ -476,7 +476,7 @@ Public Class frmSavePresetMemory
     ''' Clears the task flag that Load set, so the flag stays true only while this dialog exists.
     ''' </summary>
     Private Sub frmSavePresetMemory_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        gTaskFlag(8) = False
+        gTaskFlag(TASK_PRESETMEMORY_SAVE) = False
     End Sub
 
     Private Sub frmSavePresetMemory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -487,7 +487,7 @@ Public Class frmSavePresetMemory
         stHeight = Me.Height
 
         ' Set while this dialog is open and cleared again in the Disposed handler.
-        gTaskFlag(8) = True
+        gTaskFlag(TASK_PRESETMEMORY_SAVE) = True
         SetControls()
 
         ' This call must come after SetControls, because VisibleMe reads the arrays that

@@ -39,7 +39,7 @@ Public Class frmSavePresetMemoryName
 
  
     Private Sub frmCRSSaveName_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(8) = False
+        gTaskFlag(TASK_PRESETMEMORY_SAVE) = False
     End Sub
 
     Private Sub LoadName()
@@ -57,7 +57,7 @@ Public Class frmSavePresetMemoryName
 
         LoadFlag = 0
         ' Set here and cleared only on Disposed.
-        gTaskFlag(8) = True
+        gTaskFlag(TASK_PRESETMEMORY_SAVE) = True
 
         Me.Text = IIf(IsDALSAVEL2Series(), My.Resources.SaveCrossPointMemory, My.Resources.SavePresetMemory)
         Label151.Text = IIf(IsDALSAVEL2Series(), My.Resources.CrossPointMemory, My.Resources.STR_PRESET_MEMORY)

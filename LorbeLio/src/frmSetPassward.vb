@@ -1,11 +1,11 @@
 Public Class frmSetPassward
 
     Private Sub frmSetPassward_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(20) = False
+        gTaskFlag(TASK_SETPASSWARD) = False
     End Sub
 
     Private Sub frmSetPassward_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        gTaskFlag(20) = True
+        gTaskFlag(TASK_SETPASSWARD) = True
         chkPassward.Checked = stPasswardFlag
         chkPassward_CheckedChanged(sender, e)
     End Sub

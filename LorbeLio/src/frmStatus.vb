@@ -30,7 +30,7 @@ Public Class frmStatus
         '閉じる
         Call Module1.mClose()
         '
-        gTaskFlag(14) = False
+        gTaskFlag(TASK_STATUS) = False
     End Sub
     Private Sub LoadPower()
         '電源ステータス
@@ -538,7 +538,7 @@ AddMonitorStatus:
         Call LoadMe()
         LoadFlag = 2
         ' This flag is cleared again in frmStatus_Disposed.
-        Module1.gTaskFlag(14) = True
+        Module1.gTaskFlag(TASK_STATUS) = True
 
         ' The timer ticks every 1000 ms as set in the designer, and each tick runs one step of
         ' TimerEvent_Dowork.

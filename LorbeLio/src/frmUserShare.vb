@@ -1,11 +1,11 @@
 Public Class frmUserShare
 
     Private Sub frmUserShare_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(19) = False
+        gTaskFlag(TASK_SETTINGFILE) = False
     End Sub
 
     Private Sub frmUserShare_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        gTaskFlag(19) = True
+        gTaskFlag(TASK_SETTINGFILE) = True
         chkShare.Checked = stCommonSettingFlag
         txFileName.Text = stCommonAppDataFolder
         chkShare_CheckedChanged(sender, e)
@@ -30,7 +30,7 @@ Public Class frmUserShare
 
     ''' <summary>
     ''' Turning the share on reads the common file (created from the current settings when missing),
-    ''' which may replace the connection settings, so gSetFlag(19) asks the caller to reconnect.
+    ''' which may replace the connection settings, so gSetFlag(TASK_SETTINGFILE) asks the caller to reconnect.
     ''' An empty path or an unreadable file is refused and changes nothing.
     ''' </summary>
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
@@ -40,7 +40,7 @@ Public Class frmUserShare
                 Exit Sub
             End If
             stCommonAppDataFolder = txFileName.Text
-            gSetFlag(19) = True
+            gSetFlag(TASK_SETTINGFILE) = True
         End If
         stCommonSettingFlag = chkShare.Checked
         mSaveMe()

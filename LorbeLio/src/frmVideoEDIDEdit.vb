@@ -218,7 +218,7 @@ Public Class frmVideoEDIDEdit
 
             ' Tells the rest of the program that this dialog changed settings on the unit. It was
             ' cleared when the dialog loaded.
-            gSetFlag(7) = True
+            gSetFlag(TASK_EDID_EDIT) = True
 
             ' Clears the change mark so that a later OK closes the dialog without sending again.
             mClearDiffFlag(DiffFlag, btnApply)
@@ -260,10 +260,10 @@ ErrExit:
         End If
     End Sub
     ''' <summary>
-    ''' Pairs with gTaskFlag(7) = True in Load, so the flag is true only while this dialog exists.
+    ''' Pairs with gTaskFlag(TASK_EDID_EDIT) = True in Load, so the flag is true only while this dialog exists.
     ''' </summary>
     Private Sub frmVideoOutputEdit_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Disposed
-        gTaskFlag(7) = False
+        gTaskFlag(TASK_EDID_EDIT) = False
     End Sub
 
     Private Sub LoadCombobox()
@@ -325,8 +325,8 @@ ErrExit:
 
         Me.Text = My.Resources.STR_IN & " " & gChannelNo
 
-        gTaskFlag(7) = True
-        gSetFlag(7) = False
+        gTaskFlag(TASK_EDID_EDIT) = True
+        gSetFlag(TASK_EDID_EDIT) = False
 
         With cmbExtCh
             .Items.Clear()

@@ -10,7 +10,7 @@ Public Class frmVideoInputSetting
     Private Property ControlDisplayAdapter As New ControlDisplayAdapter
 
     Private Sub frmVideoInput_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(2) = False
+        gTaskFlag(TASK_INPUT) = False
     End Sub
 
     ''' <summary>
@@ -367,7 +367,7 @@ Public Class frmVideoInputSetting
         LoadFlag = 0
 
         Call DisplayMe()
-        gTaskFlag(2) = True
+        gTaskFlag(TASK_INPUT) = True
         stCopyRow = -1
 
         Call EscapeFlag()
@@ -380,7 +380,7 @@ Public Class frmVideoInputSetting
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
         If gStatus.FrontPowerKey = 0 Then Exit Sub
         Dim lngx As Integer
-        gSetFlag(3) = False
+        gSetFlag(TASK_INPUT_EDIT) = False
 
         ' With FullRowSelect, SelectedCells holds every cell of the one selected row, so the last
         ' cell seen gives that row.
@@ -396,8 +396,8 @@ Public Class frmVideoInputSetting
                 .Dispose()
             End With
 
-            ' The grid is rebuilt only when gSetFlag(3), reset to False above, came back True.
-            If gSetFlag(3) = True Then
+            ' The grid is rebuilt only when gSetFlag(TASK_INPUT_EDIT), reset to False above, came back True.
+            If gSetFlag(TASK_INPUT_EDIT) = True Then
                 DisplayMe()
                 grdInput.Rows(gChannelNo - 1).Selected = True
                 btnFlag(gChannelNo - 1)

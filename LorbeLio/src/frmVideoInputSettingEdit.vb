@@ -144,7 +144,7 @@ Public Class frmVideoInputSettingEdit
 
         Me.Text = My.Resources.STR_IN & " " & gChannelNo
 
-        gSetFlag(3) = False
+        gSetFlag(TASK_INPUT_EDIT) = False
         ' Re-enabled on every load, because ChangeVisibleControls may have left it disabled for an
         ' SDI unit.
         Panel1.Enabled = True   '変換アダプタチェック
@@ -355,7 +355,7 @@ Public Class frmVideoInputSettingEdit
 
             mClose()
             ' Stays False from load unless a save fully succeeds.
-            gSetFlag(3) = True
+            gSetFlag(TASK_INPUT_EDIT) = True
 
             Call mClearDiffFlag(DiffFlag, btnApply)
 

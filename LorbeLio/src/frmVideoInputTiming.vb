@@ -10,7 +10,7 @@ Public Class frmVideoInputTiming
     Private RefreshFlag As Boolean
 
     Private Sub frmVideoInput_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
-        gTaskFlag(21) = False
+        gTaskFlag(TASK_INPUTTIMING) = False
     End Sub
 
     ''' <summary>
@@ -425,13 +425,13 @@ Public Class frmVideoInputTiming
 
     ''' <summary>
     ''' LoadFlag stays 0 during the first DisplayMe, so the copy highlight and the button handlers
-    ''' are inert. It becomes 2 only after stCopyRow and the button states are set. gTaskFlag(21)
+    ''' are inert. It becomes 2 only after stCopyRow and the button states are set. gTaskFlag(TASK_INPUTTIMING)
     ''' marks the form as open and is cleared on Disposed.
     ''' </summary>
     Private Sub frmInputList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadFlag = 0
         DisplayMe()
-        gTaskFlag(21) = True
+        gTaskFlag(TASK_INPUTTIMING) = True
         Timer_Initiarize()
         stCopyRow = -1
         EscapeFlag()
@@ -451,9 +451,9 @@ Public Class frmVideoInputTiming
         If gStatus.FrontPowerKey = 0 Then
             Exit Sub
         End If
-        ' gSetFlag(22) is cleared here and checked after the dialog closes. The list is refreshed
+        ' gSetFlag(TASK_INPUTTIMING_EDIT) is cleared here and checked after the dialog closes. The list is refreshed
         ' only if it was set.
-        gSetFlag(22) = False
+        gSetFlag(TASK_INPUTTIMING_EDIT) = False
 
         ' MultiSelect is off and FullRowSelect is on, so this loop ends with the one selected row.
         ' gChannelNo is 1-based.
@@ -481,7 +481,7 @@ Public Class frmVideoInputTiming
             ' Disposing the default instance means the next Edit opens a fresh dialog.
             .Dispose()
         End With
-        If gSetFlag(22) Then
+        If gSetFlag(TASK_INPUTTIMING_EDIT) Then
             mCheckinputSignal(gChannelNo)
 
             DisplayMe()
@@ -730,8 +730,8 @@ Public Class frmVideoInputTiming
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' A tick is skipped while gTaskFlag(22) is set or while a previous poll is still running.
-        If Not gTaskFlag(22) AndAlso Not TimerEventFlag Then
+        ' A tick is skipped while gTaskFlag(TASK_INPUTTIMING_EDIT) is set or while a previous poll is still running.
+        If Not gTaskFlag(TASK_INPUTTIMING_EDIT) AndAlso Not TimerEventFlag Then
             ' The RS link is polled on the UI thread. TCP is polled on a new BackgroundWorker each
             ' tick.
             If stConnectFlag Then

@@ -134,7 +134,7 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
 
     Private Sub frmVideoInputTimingEdit_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         ' Clears the open-dialog flag that Load set.
-        gTaskFlag(22) = False
+        gTaskFlag(TASK_INPUTTIMING_EDIT) = False
         mClose()
 
     End Sub
@@ -145,10 +145,10 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
 
         LoadFlag = 0
         Me.Text = My.Resources.STR_IN & " " & gChannelNo
-        gTaskFlag(22) = True
+        gTaskFlag(TASK_INPUTTIMING_EDIT) = True
         ' Cleared on open. SendInputCmd sets it, so True means a send ran while this dialog was
         ' open.
-        gSetFlag(22) = False
+        gSetFlag(TASK_INPUTTIMING_EDIT) = False
         DisplayMe()
 
         Timer_Initiarize()
@@ -949,7 +949,7 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
             Console.Write("SendInputCmd Error!:" & ex.Message & vbCrLf)
         End Try
         ' Marks that a setting was sent from this dialog.
-        gSetFlag(22) = True
+        gSetFlag(TASK_INPUTTIMING_EDIT) = True
         ret = True
         Return ret
 

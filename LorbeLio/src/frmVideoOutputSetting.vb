@@ -3,7 +3,7 @@ Public Class frmVideoOutputSetting
     Private LoadFlag As Integer
 
     Private Sub frmVideoOutput_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(4) = False
+        gTaskFlag(TASK_OUTPUT) = False
     End Sub
 
     Private Function IsUHD() As Boolean
@@ -113,7 +113,7 @@ Public Class frmVideoOutputSetting
     Private Sub frmVideoOutputSetting_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadFlag = 0
         DisplayMe()
-        gTaskFlag(4) = True
+        gTaskFlag(TASK_OUTPUT) = True
         stCopyRow = -1
         EscapeFlag()
         LoadFlag = 2
@@ -127,7 +127,7 @@ Public Class frmVideoOutputSetting
 
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
         If gStatus.FrontPowerKey = 0 Then Exit Sub
-        gSetFlag(5) = False
+        gSetFlag(TASK_OUTPUT_EDIT) = False
         gChannelNo = SelectedRow() + 1
         Dim lngx As Integer = grdOutput.FirstDisplayedScrollingRowIndex
 
@@ -137,8 +137,8 @@ Public Class frmVideoOutputSetting
                 .Dispose()
             End With
 
-            ' The grid is rebuilt only when the edit dialog saved (gSetFlag(5)).
-            If gSetFlag(5) = True Then
+            ' The grid is rebuilt only when the edit dialog saved (gSetFlag(TASK_OUTPUT_EDIT)).
+            If gSetFlag(TASK_OUTPUT_EDIT) = True Then
                 DisplayMe()
                 grdOutput.Rows(gChannelNo - 1).Selected = True
                 btnFlag(gChannelNo - 1)

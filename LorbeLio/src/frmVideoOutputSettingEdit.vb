@@ -483,7 +483,7 @@ Public Class frmVideoOutputSettingEdit
         Call mClose()
 
         ' Cleared in Load and set only after a full successful save.
-        gSetFlag(5) = True
+        gSetFlag(TASK_OUTPUT_EDIT) = True
 
         Call mClearDiffFlag(DiffFlag, btnApply)
 
@@ -521,10 +521,10 @@ Public Class frmVideoOutputSettingEdit
     End Sub
 
     ''' <summary>
-    ''' Pairs with gTaskFlag(5) = True in Load.
+    ''' Pairs with gTaskFlag(TASK_OUTPUT_EDIT) = True in Load.
     ''' </summary>
     Private Sub frmVideoOutputEdit_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(5) = False
+        gTaskFlag(TASK_OUTPUT_EDIT) = False
     End Sub
     
     ''' <summary>
@@ -552,8 +552,8 @@ Public Class frmVideoOutputSettingEdit
         LoadFlag = 0
 
         Me.Text = My.Resources.STR_OUT & " " & gChannelNo
-        gTaskFlag(5) = True
-        gSetFlag(5) = False
+        gTaskFlag(TASK_OUTPUT_EDIT) = True
+        gSetFlag(TASK_OUTPUT_EDIT) = False
 
         Call InitcmbHDMI()
         Call InitcmbOutputMode()

@@ -3,7 +3,7 @@ Public Class frmVideoOutputTiming
     Private LoadFlag As Integer
 
     Private Sub frmVideoOutputTiming_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(23) = False
+        gTaskFlag(TASK_OUTPUTTIMING) = False
     End Sub
 
     ''' <summary>
@@ -62,7 +62,7 @@ Public Class frmVideoOutputTiming
     Private Sub frmOutputList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadFlag = 0
         DisplayMe()
-        gTaskFlag(23) = True
+        gTaskFlag(TASK_OUTPUTTIMING) = True
         stCopyRow = -1
         btnFlag(0)
         LoadFlag = 2
@@ -76,15 +76,15 @@ Public Class frmVideoOutputTiming
 
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
         If gStatus.FrontPowerKey = 0 Then Exit Sub
-        ' gSetFlag(24) is set by the edit dialog (or its picture panel) after an acknowledged send.
-        gSetFlag(24) = False
+        ' gSetFlag(TASK_OUTPUTTIMING_EDIT) is set by the edit dialog (or its picture panel) after an acknowledged send.
+        gSetFlag(TASK_OUTPUTTIMING_EDIT) = False
         gChannelNo = SelectedRow() + 1
         If gOutputTiming(gChannelNo - 1).SetScalerFlag = False Then Exit Sub
         With frmVideoOutputTimingEdit
             .ShowDialog()
             .Dispose()
         End With
-        If gSetFlag(24) Then RedrawRow(gChannelNo - 1)
+        If gSetFlag(TASK_OUTPUTTIMING_EDIT) Then RedrawRow(gChannelNo - 1)
     End Sub
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click

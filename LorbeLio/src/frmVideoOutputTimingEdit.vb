@@ -116,15 +116,15 @@ Public Class frmVideoOutputTimingEdit
     End Sub
 
     Private Sub frmVideoOutputTimingEdit_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(24) = False
+        gTaskFlag(TASK_OUTPUTTIMING_EDIT) = False
     End Sub
 
     Private Sub frmVideoOutputTimingEdit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadFlag = 0
         Me.Text = My.Resources.STR_OUT & " " & gChannelNo
-        gTaskFlag(24) = True
+        gTaskFlag(TASK_OUTPUTTIMING_EDIT) = True
         ' Cleared on open; an acknowledged send from this dialog or its picture panel sets it.
-        gSetFlag(24) = False
+        gSetFlag(TASK_OUTPUTTIMING_EDIT) = False
         cmbResolution.Items.AddRange(ResolutionItems())
         cmbAspect.Items.AddRange(AspectItems())
         cmbTestPattern.Items.AddRange(PatternItems())
@@ -154,7 +154,7 @@ Public Class frmVideoOutputTimingEdit
         Dim wOld As tagOutputTiming = gOutputTiming(i)
         StoreMe()
         If mSendCommands({TimingCommand(CStr(CType(sender, Control).Tag), gChannelNo)}) Then
-            gSetFlag(24) = True
+            gSetFlag(TASK_OUTPUTTIMING_EDIT) = True
         Else
             gOutputTiming(i) = wOld
             ToolStripOutputTimingEdit()
