@@ -368,7 +368,7 @@ Partial Friend Module Module1
             For pCnt = 0 To 290
                 stCheck(pCnt) = True
             Next pCnt
-            stCheck(3) = False
+            stCheck(DISPLAY_SWITCHING_MODE) = False
 
             stCommonSettingFlag = False
             stCommonAppDataFolder = ""

@@ -204,22 +204,22 @@ Partial Public Class frmMainPanel
             If IsDALSAVEL2Series() Then
                 grpSwitchingMode.Visible = False
                 ' DALSAVEL2 units use crosspoint memory wording, and the memory toggle button depends
-                ' on stCheck(1) or stCheck(288).
-                btnToggleMemory.Visible = stCheck(1) Or stCheck(288)
+                ' on stCheck(DISPLAY_LOAD_PRESETMEMORY) or stCheck(DISPLAY_LOAD_ALLSETTINGS).
+                btnToggleMemory.Visible = stCheck(DISPLAY_LOAD_PRESETMEMORY) Or stCheck(DISPLAY_LOAD_ALLSETTINGS)
                 ToolStripMenuSave.Text = My.Resources.SaveOfCrossPointMemory
                 ToolStripTSavePresetMemory.Text = My.Resources.SaveOfCrossPointMemory
                 ToolStripMenuEdit.Text = My.Resources.EditCrossPointMemory
                 ToolStripTEditPresetMemory.ToolTipText = My.Resources.EditCrossPointMemory
                 SetLoadMemoryButtonText()
             Else
-                grpSwitchingMode.Visible = stCheck(3)
+                grpSwitchingMode.Visible = stCheck(DISPLAY_SWITCHING_MODE)
                 btnToggleMemory.Visible = False
                 ToolStripMenuSave.Text = My.Resources.SaveOfPresetMemory
                 ToolStripTSavePresetMemory.Text = My.Resources.SaveOfPresetMemoryFull
                 ToolStripMenuEdit.Text = My.Resources.Edit
                 ToolStripTEditPresetMemory.ToolTipText = My.Resources.EditPresetMemory
             End If
-            grpAll.Visible = stCheck(0)
+            grpAll.Visible = stCheck(DISPLAY_LED)
             DisplayMemoryName()
             DisplayMenuBar()
             DisplaySwitchingMode()
@@ -464,7 +464,7 @@ EXIT_SUB:
             mReadMe()
             If stInitFlag = True Then
                 stName(0) = My.Resources.STR_MAIN_PANEL
-                stCheck(3) = False
+                stCheck(DISPLAY_SWITCHING_MODE) = False
                 stInitFlag = False
                 mSaveMe()
             End If

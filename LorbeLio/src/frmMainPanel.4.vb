@@ -6,37 +6,37 @@ Partial Public Class frmMainPanel
         ' visibility.
         Try
             '基本設定(&T)
-            Me.基本設定CToolStripMenuItem1.Visible = stCheck(2)
-            Me.ToolStripTConnect.Visible = stCheck(2)
+            Me.基本設定CToolStripMenuItem1.Visible = stCheck(DISPLAY_CONNECT)
+            Me.ToolStripTConnect.Visible = stCheck(DISPLAY_CONNECT)
             'ビデオ入力設定
-            Me.ToolStripMenuItemVideoInputSetting.Visible = stCheck(4)
-            Me.ToolStripMenuTVideoInputSetting.Visible = stCheck(4)
+            Me.ToolStripMenuItemVideoInputSetting.Visible = stCheck(DISPLAY_INPUT)
+            Me.ToolStripMenuTVideoInputSetting.Visible = stCheck(DISPLAY_INPUT)
 
-            Me.ToolStripMenuItemVideoInputTiming.Visible = stCheck(20)
-            Me.ToolStripButtonVideoInputTiming.Visible = stCheck(20)
+            Me.ToolStripMenuItemVideoInputTiming.Visible = stCheck(DISPLAY_INPUT_TIMING)
+            Me.ToolStripButtonVideoInputTiming.Visible = stCheck(DISPLAY_INPUT_TIMING)
 
             ' The input menu is shown if either of its two items is permitted.
-            If stCheck(4) Or stCheck(20) Then
+            If stCheck(DISPLAY_INPUT) Or stCheck(DISPLAY_INPUT_TIMING) Then
                 Me.ToolStripMenuVideoInput.Visible = True
             Else
                 Me.ToolStripMenuVideoInput.Visible = False
             End If
             'ビデオ出力設定
-            Me.ToolStripMenuItemVideoOutputSetting.Visible = stCheck(5)
-            Me.ToolStripTVideoOutputSetting.Visible = stCheck(5)
+            Me.ToolStripMenuItemVideoOutputSetting.Visible = stCheck(DISPLAY_OUTPUT)
+            Me.ToolStripTVideoOutputSetting.Visible = stCheck(DISPLAY_OUTPUT)
 
-            Me.ToolStripMenuItemVideoOutputTiming.Visible = stCheck(21)
-            Me.ToolStripButtonVideoOutputTiming.Visible = stCheck(21)
+            Me.ToolStripMenuItemVideoOutputTiming.Visible = stCheck(DISPLAY_OUTPUT_TIMING)
+            Me.ToolStripButtonVideoOutputTiming.Visible = stCheck(DISPLAY_OUTPUT_TIMING)
             ' The output menu stays visible if any of 5, 21, 22 or 290 is granted.
-            If stCheck(5) Or stCheck(21) Or stCheck(22) Or stCheck(290) Then
+            If stCheck(DISPLAY_OUTPUT) Or stCheck(DISPLAY_OUTPUT_TIMING) Or stCheck(DISPLAY_BITMAP) Or stCheck(DISPLAY_AUDIO_BOARD_SETTINGS) Then
                 Me.ToolStripVideoOutput.Visible = True
             Else
                 Me.ToolStripVideoOutput.Visible = False
             End If
             ' For AudioBoardFarm
             If IsAudioBoardFarmVersion() Then
-                Me.AudioBoardSettingsToolStripMenuItem.Visible = stCheck(290)
-                Me.ToolStripTAudioBoardSettings.Visible = stCheck(290)
+                Me.AudioBoardSettingsToolStripMenuItem.Visible = stCheck(DISPLAY_AUDIO_BOARD_SETTINGS)
+                Me.ToolStripTAudioBoardSettings.Visible = stCheck(DISPLAY_AUDIO_BOARD_SETTINGS)
 
                 ' When AudioWearing(0) is 0 or less, the item stays visible but disabled.
                 Me.AudioBoardSettingsToolStripMenuItem.Enabled = (gStatus.AudioWearing(0) > 0)
@@ -48,7 +48,7 @@ Partial Public Class frmMainPanel
 
             ' VB Or and And do not short-circuit, so every stCheck and InStr here is evaluated.
             ' InStr matches substrings, so "DALSAVEL-S16" also matches any name containing "DALSAVEL-S16U".
-            If stCheck(22) And (InStr(stGIVMachineName, "DALSAVEL-S16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64U") <> 0) Then
+            If stCheck(DISPLAY_BITMAP) And (InStr(stGIVMachineName, "DALSAVEL-S16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64U") <> 0) Then
                 Me.BitmapSettingsToolStripMenuItem.Visible = True
                 Me.ToolStripButtonBitmapSettings.Visible = True
             Else
@@ -56,27 +56,27 @@ Partial Public Class frmMainPanel
                 Me.ToolStripButtonBitmapSettings.Visible = False
             End If
             'ビデオEDID管理
-            Me.ToolStripMenuVideoEDID.Visible = stCheck(6)
-            Me.ToolStripTVideoEdid.Visible = stCheck(6)
+            Me.ToolStripMenuVideoEDID.Visible = stCheck(DISPLAY_EDID)
+            Me.ToolStripTVideoEdid.Visible = stCheck(DISPLAY_EDID)
             'チャンネル
-            If Me.ToolStripVideoOutput.Visible = False And Me.ToolStripMenuVideoInput.Visible = False And stCheck(6) = False Then
+            If Me.ToolStripVideoOutput.Visible = False And Me.ToolStripMenuVideoInput.Visible = False And stCheck(DISPLAY_EDID) = False Then
                 Me.ToolStripChannel.Visible = False
             Else
                 Me.ToolStripChannel.Visible = True
             End If
             'プリセットメモリー保存
-            Me.ToolStripMenuSave.Visible = stCheck(7)
-            Me.ToolStripTSavePresetMemory.Visible = stCheck(7)
+            Me.ToolStripMenuSave.Visible = stCheck(DISPLAY_PRESETMEMORY_SAVE)
+            Me.ToolStripTSavePresetMemory.Visible = stCheck(DISPLAY_PRESETMEMORY_SAVE)
             'プリセットメモリー編集
-            Me.ToolStripMenuEdit.Visible = stCheck(8)
-            Me.ToolStripTEditPresetMemory.Visible = stCheck(8)
+            Me.ToolStripMenuEdit.Visible = stCheck(DISPLAY_PRESETMEMORY_EDIT)
+            Me.ToolStripTEditPresetMemory.Visible = stCheck(DISPLAY_PRESETMEMORY_EDIT)
             If IsDALSAVEL2Series() Then
                 ' The tooltip text is set by series whether or not the button is visible.
                 Me.ToolStripTSavePresetMemory.ToolTipText = My.Resources.SaveCrossPointMemory
             Else
                 Me.ToolStripTSavePresetMemory.ToolTipText = My.Resources.SavePresetMemory
             End If
-            If stCheck(289) And IsDALSAVEL2Series() Then
+            If stCheck(DISPLAY_ALLSETTINGS_SAVE) And IsDALSAVEL2Series() Then
                 Me.SaveAllSettingsToolStripMenuItem.Visible = True
                 Me.ToolStripTAllSettings.Visible = True
             Else
@@ -85,7 +85,7 @@ Partial Public Class frmMainPanel
             End If
 
             ' The preset group is hidden only when none of 7, 8 and 289 is granted.
-            If stCheck(7) = False And stCheck(8) = False And stCheck(289) = False Then
+            If stCheck(DISPLAY_PRESETMEMORY_SAVE) = False And stCheck(DISPLAY_PRESETMEMORY_EDIT) = False And stCheck(DISPLAY_ALLSETTINGS_SAVE) = False Then
                 Me.ToolStripPresetMemory.Visible = False
             Else
                 Me.ToolStripPresetMemory.Visible = True
@@ -98,40 +98,40 @@ Partial Public Class frmMainPanel
             End If
 
             'ユニット設定
-            Me.ToolStripMenuIP.Visible = stCheck(9)
-            Me.ToolStripMenuKey.Visible = stCheck(10)
+            Me.ToolStripMenuIP.Visible = stCheck(DISPLAY_IP)
+            Me.ToolStripMenuKey.Visible = stCheck(DISPLAY_KEYLOCK)
             ' This overrides the value set at the key-switch-lock step. For the listed models the
-            ' item is always hidden; for other models stCheck(11) decides.
+            ' item is always hidden; for other models stCheck(DISPLAY_FRONTPOWERKEY) decides.
             If InStr(stGIVMachineName, "DALSAVEL-16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-12UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-32UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64U") <> 0 Then
                 Me.ToolStripMenuFrontPowerKey.Visible = False
             Else
-                Me.ToolStripMenuFrontPowerKey.Visible = stCheck(11)
+                Me.ToolStripMenuFrontPowerKey.Visible = stCheck(DISPLAY_FRONTPOWERKEY)
             End If
-            Me.ToolStripMenuStatus.Visible = stCheck(12)
-            ' Only stCheck(9) and stCheck(10) decide the group's visibility; items governed by 11
-            ' and 12 do not keep it shown.
-            If stCheck(9) = False And stCheck(10) = False Then
+            Me.ToolStripMenuStatus.Visible = stCheck(DISPLAY_STATUS)
+            ' Only stCheck(DISPLAY_IP) and stCheck(DISPLAY_KEYLOCK) decide the group's visibility; items governed by DISPLAY_FRONTPOWERKEY
+            ' and DISPLAY_STATUS do not keep it shown.
+            If stCheck(DISPLAY_IP) = False And stCheck(DISPLAY_KEYLOCK) = False Then
                 Me.ToolStripUnitSettings.Visible = False
             Else
                 Me.ToolStripUnitSettings.Visible = True
             End If
             ' メンテナンス
-            If ((stCheck(11) = False Or InStr(stGIVMachineName, "DALSAVEL-16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-12UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-32UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64U") <> 0) And stCheck(12) = False) Then
+            If ((stCheck(DISPLAY_FRONTPOWERKEY) = False Or InStr(stGIVMachineName, "DALSAVEL-16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-12UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-32UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S16U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S32U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S08U") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-S64U") <> 0) And stCheck(DISPLAY_STATUS) = False) Then
                 Me.ToolStripmaintenance.Visible = False
             Else
                 Me.ToolStripmaintenance.Visible = True
             End If
             'バックアップ
-            Me.ToolStripBackup.Visible = stCheck(13)
-            Me.ToolStripRestore.Visible = stCheck(14)
-            If stCheck(13) = False And stCheck(14) = False Then
+            Me.ToolStripBackup.Visible = stCheck(DISPLAY_BACKUP)
+            Me.ToolStripRestore.Visible = stCheck(DISPLAY_RESTORE)
+            If stCheck(DISPLAY_BACKUP) = False And stCheck(DISPLAY_RESTORE) = False Then
                 Me.ToolStripUnitData.Visible = False
             Else
                 Me.ToolStripUnitData.Visible = True
             End If
-            Me.ToolStripMenuName.Visible = stCheck(19)
-            Me.ToolStripShare.Visible = stCheck(17)
-            Me.ToolStripInitalize.Visible = stCheck(16)
+            Me.ToolStripMenuName.Visible = stCheck(DISPLAY_NAME)
+            Me.ToolStripShare.Visible = stCheck(DISPLAY_USER_SHARE)
+            Me.ToolStripInitalize.Visible = stCheck(DISPLAY_USER_INIT)
         Catch ex As System.Exception
             Console.WriteLine("DisplayMenuBar Error = " & ex.Message)
         End Try

@@ -457,19 +457,19 @@ Partial Public Class frmMainPanel
         If IsDALSAVEL2Series() Then
             Select Case Me.LoadMemory
                 Case LoadMemory.PresetMemory
-                    ' On DALSAVEL2 units, preset mode shows these controls by stCheck(288) and
-                    ' crosspoint mode by stCheck(1). Other units always use stCheck(1).
-                    lblLoadPresetMemory.Visible = stCheck(288)
-                    pnlLoadPresetMemory.Visible = stCheck(288)
+                    ' On DALSAVEL2 units, preset mode shows these controls by stCheck(DISPLAY_LOAD_ALLSETTINGS) and
+                    ' crosspoint mode by stCheck(DISPLAY_LOAD_PRESETMEMORY). Other units always use stCheck(DISPLAY_LOAD_PRESETMEMORY).
+                    lblLoadPresetMemory.Visible = stCheck(DISPLAY_LOAD_ALLSETTINGS)
+                    pnlLoadPresetMemory.Visible = stCheck(DISPLAY_LOAD_ALLSETTINGS)
                 Case LoadMemory.ClossPointMemory
-                    lblLoadPresetMemory.Visible = stCheck(1)
-                    pnlLoadPresetMemory.Visible = stCheck(1)
+                    lblLoadPresetMemory.Visible = stCheck(DISPLAY_LOAD_PRESETMEMORY)
+                    pnlLoadPresetMemory.Visible = stCheck(DISPLAY_LOAD_PRESETMEMORY)
                 Case Else
                     Exit Select
             End Select
         Else
-            lblLoadPresetMemory.Visible = stCheck(1)
-            pnlLoadPresetMemory.Visible = stCheck(1)
+            lblLoadPresetMemory.Visible = stCheck(DISPLAY_LOAD_PRESETMEMORY)
+            pnlLoadPresetMemory.Visible = stCheck(DISPLAY_LOAD_PRESETMEMORY)
         End If
 
     End Sub

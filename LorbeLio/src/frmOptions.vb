@@ -17,90 +17,90 @@ Public Class frmOptions
     End Sub
     Private Sub DisplayLoad()
         Try
-            chkMTLed.Checked = stCheck(0)
-            chkMTLoadPresetMemory.Checked = stCheck(1)
+            chkMTLed.Checked = stCheck(DISPLAY_LED)
+            chkMTLoadPresetMemory.Checked = stCheck(DISPLAY_LOAD_PRESETMEMORY)
             ' This sets Enabled and the labels for the model before any values are loaded; it
             ' never changes Checked.
             ChangeEnableCheckbox()
             ' On models other than DALSAVEL2 these boxes are shown unchecked, so DisplaySave writes
-            ' False back to stCheck(288) and stCheck(289).
+            ' False back to stCheck(DISPLAY_LOAD_ALLSETTINGS) and stCheck(DISPLAY_ALLSETTINGS_SAVE).
             If IsDALSAVEL2Series() Then
-                chkMTLoadAllSettings.Checked = stCheck(288)
+                chkMTLoadAllSettings.Checked = stCheck(DISPLAY_LOAD_ALLSETTINGS)
             Else
                 chkMTLoadAllSettings.Checked = False
             End If
             If IsDALSAVEL2Series() Then
-                chkTSaveAllSettings.Checked = stCheck(289)
+                chkTSaveAllSettings.Checked = stCheck(DISPLAY_ALLSETTINGS_SAVE)
             Else
                 chkTSaveAllSettings.Checked = False
             End If
             If IsDALSAVEL2Series() Then
                 chkTBitmap.Enabled = True
-                chkTBitmap.Checked = stCheck(22)
+                chkTBitmap.Checked = stCheck(DISPLAY_BITMAP)
             Else
                 chkTBitmap.Enabled = False
                 chkTBitmap.Checked = False
             End If
 
-            chkTConnect.Checked = stCheck(2)
+            chkTConnect.Checked = stCheck(DISPLAY_CONNECT)
 
             If IsDALSAVEL2Series() Then
 
-                ' On DALSAVEL2, stCheck(3) is not loaded, so the box keeps its designer state, and
-                ' DisplaySave stores that state into stCheck(3).
+                ' On DALSAVEL2, stCheck(DISPLAY_SWITCHING_MODE) is not loaded, so the box keeps its designer state, and
+                ' DisplaySave stores that state into stCheck(DISPLAY_SWITCHING_MODE).
                 chkSwitchingMode.Enabled = False
 
             Else
-                chkSwitchingMode.Checked = stCheck(3)
+                chkSwitchingMode.Checked = stCheck(DISPLAY_SWITCHING_MODE)
 
             End If
 
-            chkTInput.Checked = stCheck(4)
+            chkTInput.Checked = stCheck(DISPLAY_INPUT)
 
-            chkTInputTiming.Checked = stCheck(20)
+            chkTInputTiming.Checked = stCheck(DISPLAY_INPUT_TIMING)
 
-            chkTOutput.Checked = stCheck(5)
+            chkTOutput.Checked = stCheck(DISPLAY_OUTPUT)
 
-            chkTOutputTiming.Checked = stCheck(21)
+            chkTOutputTiming.Checked = stCheck(DISPLAY_OUTPUT_TIMING)
 
             If IsDALSAVEL2Series() Then
                 chkTBitmap.Enabled = True
-                chkTBitmap.Checked = stCheck(22)
+                chkTBitmap.Checked = stCheck(DISPLAY_BITMAP)
             Else
                 chkTBitmap.Enabled = False
                 chkTBitmap.Checked = False
             End If
 
             If IsAudioBoardFarmVersion() Then
-                chkTAudioBoardSettings.Checked = stCheck(290)
+                chkTAudioBoardSettings.Checked = stCheck(DISPLAY_AUDIO_BOARD_SETTINGS)
             Else
                 chkTAudioBoardSettings.Checked = False
                 chkTAudioBoardSettings.Checked = False
             End If
 
-            chkTEDID.Checked = stCheck(6)
-            chkTSavePresetMemory.Checked = stCheck(7)
-            chkTEditPresetMemory.Checked = stCheck(8)
-            chkTIP.Checked = stCheck(9)
-            chkTKeylock.Checked = stCheck(10)
+            chkTEDID.Checked = stCheck(DISPLAY_EDID)
+            chkTSavePresetMemory.Checked = stCheck(DISPLAY_PRESETMEMORY_SAVE)
+            chkTEditPresetMemory.Checked = stCheck(DISPLAY_PRESETMEMORY_EDIT)
+            chkTIP.Checked = stCheck(DISPLAY_IP)
+            chkTKeylock.Checked = stCheck(DISPLAY_KEYLOCK)
             ' InStr returns 0 when the text is not found, so any machine name containing one of
             ' these strings matches. These models and DALSAVEL2 get the key disabled and cleared, and
-            ' saving stores False in stCheck(11).
+            ' saving stores False in stCheck(DISPLAY_FRONTPOWERKEY).
             If InStr(stGIVMachineName, "DALSAVEL-16") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-12UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-32UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-08") <> 0 Or IsDALSAVEL2Series() Then
 
                 chkTFrontPowerKey.Enabled = False
                 chkTFrontPowerKey.Checked = False
             Else
                 chkTFrontPowerKey.Enabled = True
-                chkTFrontPowerKey.Checked = stCheck(11)
+                chkTFrontPowerKey.Checked = stCheck(DISPLAY_FRONTPOWERKEY)
             End If
 
-            chkTStatus.Checked = stCheck(12)
-            chkTBackup.Checked = stCheck(13)
-            chkTRestore.Checked = stCheck(14)
-            chkTUserInit.Checked = stCheck(16)
-            chkTUserShare.Checked = stCheck(17)
-            chkTName.Checked = stCheck(19)
+            chkTStatus.Checked = stCheck(DISPLAY_STATUS)
+            chkTBackup.Checked = stCheck(DISPLAY_BACKUP)
+            chkTRestore.Checked = stCheck(DISPLAY_RESTORE)
+            chkTUserInit.Checked = stCheck(DISPLAY_USER_INIT)
+            chkTUserShare.Checked = stCheck(DISPLAY_USER_SHARE)
+            chkTName.Checked = stCheck(DISPLAY_NAME)
 
             ' Only Enabled depends on the scan board; both timing values are still loaded and
             ' saved.
@@ -123,33 +123,33 @@ Public Class frmOptions
     ''' </summary>
     Private Sub DisplaySave()
         Try
-            stCheck(0) = chkMTLed.Checked
-            stCheck(1) = chkMTLoadPresetMemory.Checked
-            stCheck(288) = chkMTLoadAllSettings.Checked
+            stCheck(DISPLAY_LED) = chkMTLed.Checked
+            stCheck(DISPLAY_LOAD_PRESETMEMORY) = chkMTLoadPresetMemory.Checked
+            stCheck(DISPLAY_LOAD_ALLSETTINGS) = chkMTLoadAllSettings.Checked
 
 
-            stCheck(2) = chkTConnect.Checked
-            stCheck(3) = chkSwitchingMode.Checked
-            stCheck(4) = chkTInput.Checked
-            stCheck(20) = chkTInputTiming.Checked
-            stCheck(5) = chkTOutput.Checked
-            stCheck(21) = chkTOutputTiming.Checked
-            stCheck(22) = chkTBitmap.Checked
-            stCheck(290) = Me.chkTAudioBoardSettings.Checked
+            stCheck(DISPLAY_CONNECT) = chkTConnect.Checked
+            stCheck(DISPLAY_SWITCHING_MODE) = chkSwitchingMode.Checked
+            stCheck(DISPLAY_INPUT) = chkTInput.Checked
+            stCheck(DISPLAY_INPUT_TIMING) = chkTInputTiming.Checked
+            stCheck(DISPLAY_OUTPUT) = chkTOutput.Checked
+            stCheck(DISPLAY_OUTPUT_TIMING) = chkTOutputTiming.Checked
+            stCheck(DISPLAY_BITMAP) = chkTBitmap.Checked
+            stCheck(DISPLAY_AUDIO_BOARD_SETTINGS) = Me.chkTAudioBoardSettings.Checked
 
-            stCheck(6) = chkTEDID.Checked
-            stCheck(7) = chkTSavePresetMemory.Checked
-            stCheck(8) = chkTEditPresetMemory.Checked
-            stCheck(289) = chkTSaveAllSettings.Checked
-            stCheck(9) = chkTIP.Checked
-            stCheck(10) = chkTKeylock.Checked
-            stCheck(11) = chkTFrontPowerKey.Checked
-            stCheck(12) = chkTStatus.Checked
-            stCheck(13) = chkTBackup.Checked
-            stCheck(14) = chkTRestore.Checked
-            stCheck(16) = chkTUserInit.Checked
-            stCheck(17) = chkTUserShare.Checked
-            stCheck(19) = chkTName.Checked
+            stCheck(DISPLAY_EDID) = chkTEDID.Checked
+            stCheck(DISPLAY_PRESETMEMORY_SAVE) = chkTSavePresetMemory.Checked
+            stCheck(DISPLAY_PRESETMEMORY_EDIT) = chkTEditPresetMemory.Checked
+            stCheck(DISPLAY_ALLSETTINGS_SAVE) = chkTSaveAllSettings.Checked
+            stCheck(DISPLAY_IP) = chkTIP.Checked
+            stCheck(DISPLAY_KEYLOCK) = chkTKeylock.Checked
+            stCheck(DISPLAY_FRONTPOWERKEY) = chkTFrontPowerKey.Checked
+            stCheck(DISPLAY_STATUS) = chkTStatus.Checked
+            stCheck(DISPLAY_BACKUP) = chkTBackup.Checked
+            stCheck(DISPLAY_RESTORE) = chkTRestore.Checked
+            stCheck(DISPLAY_USER_INIT) = chkTUserInit.Checked
+            stCheck(DISPLAY_USER_SHARE) = chkTUserShare.Checked
+            stCheck(DISPLAY_NAME) = chkTName.Checked
             mSaveMe()
             ' Load clears this flag; it is set only after the values have been written and saved.
             gSetFlag(TASK_OPTION) = True
