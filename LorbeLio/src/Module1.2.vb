@@ -111,7 +111,7 @@ Partial Friend Module Module1
             stName(pCnt) = ""
         Next pCnt
 
-        stName(0) = My.Resources.STR_MAIN_PANEL
+        stName(NAME_TITLE) = My.Resources.STR_MAIN_PANEL
 
         stClient = Nothing
         stns = Nothing
@@ -363,7 +363,7 @@ Partial Friend Module Module1
             For pCnt = 0 To 512
                 stName(pCnt) = ""
             Next pCnt
-            stName(0) = My.Resources.STR_MAIN_PANEL
+            stName(NAME_TITLE) = My.Resources.STR_MAIN_PANEL
 
             For pCnt = 0 To 290
                 stCheck(pCnt) = True

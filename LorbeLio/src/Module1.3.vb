@@ -692,7 +692,7 @@ exit_do:
             If mChkInCh(lpData) = False Then Exit Function
             ' Input names start at stName(1), so this reads stName(lpData). An empty or Nothing
             ' name falls back to the numbered label.
-            Dim lpStr As String = stName(1 + lpData - 1)
+            Dim lpStr As String = stName(NAME_INPUT_START + lpData - 1)
             If Len(lpStr) Then
                 mDisplayOutput = lpStr
             Else
@@ -713,7 +713,7 @@ exit_do:
     Public Function mDisplayInputLabel(ByVal pNo As Integer) As String
         Dim lpStr As String
 
-        lpStr = stName(1 + pNo - 1)
+        lpStr = stName(NAME_INPUT_START + pNo - 1)
 
         If Len(lpStr) Then
             mDisplayInputLabel = lpStr

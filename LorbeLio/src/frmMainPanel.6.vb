@@ -592,7 +592,7 @@ Partial Public Class frmMainPanel
             If pValue <> 0 Then
                 ' Input names start at stName(1), so input n reads stName(n). An empty name falls
                 ' back to the resource text plus the number.
-                stBuff = stName(1 + (pValue - 1))
+                stBuff = stName(NAME_INPUT_START + (pValue - 1))
                 If Len(stBuff) <> 0 Then
                     lblIN.Text = stBuff
                 Else
@@ -626,7 +626,7 @@ Partial Public Class frmMainPanel
 
             If pValue <> 0 Then
                 ' Output names start at stName(129); output 5 reads stName(133).
-                stBuff = stName(129 + pValue - 1)
+                stBuff = stName(NAME_OUTPUT_START + pValue - 1)
                 If Len(stBuff) <> 0 Then
                     lblOUT.Text = stBuff
                 Else

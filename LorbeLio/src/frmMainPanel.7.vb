@@ -526,14 +526,14 @@ Partial Public Class frmMainPanel
                 Case LoadMemory.PresetMemory
                     ' Preset flags start at 159 + i and crosspoint flags at 223 + i, 64 apart; i =
                     ' 1 reads 160 or 224. An unmatched mode returns False.
-                    Return stCheck(159 + i)
+                    Return stCheck(DISPLAY_PRESETMEMORY_START + i)
                 Case LoadMemory.ClossPointMemory
-                    Return stCheck(223 + i)
+                    Return stCheck(DISPLAY_CROSSPOINTMEMORY_START + i)
                 Case Else
                     Exit Select
             End Select
         Else
-            Return stCheck(159 + i)
+            Return stCheck(DISPLAY_PRESETMEMORY_START + i)
         End If
 
     End Function
@@ -546,14 +546,14 @@ Partial Public Class frmMainPanel
                     ' Example: pNo = 3 reads 261 and 262 in preset, 389 and 390 in crosspoint. The
                     ' blocks sit 128 apart, two names for each of 64 buttons. An unmatched mode
                     ' returns Nothing.
-                    Return stName(257 + ((pNo - 1) * 2))
+                    Return stName(NAME_PRESETMEMORY_START + ((pNo - 1) * 2))
                 Case LoadMemory.ClossPointMemory
-                    Return stName(385 + ((pNo - 1) * 2))
+                    Return stName(NAME_CROSSPOINTMEMORY_START + ((pNo - 1) * 2))
                 Case Else
                     Exit Select
             End Select
         Else
-            Return stName(257 + ((pNo - 1) * 2))
+            Return stName(NAME_PRESETMEMORY_START + ((pNo - 1) * 2))
         End If
 
     End Function
@@ -562,14 +562,14 @@ Partial Public Class frmMainPanel
         If IsDALSAVEL2Series() Then
             Select Case Me.LoadMemory
                 Case LoadMemory.PresetMemory
-                    Return stName(257 + ((pNo - 1) * 2 + 1))
+                    Return stName(NAME_PRESETMEMORY_START + ((pNo - 1) * 2 + 1))
                 Case LoadMemory.ClossPointMemory
-                    Return stName(385 + ((pNo - 1) * 2 + 1))
+                    Return stName(NAME_CROSSPOINTMEMORY_START + ((pNo - 1) * 2 + 1))
                 Case Else
                     Exit Select
             End Select
         Else
-            Return stName(257 + ((pNo - 1) * 2 + 1))
+            Return stName(NAME_PRESETMEMORY_START + ((pNo - 1) * 2 + 1))
         End If
 
     End Function

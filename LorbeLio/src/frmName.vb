@@ -3,7 +3,7 @@ Public Class frmName
     Private Property LoadMemory As LoadMemory = LorbeLio.LoadMemory.PresetMemory
 
     Private Sub LoadMe()
-        txTitle.Text = stName(0) '名前を読み込む
+        txTitle.Text = stName(NAME_TITLE) '名前を読み込む
         grdMemoryName.Rows.Clear()
         LoadMemoryNames()
 
@@ -20,7 +20,7 @@ Public Class frmName
             For i = 0 To gInputChannelMax - 1
                 ' Input names start at stName(1) and output names at stName(129). Str gives
                 ' positive numbers a leading space, so row 1 shows " 1".
-                .Add(Str(i + 1), stName(1 + i))
+                .Add(Str(i + 1), stName(NAME_INPUT_START + i))
             Next i
         End With
 
@@ -49,7 +49,7 @@ Public Class frmName
         '　出力名
         With grdOutName.Rows
             For i = 0 To gOutputChannelMax - 1
-                .Add(Str(i + 1), stName(129 + i))
+                .Add(Str(i + 1), stName(NAME_OUTPUT_START + i))
             Next i
         End With
 
@@ -87,26 +87,26 @@ Public Class frmName
                 Case LorbeLio.LoadMemory.PresetMemory
                     With grdMemoryName.Rows
                         For i = 0 To gPresetMemoryMax - 1
-                            ' Preset memory i uses stCheck(159 + i) and the name pair stName(257 +
-                            ' 2i) and stName(258 + 2i). For example, memory 3 (i = 2) uses
+                            ' Preset memory i uses stCheck(DISPLAY_PRESETMEMORY_START + i) and the name pair stName(NAME_PRESETMEMORY_START +
+                            ' 2i) and stName(NAME_PRESETMEMORY_START + 2i + 1). For example, memory 3 (i = 2) uses
                             ' stCheck(161), stName(261) and stName(262).
-                            .Add(Str(i + 1), stCheck(159 + i), stName(257 + i * 2), stName(257 + i * 2 + 1))
+                            .Add(Str(i + 1), stCheck(DISPLAY_PRESETMEMORY_START + i), stName(NAME_PRESETMEMORY_START + i * 2), stName(NAME_PRESETMEMORY_START + i * 2 + 1))
                         Next i
                     End With
 
                 Case LorbeLio.LoadMemory.ClossPointMemory
                     With grdMemoryName.Rows
                         For i = 0 To gPresetMemoryMax - 1
-                            ' Cross-point memory i uses stCheck(223 + i) and the name pair
-                            ' stName(385 + 2i) and stName(386 + 2i).
-                            .Add(Str(i + 1), stCheck(223 + i), stName(385 + i * 2), stName(385 + i * 2 + 1))
+                            ' Cross-point memory i uses stCheck(DISPLAY_CROSSPOINTMEMORY_START + i) and the name pair
+                            ' stName(NAME_CROSSPOINTMEMORY_START + 2i) and stName(NAME_CROSSPOINTMEMORY_START + 2i + 1).
+                            .Add(Str(i + 1), stCheck(DISPLAY_CROSSPOINTMEMORY_START + i), stName(NAME_CROSSPOINTMEMORY_START + i * 2), stName(NAME_CROSSPOINTMEMORY_START + i * 2 + 1))
                         Next i
                     End With
             End Select
         Else
             With grdMemoryName.Rows
                 For i = 0 To gPresetMemoryMax - 1
-                    .Add(Str(i + 1), stCheck(159 + i), stName(257 + i * 2), stName(257 + i * 2 + 1))
+                    .Add(Str(i + 1), stCheck(DISPLAY_PRESETMEMORY_START + i), stName(NAME_PRESETMEMORY_START + i * 2), stName(NAME_PRESETMEMORY_START + i * 2 + 1))
                 Next i
             End With
         End If
@@ -118,40 +118,40 @@ Public Class frmName
     ''' </summary>
     Private Sub SaveMe()
         '　メモリーテキスト
-        stName(0) = txTitle.Text
+        stName(NAME_TITLE) = txTitle.Text
 
         If IsDALSAVEL2Series() Then
             Select Case Me.LoadMemory
                 Case LorbeLio.LoadMemory.PresetMemory
                     For i = 0 To gPresetMemoryMax - 1
-                        stCheck(159 + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
-                        stName(257 + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
-                        stName(257 + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
+                        stCheck(DISPLAY_PRESETMEMORY_START + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
+                        stName(NAME_PRESETMEMORY_START + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
+                        stName(NAME_PRESETMEMORY_START + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
                     Next i
 
                 Case LorbeLio.LoadMemory.ClossPointMemory
                     For i = 0 To gCrossPointMemoryMax - 1
-                        stCheck(223 + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
-                        stName(385 + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
-                        stName(385 + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
+                        stCheck(DISPLAY_CROSSPOINTMEMORY_START + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
+                        stName(NAME_CROSSPOINTMEMORY_START + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
+                        stName(NAME_CROSSPOINTMEMORY_START + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
                     Next i
             End Select
         Else
             For i = 0 To gPresetMemoryMax - 1
-                stCheck(159 + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
-                stName(257 + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
-                stName(257 + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
+                stCheck(DISPLAY_PRESETMEMORY_START + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
+                stName(NAME_PRESETMEMORY_START + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
+                stName(NAME_PRESETMEMORY_START + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
             Next i
         End If
 
         '　IN名
         For i = 0 To gInputChannelMax - 1
-            stName(1 + i) = CType(grdInName.Rows(i).Cells(1).Value, String)
+            stName(NAME_INPUT_START + i) = CType(grdInName.Rows(i).Cells(1).Value, String)
         Next i
 
         '　OUT名
         For i = 0 To gOutputChannelMax - 1
-            stName(129 + i) = CType(grdOutName.Rows(i).Cells(1).Value, String)
+            stName(NAME_OUTPUT_START + i) = CType(grdOutName.Rows(i).Cells(1).Value, String)
         Next i
     End Sub
 
@@ -230,9 +230,9 @@ Public Class frmName
                 For i = 0 To gPresetMemoryMax - 1
                     ' Stores the preset page in the arrays before LoadMemoryNames clears the rows;
                     ' without this, edits made on the preset page would be lost on toggling.
-                    stCheck(159 + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
-                    stName(257 + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
-                    stName(257 + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
+                    stCheck(DISPLAY_PRESETMEMORY_START + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
+                    stName(NAME_PRESETMEMORY_START + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
+                    stName(NAME_PRESETMEMORY_START + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
                 Next i
 
 
@@ -247,9 +247,9 @@ Public Class frmName
                 For i = 0 To gCrossPointMemoryMax - 1
                     ' Stores the cross-point page before switching back, for the same reason as
                     ' the preset branch.
-                    stCheck(223 + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
-                    stName(385 + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
-                    stName(385 + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
+                    stCheck(DISPLAY_CROSSPOINTMEMORY_START + i) = CType(grdMemoryName.Rows(i).Cells(1).Value, Boolean)
+                    stName(NAME_CROSSPOINTMEMORY_START + i * 2) = CType(grdMemoryName.Rows(i).Cells(2).Value, String)
+                    stName(NAME_CROSSPOINTMEMORY_START + i * 2 + 1) = CType(grdMemoryName.Rows(i).Cells(3).Value, String)
                 Next i
 
                 LoadMemoryNames()
