@@ -83,8 +83,8 @@ Partial Module Module1
     Public stSetPassWardFlag As Boolean = False
 
     Public stNameFlag As Boolean = False '@0001
-    Public stName(513) As String
-    Public stCheck(291) As Boolean
+    Public stName(NAME_MAX) As String
+    Public stCheck(CHECK_MAX) As Boolean
 
     Public gPresetMemoryName(63) As String
     Public stPowerOption As Boolean
