@@ -479,8 +479,8 @@ Partial Module Module1
     ''' answers True to both checks.
     ''' </summary>
     Public Function IsMultiBoardChannel(ByVal outputChannel As Integer) As Boolean
-        Dim wk As Integer = outputChannel - 1
-        Return (gStatus.OutWearing(wk \ 4) = 106)
+        Dim vChannel As Integer = outputChannel - 1
+        Return (gStatus.OutWearing(vChannel \ 4) = 106)
     End Function
     Public Function Is12GSDIBoardChannel(ByVal outputChannel As Integer) As Boolean
         Dim vChannel As Integer = outputChannel - 1
@@ -508,18 +508,18 @@ Partial Module Module1
     End Sub
     Public Sub ToolStripMainPanel()
         ' The shown main window, also from a worker thread, where frmMainPanel names another instance.
-        Dim pForm As frmMainPanel = If(TryCast(My.Application.ApplicationContext.MainForm, frmMainPanel), frmMainPanel)
-        If pForm.InvokeRequired Then
-            pForm.Invoke(New MethodInvoker(AddressOf ToolStripMainPanel))
+        Dim lForm As frmMainPanel = If(TryCast(My.Application.ApplicationContext.MainForm, frmMainPanel), frmMainPanel)
+        If lForm.InvokeRequired Then
+            lForm.Invoke(New MethodInvoker(AddressOf ToolStripMainPanel))
             Exit Sub
         End If
-        If pForm.ToolStripStatusLabel1.ForeColor <> Color.Red Then
-            pForm.ToolStripStatusLabel1.ForeColor = Color.Red
+        If lForm.ToolStripStatusLabel1.ForeColor <> Color.Red Then
+            lForm.ToolStripStatusLabel1.ForeColor = Color.Red
         End If
-        pForm.ToolStripStatusLabel1.Text = My.Resources.STR003
+        lForm.ToolStripStatusLabel1.Text = My.Resources.STR003
         ' Refresh forces the red message to paint now, since the caller may hold the UI thread
         ' with device traffic.
-        pForm.StatusStrip1.Refresh()
+        lForm.StatusStrip1.Refresh()
     End Sub
     Public Sub ToolStripInputTimingEdit()
         If frmVideoInputTimingEdit.InputTimingStrip.ForeColor <> Color.Red Then

@@ -60,7 +60,7 @@ Partial Module Module1
     Public Function IfNeedDeletedNullCharStringInIsDALSAVEL2GIVCommand(ByVal baseBytes As Byte(), ByRef result As Boolean) As Byte()
 
         Dim lParamString(1024) As String
-        Dim lGIVCommand As String
+        Dim lModelName As String
         result = False
 
         Dim convertedBytes As Byte() = baseBytes.Where(Function(s) s <> 0).ToArray
@@ -73,8 +73,8 @@ Partial Module Module1
             If mGetParamString(str, lParamString) <> 4 Then
                 Return baseBytes
             Else
-                lGIVCommand = lParamString(0)
-                If InStr(lGIVCommand, "DALSAVEL-S") <> 0 Then
+                lModelName = lParamString(0)
+                If InStr(lModelName, "DALSAVEL-S") <> 0 Then
                     result = True
                     Return convertedBytes
                 Else

@@ -362,7 +362,7 @@ Partial Module Module1
                            ByRef pParam() As Integer) As Integer
 
         Dim StM As String
-        Dim ParaMaeter As Integer
+        Dim lCount As Integer
         Dim i As Integer
         Dim v1 As String
         Dim v2 As String
@@ -373,7 +373,7 @@ Partial Module Module1
             mGetParam = 0  '' 20200701
             StM = pMsg
 
-            ParaMaeter = 0
+            lCount = 0
             v1 = ""
             v2 = ""
             ' Replies of four characters or fewer return 0. A five-character reply also returns 0,
@@ -386,25 +386,25 @@ Partial Module Module1
                 If v2 = "," Then
                     ' Val turns an empty or non-numeric field into 0, so ",," stores a 0 rather
                     ' than being skipped.
-                    pParam(ParaMaeter) = Val(v1)
-                    ParaMaeter = ParaMaeter + 1
+                    pParam(lCount) = Val(v1)
+                    lCount = lCount + 1
                     v1 = ""
                 ElseIf v2 = vbCr Then
                     ' A CR ends the parse, so the LF of a CR LF pair is never reached and any text
                     ' after the terminator is ignored. A trailing comma before the terminator adds
                     ' one extra 0: "1,2," then CR gives 3 fields.
-                    pParam(ParaMaeter) = Val(v1)
-                    ParaMaeter = ParaMaeter + 1
+                    pParam(lCount) = Val(v1)
+                    lCount = lCount + 1
                     v1 = ""
                     Exit For
                 ElseIf v2 = vbLf Then
-                    pParam(ParaMaeter) = Val(v1)
-                    ParaMaeter = ParaMaeter + 1
+                    pParam(lCount) = Val(v1)
+                    lCount = lCount + 1
                     v1 = ""
                     Exit For
                 ElseIf v2 = "" Then
-                    pParam(ParaMaeter) = Val(v1)
-                    ParaMaeter = ParaMaeter + 1
+                    pParam(lCount) = Val(v1)
+                    lCount = lCount + 1
                     v1 = ""
                     Exit For
                 Else
@@ -413,10 +413,10 @@ Partial Module Module1
             Next
             ' The last field is still stored when the reply has no CR or LF terminator.
             If v1 <> "" Then
-                pParam(ParaMaeter) = Val(v1)
-                ParaMaeter = ParaMaeter + 1
+                pParam(lCount) = Val(v1)
+                lCount = lCount + 1
             End If
-            mGetParam = ParaMaeter
+            mGetParam = lCount
         Catch ex As Exception
         End Try
     End Function
@@ -430,7 +430,7 @@ Partial Module Module1
                                  ByRef pParamString() As String) As Integer
 
         Dim StM As String
-        Dim ParaMaeter As Integer
+        Dim lCount As Integer
         Dim i As Integer
         Dim v1 As String
         Dim v2 As String
@@ -438,7 +438,7 @@ Partial Module Module1
         mGetParamString = 0  '' 20200701
         StM = pMsg
 
-        ParaMaeter = 0
+        lCount = 0
         v1 = ""
         v2 = ""
         If Len(StM) <= 4 Then Exit Function
@@ -446,22 +446,22 @@ Partial Module Module1
         For i = 1 To Len(StM) - 5
             v2 = Mid(pMsg, 5 + i, 1)
             If v2 = "," Then
-                pParamString(ParaMaeter) = v1
-                ParaMaeter = ParaMaeter + 1
+                pParamString(lCount) = v1
+                lCount = lCount + 1
                 v1 = ""
             ElseIf v2 = vbCr Then
-                pParamString(ParaMaeter) = v1
-                ParaMaeter = ParaMaeter + 1
+                pParamString(lCount) = v1
+                lCount = lCount + 1
                 v1 = ""
                 Exit For
             ElseIf v2 = vbLf Then
-                pParamString(ParaMaeter) = v1
-                ParaMaeter = ParaMaeter + 1
+                pParamString(lCount) = v1
+                lCount = lCount + 1
                 v1 = ""
                 Exit For
             ElseIf v2 = "" Then
-                pParamString(ParaMaeter) = v1
-                ParaMaeter = ParaMaeter + 1
+                pParamString(lCount) = v1
+                lCount = lCount + 1
                 v1 = ""
                 Exit For
             Else
@@ -469,10 +469,10 @@ Partial Module Module1
             End If
         Next
         If v1 <> "" Then
-            pParamString(ParaMaeter) = v1
-            ParaMaeter = ParaMaeter + 1
+            pParamString(lCount) = v1
+            lCount = lCount + 1
         End If
-        mGetParamString = ParaMaeter
+        mGetParamString = lCount
     End Function
 
 

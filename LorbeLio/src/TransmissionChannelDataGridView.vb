@@ -33,8 +33,8 @@ Friend Class TransmissionChannelDataGridView
     ''' <remarks></remarks>
     Private Function SetTransmissionMode() As Boolean
         Dim Ret As Boolean
-        Dim udcbDC0(2) As DataGridViewCheckBoxColumn
-        Dim udcbcE(gOutputChannelMax) As UserDatagridviewCheckBox
+        Dim checkBoxColumns(2) As DataGridViewCheckBoxColumn
+        Dim checkBoxCells(gOutputChannelMax) As UserDatagridviewCheckBox
         Try
 
             Ret = False
@@ -42,8 +42,8 @@ Friend Class TransmissionChannelDataGridView
 
             ' These become columns 1 and 2, which assumes column 0 already exists.
             For ColumnCount As Integer = 0 To 1
-                udcbDC0(ColumnCount) = New DataGridViewCheckBoxColumn()
-                Me.Columns.Add(udcbDC0(ColumnCount))
+                checkBoxColumns(ColumnCount) = New DataGridViewCheckBoxColumn()
+                Me.Columns.Add(checkBoxColumns(ColumnCount))
             Next
 
             ' (2)Enabled Disable Change
@@ -114,14 +114,14 @@ Friend Class TransmissionChannelDataGridView
         port = Me.GetPortFunction()
 
         ' Send
-        For TListSAvailable = 0 To (Me.OutputTwistCount - 1)
+        For rowIndex = 0 To (Me.OutputTwistCount - 1)
 
             For i = 0 To (port.ChTransmission.Length - 1)
 
                 ' ChTransmission lists channel numbers, e.g. {2, 5} ticks send on rows 1 and 4.
                 ' Rows not listed are left as they are.
-                If port.ChTransmission(i) = Me.OutputTwist(TListSAvailable) Then
-                    MyBase.Item(1, TListSAvailable).Value = True
+                If port.ChTransmission(i) = Me.OutputTwist(rowIndex) Then
+                    MyBase.Item(1, rowIndex).Value = True
                 End If
             Next
         Next
@@ -145,15 +145,15 @@ Friend Class TransmissionChannelDataGridView
         ' Only the first row matching ChRecieve is handled. Rows before it are enabled and
         ' unchecked. The match is checked, and every other row is then greyed and made read-only.
         ' With no match, every row ends up enabled and unchecked.
-        For TListSAvailable = 0 To (Me.OutputTwistCount - 1)
+        For rowIndex = 0 To (Me.OutputTwistCount - 1)
             ' 受信チェック 1.8.0
             If TransmissionReciev = False Then
-                If port.ChRecieve = Me.OutputTwist(TListSAvailable) Then
+                If port.ChRecieve = Me.OutputTwist(rowIndex) Then
                     TransmissionReciev = True
 
                     'Reciev Item Setting(Enabled)
 
-                    DataGridViewCheckBox_Refresh(Me, 2, TListSAvailable, True, True)
+                    DataGridViewCheckBox_Refresh(Me, 2, rowIndex, True, True)
 
                     'check False(except) ReadOnly = true
                     For row = 0 To (Me.OutputTwistCount - 1)
@@ -163,7 +163,7 @@ Friend Class TransmissionChannelDataGridView
                         End If
                     Next
                 Else
-                    DataGridViewCheckBox_Refresh(Me, 2, TListSAvailable, True, False)
+                    DataGridViewCheckBox_Refresh(Me, 2, rowIndex, True, False)
                 End If
             End If
         Next
@@ -184,13 +184,13 @@ Friend Class TransmissionChannelDataGridView
     End Function
 
     Private Sub DataGridViewCheckBox_Refresh(DataGridView As DataGridView, ColumnIndex As Integer, i As Integer, Enabed As Boolean, CheckValue As Boolean)
-        Dim udcbcE(gOutputChannelMax) As UserDatagridviewCheckBox
+        Dim checkBoxCells(gOutputChannelMax) As UserDatagridviewCheckBox
         Try
 
-            udcbcE(i) = New UserDatagridviewCheckBox()
+            checkBoxCells(i) = New UserDatagridviewCheckBox()
 
-            udcbcE(i).Enabled = Enabed
-            DataGridView.Rows(i).Cells(ColumnIndex) = udcbcE(i)
+            checkBoxCells(i).Enabled = Enabed
+            DataGridView.Rows(i).Cells(ColumnIndex) = checkBoxCells(i)
 
             ' Writing Value raises CellValueChanged, which reruns the receive rule. Skipping equal
             ' values avoids that.
@@ -206,13 +206,13 @@ Friend Class TransmissionChannelDataGridView
     End Sub
 
     Private Sub DataGridViewCheckBox_Refresh(DataGridView As DataGridView, ColumnIndex As Integer, i As Integer, Enabed As Boolean)
-        Dim udcbcE(gOutputChannelMax) As UserDatagridviewCheckBox
+        Dim checkBoxCells(gOutputChannelMax) As UserDatagridviewCheckBox
         Try
 
-            udcbcE(i) = New UserDatagridviewCheckBox()
+            checkBoxCells(i) = New UserDatagridviewCheckBox()
 
-            udcbcE(i).Enabled = Enabed
-            DataGridView.Rows(i).Cells(ColumnIndex) = udcbcE(i)
+            checkBoxCells(i).Enabled = Enabed
+            DataGridView.Rows(i).Cells(ColumnIndex) = checkBoxCells(i)
 
         Catch ex As Exception
             System.Console.Write(ex.Message)

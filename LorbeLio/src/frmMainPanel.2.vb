@@ -89,7 +89,7 @@ Partial Public Class frmMainPanel
 
     Public Sub DisplayChannelSelect(ByVal pMust As Boolean)
         Dim fSave As Boolean
-        Dim gBusy As Boolean
+        Dim lBusy As Boolean
         If LoadFlag <> 2 Then
             Exit Sub
         End If
@@ -122,7 +122,7 @@ Partial Public Class frmMainPanel
             Loop
             ' The previous busy state is saved so it can be restored after the redraw, including
             ' on the error path.
-            gBusy = gBusyFlag
+            lBusy = gBusyFlag
             gBusyFlag = True
             DisplayChannel()
             If gfrmLedView Then
@@ -134,12 +134,12 @@ Partial Public Class frmMainPanel
                 stMemory.Output(i).Video = gMemory(0).Output(i).Video
                 stMemory.Output(i).Audio = gMemory(0).Output(i).Audio
             Next
-            gBusyFlag = gBusy
+            gBusyFlag = lBusy
             Refresh()
             Application.DoEvents()
         Catch ex As Exception
             Console.WriteLine("DisplayChannelSelect Error = " & ex.Message)
-            gBusyFlag = gBusy
+            gBusyFlag = lBusy
         End Try
     End Sub
 

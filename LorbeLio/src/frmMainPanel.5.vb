@@ -13,7 +13,7 @@ Partial Public Class frmMainPanel
 
             Dim stTmp As String
             Dim siCount, siCounter As Integer
-            Dim gSts As Single
+            Dim siStep As Single
             Dim siMax As Integer
             stTmp = "@GFS"
             ' A reply counts as valid only if it contains the command string that was sent. Any
@@ -50,7 +50,7 @@ Partial Public Class frmMainPanel
                     siMax = gInputChannelMax / 4 + gOutputChannelMax / 4 + gInputChannelMax / gInputChannelMax + gOutputChannelMax / gOutputChannelMax
                 End If
             End If
-            gSts = 100 / siMax
+            siStep = 100 / siMax
             siCounter = 0
             ' "/" gives a Double and CInt rounds it, so 16 inputs give groups 1 to 4.
             For siCount = 0 To CInt(gInputChannelMax / 4) - 1
@@ -72,7 +72,7 @@ Partial Public Class frmMainPanel
                 siCounter = siCounter + 1
                 ' Fix truncates the percentage, so 2.5 % per step shows 2, 5, 7, ... DoEvents lets
                 ' the form repaint and take input between the blocking sends.
-                ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * gSts) & " %", 3000)
+                ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * siStep) & " %", 3000)
                 Application.DoEvents()
             Next
             For siCount = 0 To CInt(gOutputChannelMax / 4) - 1
@@ -87,7 +87,7 @@ Partial Public Class frmMainPanel
                     Exit Function
                 End If
                 siCounter = siCounter + 1
-                ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * gSts) & " %", 3000)
+                ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * siStep) & " %", 3000)
                 Application.DoEvents()
             Next
             If Not IsScalerFarmVersion() Then
@@ -97,7 +97,7 @@ Partial Public Class frmMainPanel
                         Exit Function
                     End If
                     siCounter = siCounter + 1
-                    ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * gSts) & " %", 3000)
+                    ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * siStep) & " %", 3000)
                     Application.DoEvents()
                 Next
             Else
@@ -108,7 +108,7 @@ Partial Public Class frmMainPanel
                             Exit Function
                         End If
                         siCounter = siCounter + 1
-                        ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * gSts) & " %", 3000)
+                        ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * siStep) & " %", 3000)
                         Application.DoEvents()
                     Next
                 Else
@@ -117,7 +117,7 @@ Partial Public Class frmMainPanel
                         Exit Function
                     End If
                     siCounter = siCounter + 1
-                    ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * gSts) & " %", 3000)
+                    ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * siStep) & " %", 3000)
                 End If
             End If
             If Not IsScalerFarmVersion() Then
@@ -127,7 +127,7 @@ Partial Public Class frmMainPanel
                         Exit Function
                     End If
                     siCounter = siCounter + 1
-                    ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * gSts) & " %", 3000)
+                    ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * siStep) & " %", 3000)
                     Application.DoEvents()
                 Next
             Else
@@ -138,7 +138,7 @@ Partial Public Class frmMainPanel
                             Exit Function
                         End If
                         siCounter = siCounter + 1
-                        ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * gSts) & " %", 3000)
+                        ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * siStep) & " %", 3000)
                         Application.DoEvents()
                     Next
                 Else
@@ -147,7 +147,7 @@ Partial Public Class frmMainPanel
                         Exit Function
                     End If
                     siCounter = siCounter + 1
-                    ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * gSts) & " %", 3000)
+                    ToolStripStatusMsg(Color.Blue, My.Resources.STR001 & " " & Fix(siCounter * siStep) & " %", 3000)
                 End If
             End If
 

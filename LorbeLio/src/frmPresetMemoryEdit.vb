@@ -174,7 +174,7 @@ Public Class frmPresetMemoryEdit
     End Sub
 
     Private Function SaveMe() As Boolean
-        Dim Docket As String
+        Dim stCommand As String
         Dim Message As String
         Dim I As Integer
 
@@ -188,41 +188,41 @@ Public Class frmPresetMemoryEdit
 
         ' The user button index is zero-based (memory 1 is button 0), while gMemory is indexed by
         ' the memory number itself. The name and display flag are stored before the send, so they
-        ' are kept even if the unit rejects the docket.
+        ' are kept even if the unit rejects the command.
         SetUserButtonDisplay(gPresetMemoryNo - 1, chkCheck.Checked)
         SetUserButtonNameUpper(gPresetMemoryNo - 1, txCh1Up.Text)
         SetUserButtonNameLower(gPresetMemoryNo - 1, txCh1Down.Text)
         mSaveMe()
 
         If mOpen() = True Then
-            'Generate Docket
-            Docket = "@ECM," & gPresetMemoryNo
+            'Generate stCommand
+            stCommand = "@ECM," & gPresetMemoryNo
             For I = 0 To gOutputChannelMax - 1
                 Select Case gModelType
                     Case ModelTypes.DALSAVEL0606
                         If IsDALSAVEL2Series() Then
-                            Docket = Docket & "," & gMemory(gPresetMemoryNo).Output(I).Video
+                            stCommand = stCommand & "," & gMemory(gPresetMemoryNo).Output(I).Video
                         Else
-                            Docket = Docket & "," & gMemory(gPresetMemoryNo).Output(I).Video & "," & gMemory(gPresetMemoryNo).Output(I).Audio
+                            stCommand = stCommand & "," & gMemory(gPresetMemoryNo).Output(I).Video & "," & gMemory(gPresetMemoryNo).Output(I).Audio
                         End If
                     Case ModelTypes.DALSAVEL0606V
-                        Docket = Docket & "," & gMemory(gPresetMemoryNo).Output(I).Video
+                        stCommand = stCommand & "," & gMemory(gPresetMemoryNo).Output(I).Video
                     Case ModelTypes.DALSAVEL0606A
-                        Docket = Docket & "," & gMemory(gPresetMemoryNo).Output(I).Audio
+                        stCommand = stCommand & "," & gMemory(gPresetMemoryNo).Output(I).Audio
                     Case Else
-                        Docket = Docket & "," & gMemory(gPresetMemoryNo).Output(I).Video & "," & gMemory(gPresetMemoryNo).Output(I).Audio
+                        stCommand = stCommand & "," & gMemory(gPresetMemoryNo).Output(I).Video & "," & gMemory(gPresetMemoryNo).Output(I).Audio
                 End Select
             Next
 
             'Send to Unit
-            Message = mSendMessage(Docket, True, 3000)
+            Message = mSendMessage(stCommand, True, 3000)
             ' The connection is closed right after the single send, whatever the reply.
             mClose()
 
-            ' InStr returns the 1-based position of the reply inside the docket, and any nonzero
+            ' InStr returns the 1-based position of the reply inside stCommand, and any nonzero
             ' position counts as success. Only then are the change flag and Apply cleared and the
             ' preset marked as set.
-            If InStr(Docket, Message) Then
+            If InStr(stCommand, Message) Then
                 mClearDiffFlag(DiffFlag, btnApply)
                 gSetFlag(SettingFlags.PresetMemory) = True
                 SaveMe = True

@@ -15,7 +15,7 @@ Public Class frmRestore
         Dim MyData(32) As String
         Dim wCh As String
         Dim wDevNo As String
-        Dim wBoardMode2 As String
+        Dim wData As String
         Dim wFirst As Boolean = False
         MyRestore = 0 'Reset
 
@@ -34,10 +34,10 @@ Public Class frmRestore
                 wDevNo = MyData(2)
                 Dim PortSub As Integer = CInt(Val(MyData(2)))
                 wCh = MyData(3)
-                wBoardMode2 = MyData(5)
+                wData = MyData(5)
                 If Not (PortSub = 1 And wFirst = True) Then
 
-                    wSndData = "@SDG,SBM," & wDevNo & "," & wCh & "," & wBoardMode2
+                    wSndData = "@SDG,SBM," & wDevNo & "," & wCh & "," & wData
                     wRcvData = mSendMessage(wSndData, True, 3000)
 
                     ' A setting counts as applied only if the reply contains the exact command

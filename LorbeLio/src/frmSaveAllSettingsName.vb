@@ -7,14 +7,14 @@ Public Class frmSaveAllSettingsName
 
     <UIPermission(SecurityAction.Demand, Window:=UIPermissionWindow.AllWindows)>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        Dim ys As Boolean
+        Dim ret As Boolean
         Dim ctl As Control = Me.ActiveControl
         Try
             If (Not ctl Is Nothing) Then
                 Console.WriteLine("現在アクティブなコントロールは、{0}です。", ctl.Name)
                 If ctl.[GetType]() Is GetType(Button) Then
-                    ys = MyBase.ProcessDialogKey(keyData)
-                    Return ys
+                    ret = MyBase.ProcessDialogKey(keyData)
+                    Return ret
                 End If
             Else
                 Console.WriteLine("現在アクティブなコントロールはありません。")
@@ -24,14 +24,14 @@ Public Class frmSaveAllSettingsName
             AndAlso (keyData And (Keys.Control Or Keys.Alt)) = Nothing Then
                 ' True (forward) when Shift is not held.
                 ProcessTabKey(((keyData And Keys.Shift) = Nothing))
-                ys = True
+                ret = True
             Else
-                ys = MyBase.ProcessDialogKey(keyData)
+                ret = MyBase.ProcessDialogKey(keyData)
             End If
         Catch ex As Exception
             Console.WriteLine("ProcessDialogKey !!! = " & ex.Message)
         End Try
-        Return ys
+        Return ret
     End Function
 
 

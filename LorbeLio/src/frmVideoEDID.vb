@@ -554,7 +554,7 @@ Public Class frmVideoEDID
     End Sub
 
     Private Sub btnEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEdit.Click
-        Dim bk As Integer
+        Dim firstRow As Integer
         Dim Cell As DataGridViewCell
         Dim DGVRows As DataGridViewSelectedCellCollection
 
@@ -565,9 +565,9 @@ Public Class frmVideoEDID
         DGVRows = grdEdid.SelectedCells
         For Each Cell In DGVRows
             ' With FullRowSelect and MultiSelect off, every selected cell is in one row, so
-            ' gChannelNo and bk end with that row's values.
+            ' gChannelNo and firstRow end with that row's values.
             gChannelNo = Cell.RowIndex + 1   'gChannelNoは初期値が1のため
-            bk = grdEdid.FirstDisplayedScrollingRowIndex
+            firstRow = grdEdid.FirstDisplayedScrollingRowIndex
         Next
         If gStatus.InWearing((gChannelNo - 1) \ 4) > 0 Then
             With frmVideoEDIDEdit
@@ -583,8 +583,8 @@ Public Class frmVideoEDID
 
                 ' DisplayMe clears the rows, so the scroll position is restored here. -1 means no
                 ' row was showing, and the edited row is scrolled to instead.
-                If bk <> -1 Then
-                    grdEdid.FirstDisplayedScrollingRowIndex = bk
+                If firstRow <> -1 Then
+                    grdEdid.FirstDisplayedScrollingRowIndex = firstRow
                 Else
                     grdEdid.FirstDisplayedScrollingRowIndex = gChannelNo - 1
                 End If

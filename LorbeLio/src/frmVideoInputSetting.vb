@@ -379,7 +379,7 @@ Public Class frmVideoInputSetting
 
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
         If gStatus.FrontPowerKey = 0 Then Exit Sub
-        Dim lngx As Integer
+        Dim firstRow As Integer
         gSetFlag(TASK_INPUT_EDIT) = False
 
         ' With FullRowSelect, SelectedCells holds every cell of the one selected row, so the last
@@ -387,7 +387,7 @@ Public Class frmVideoInputSetting
         For Each lgincell As DataGridViewCell In grdInput.SelectedCells
             ' gChannelNo is the 1-based port number shared with the edit dialog.
             gChannelNo = lgincell.RowIndex + 1
-            lngx = grdInput.FirstDisplayedScrollingRowIndex
+            firstRow = grdInput.FirstDisplayedScrollingRowIndex
         Next
 
         If gStatus.InWearing(Fix((gChannelNo - 1) / 4)) > 0 Then
@@ -404,8 +404,8 @@ Public Class frmVideoInputSetting
 
                 ' Rows.Clear in DisplayMe loses the scroll position, so the earlier top row is
                 ' restored, or the edited row is scrolled to if there was none.
-                If lngx <> -1 Then
-                    grdInput.FirstDisplayedScrollingRowIndex = lngx
+                If firstRow <> -1 Then
+                    grdInput.FirstDisplayedScrollingRowIndex = firstRow
                 Else
                     grdInput.FirstDisplayedScrollingRowIndex = gChannelNo - 1
                 End If

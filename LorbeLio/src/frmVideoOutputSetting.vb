@@ -129,7 +129,7 @@ Public Class frmVideoOutputSetting
         If gStatus.FrontPowerKey = 0 Then Exit Sub
         gSetFlag(TASK_OUTPUT_EDIT) = False
         gChannelNo = SelectedRow() + 1
-        Dim lngx As Integer = grdOutput.FirstDisplayedScrollingRowIndex
+        Dim firstRow As Integer = grdOutput.FirstDisplayedScrollingRowIndex
 
         If gStatus.OutWearing((gChannelNo - 1) \ 4) > 0 Then
             With frmVideoOutputSettingEdit
@@ -142,7 +142,7 @@ Public Class frmVideoOutputSetting
                 DisplayMe()
                 grdOutput.Rows(gChannelNo - 1).Selected = True
                 btnFlag(gChannelNo - 1)
-                grdOutput.FirstDisplayedScrollingRowIndex = IIf(lngx <> -1, lngx, gChannelNo - 1)
+                grdOutput.FirstDisplayedScrollingRowIndex = IIf(firstRow <> -1, firstRow, gChannelNo - 1)
             End If
         End If
     End Sub
@@ -204,10 +204,10 @@ Public Class frmVideoOutputSetting
     End Sub
 
     Private Sub RedrawRow(row As Integer)
-        Dim lngx As Integer = grdOutput.FirstDisplayedScrollingRowIndex
+        Dim firstRow As Integer = grdOutput.FirstDisplayedScrollingRowIndex
         DisplayMe()
         grdOutput.Rows(row).Selected = True
-        grdOutput.FirstDisplayedScrollingRowIndex = IIf(lngx <> -1, lngx, row)
+        grdOutput.FirstDisplayedScrollingRowIndex = IIf(firstRow <> -1, firstRow, row)
         btnFlag(row)
     End Sub
 
