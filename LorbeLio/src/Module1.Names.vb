@@ -10,9 +10,6 @@ Partial Module Module1
     Public Const WEAR_FS08 As Integer = 108
 
     'gTaskFlag / gSetFlag の添字
-    Public Const ediD_Video As Integer = TASK_EDID
-    Public Const eDALSAVEL_EDID As Integer = TASK_EDID_EDIT
-
     Public Enum eTask
         frmEtc = TASK_KEYLOCK
     End Enum

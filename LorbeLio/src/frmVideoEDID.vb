@@ -520,7 +520,7 @@ Public Class frmVideoEDID
 
 
     Private Sub frmVideoEDID_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        gTaskFlag(ediD_Video) = False '保存中に閉じられるのを防ぐ
+        gTaskFlag(TASK_EDID) = False '保存中に閉じられるのを防ぐ
     End Sub
 
     Private Sub MyControlSelect_Enter()
@@ -539,7 +539,7 @@ Public Class frmVideoEDID
         LoadFlag = 0
 
         DisplayMe()
-        gTaskFlag(ediD_Video) = True   'フォーム表示中
+        gTaskFlag(TASK_EDID) = True   'フォーム表示中
         ' DisplayMe ran while stCopyRow still held its default 0, so this reset and EscapeFlag
         ' must come after it to disable paste and cancel.
         stCopyRow = -1
@@ -559,7 +559,7 @@ Public Class frmVideoEDID
         Dim DGVRows As DataGridViewSelectedCellCollection
 
         ' Reset so that only a True left by the edit dialog leads to a redraw.
-        gSetFlag(eDALSAVEL_EDID) = False
+        gSetFlag(TASK_EDID_EDIT) = False
 
 
         DGVRows = grdEdid.SelectedCells
@@ -575,7 +575,7 @@ Public Class frmVideoEDID
                 .Dispose()
             End With
 
-            If gSetFlag(eDALSAVEL_EDID) = True Then
+            If gSetFlag(TASK_EDID_EDIT) = True Then
                 Call DisplayMe()
                 grdEdid.Rows(gChannelNo - 1).Selected = True
 
