@@ -73,7 +73,7 @@ Partial Module Module1
 
                 If stns.CanRead Then
                     If stns.DataAvailable Then
-                        bytesSent = stns.Read(bytesRcvd, 0, CInt(bytesRcvd.Length))
+                        bytesSent = stns.Read(bytesRcvd, 0, bytesRcvd.Length)
 
                         Dim isBytes = False
                         bytesRcvd = IfNeedDeletedNullCharStringInIsDALSAVEL2GIVCommand(bytesRcvd, isBytes)
@@ -118,7 +118,6 @@ exit_do:
 
     Public Function mSendMessageRS(ByVal pMsg As String, ByVal pWaitFlag As Boolean, ByVal pTime As Integer) As String
 
-        Dim stArr As Byte()
         Dim stArr2 As Byte()
 
         Dim jisEncode As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift-jis")
@@ -182,9 +181,7 @@ exit_do:
                 dataInByte = IfNeedDeletedNullCharStringInIsDALSAVEL2GIVCommand(dataInByte, isByte)
                 stArr2 = System.Text.Encoding.Convert(jisEncode, unicodeEncode, dataInByte)
 
-                stArr = stArr2
-
-                stReadData = stReadData + unicodeEncode.GetString(stArr)
+                stReadData = stReadData + unicodeEncode.GetString(stArr2)
                 If stReadData = "" Then Continue Do
 
                 str1 = InStr(stReadData, "@")

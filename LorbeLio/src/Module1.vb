@@ -361,7 +361,6 @@ Partial Module Module1
     Public Function mGetParam(ByVal pMsg As String,
                            ByRef pParam() As Integer) As Integer
 
-        Dim StM As String
         Dim lCount As Integer
         Dim i As Integer
         Dim v1 As String
@@ -371,17 +370,16 @@ Partial Module Module1
             ' The return value is set to 0 before anything else, so the early exit and every
             ' exception path both report zero fields.
             mGetParam = 0  '' 20200701
-            StM = pMsg
 
             lCount = 0
             v1 = ""
             v2 = ""
             ' Replies of four characters or fewer return 0. A five-character reply also returns 0,
             ' because the loop below then has no iterations.
-            If Len(StM) <= 4 Then Exit Function
+            If Len(pMsg) <= 4 Then Exit Function
             ' i = 1 reads character 6, so the loop covers characters 6 to Len. For example, five
             ' header characters followed by "12,3,45" and CR give 3, with pParam = {12, 3, 45}.
-            For i = 1 To Len(StM) - 5
+            For i = 1 To Len(pMsg) - 5
                 v2 = Mid(pMsg, 5 + i, 1)
                 If v2 = "," Then
                     ' Val turns an empty or non-numeric field into 0, so ",," stores a 0 rather
@@ -429,21 +427,19 @@ Partial Module Module1
     Public Function mGetParamString(ByVal pMsg As String,
                                  ByRef pParamString() As String) As Integer
 
-        Dim StM As String
         Dim lCount As Integer
         Dim i As Integer
         Dim v1 As String
         Dim v2 As String
 
         mGetParamString = 0  '' 20200701
-        StM = pMsg
 
         lCount = 0
         v1 = ""
         v2 = ""
-        If Len(StM) <= 4 Then Exit Function
+        If Len(pMsg) <= 4 Then Exit Function
 
-        For i = 1 To Len(StM) - 5
+        For i = 1 To Len(pMsg) - 5
             v2 = Mid(pMsg, 5 + i, 1)
             If v2 = "," Then
                 pParamString(lCount) = v1

@@ -263,8 +263,7 @@ Friend Class TransmissionChannelDataGridView
 
     Private Sub ReceiveCellEnabled(RowIndex As Integer)
 
-        Dim FalseFlag As Boolean = True
-        If FalseFlag = Me.CellCheckFlag(Me, 2, True) Then
+        If Me.CellCheckFlag(Me, 2, True) Then
             DataGridViewCheckBox_Refresh(Me, 2, RowIndex, True)
             Me.SetCellState(Me, 2, RowIndex, False)
         End If
@@ -276,8 +275,7 @@ Friend Class TransmissionChannelDataGridView
     ''' </summary>
     Private Sub ReceiveCellEnabled()
 
-        Dim TrueFlag As Boolean = True
-        If TrueFlag = Me.CellCheckFlag(Me, 2, True) Then
+        If Me.CellCheckFlag(Me, 2, True) Then
 
             For row = 0 To (Me.OutputTwistCount - 1)
 

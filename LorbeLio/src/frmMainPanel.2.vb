@@ -557,7 +557,6 @@ EXIT_SUB:
     End Sub
 
     Private Sub 基本設定CToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 基本設定CToolStripMenuItem1.Click
-        Dim fRet As Boolean
 
         Try
             ' Ignored while a send is in progress.
@@ -580,8 +579,7 @@ EXIT_SUB:
                     stDemoFlag = False
                 End If
                 If Not stDemoFlag Then
-                    fRet = mOpen()
-                    If fRet Then
+                    If mOpen() Then
                         mToolStripStatusMsg(Color.Blue, My.Resources.STR000)
                         ' Timeout and GIV flags are reset so the startup queries in
                         ' OpenInitCommand run afresh.

@@ -431,7 +431,6 @@ Partial Public Class frmMainPanel
             Dim b = CType(sender, Button)
             Dim g = e.Graphics
 
-            Dim z = 100
             Dim format = New StringFormat
 
             Select Case Me.LoadMemory
@@ -439,7 +438,7 @@ Partial Public Class frmMainPanel
                     Dim strLabel = My.Resources.Resources.DisplayCrossPointMemory
                     ' Text is measured in a layout width of 100 with the button font, but drawn
                     ' with the form font.
-                    Dim textSize As SizeF = g.MeasureString(strLabel, b.Font, z, format)
+                    Dim textSize As SizeF = g.MeasureString(strLabel, b.Font, 100, format)
                     ' "(Memory)" is drawn just right of the centred button text. Example: width
                     ' 200, text width 80, left padding 3, font size 9 gives x = 100 + 40 + 6 + 18
                     ' = 164, at y = 5.

@@ -138,27 +138,25 @@ Public Class frmVideoEDID
     ''' pNo here is the 0-based row index, unlike SaveMe and SetEdid, which take 1-based numbers.
     ''' </summary>
     Private Function SetEdidData(pNo As Integer) As String
-        Dim cf As Integer
-        cf = pNo
 
         ' Board types 3 and 6 cannot use EDID code 24, so such a port shows "---" whatever the
         ' series.
-        If (gStatus.InWearing(cf \ 4) = 3 Or gStatus.InWearing(cf \ 4) = 6) AndAlso gEDID.EDIDPort(cf).EdidData = 24 Then
+        If (gStatus.InWearing(pNo \ 4) = 3 Or gStatus.InWearing(pNo \ 4) = 6) AndAlso gEDID.EDIDPort(pNo).EdidData = 24 Then
             SetEdidData = "---"
         ElseIf InStr(stGIVMachineName, "DALSAVEL-12UHD") <> 0 Or InStr(stGIVMachineName, "DALSAVEL-32UHD") <> 0 Then
-            SetEdidData = SetEdidUHDSeries(gEDID.EDIDPort(cf).EdidData)
+            SetEdidData = SetEdidUHDSeries(gEDID.EDIDPort(pNo).EdidData)
         Else
             If IsDALSAVEL2Series() Then
-                If gStatus.InWearing((cf) \ 4) <> 4 Then    'Iff 入力boardが未搭載でない
+                If gStatus.InWearing((pNo) \ 4) <> 4 Then    'Iff 入力boardが未搭載でない
                     ' The stored code must appear in DisplayAndValuePairEDIDDataList, because
                     ' First throws InvalidOperationException when no pair has that value.
-                    SetEdidData = DisplayAndValuePairEDIDDataList.First(Function(s) s.Value = gEDID.EDIDPort(cf).EdidData).Key
+                    SetEdidData = DisplayAndValuePairEDIDDataList.First(Function(s) s.Value = gEDID.EDIDPort(pNo).EdidData).Key
                 Else
                     SetEdidData = "---"
                 End If
             Else
-                ' SetEdid expects a 1-based channel, hence cf + 1.
-                SetEdidData = SetEdid(cf + 1, gEDID.EDIDPort(cf).EdidData)
+                ' SetEdid expects a 1-based channel, hence pNo + 1.
+                SetEdidData = SetEdid(pNo + 1, gEDID.EDIDPort(pNo).EdidData)
             End If
         End If
 

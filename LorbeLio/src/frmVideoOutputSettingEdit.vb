@@ -409,7 +409,7 @@ Public Class frmVideoOutputSettingEdit
 
         If InStr(stGIVMachineName, "DALSAVEL-12UHD") = 0 And InStr(stGIVMachineName, "DALSAVEL-32UHD") = 0 Then
             If CmbDeepColor.Enabled = True Then
-                sndMsg = "@SDC," & CStr(gChannelNo) & "," & CInt(CmbDeepColor.SelectedIndex)
+                sndMsg = "@SDC," & CStr(gChannelNo) & "," & CmbDeepColor.SelectedIndex
 
                 If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
             End If
@@ -419,12 +419,12 @@ Public Class frmVideoOutputSettingEdit
         If IsDALSAVEL2Series() Then
 
             ' Mute is always sent on DALSAVEL2, with no Enabled check.
-            sndMsg = "@SAM," & CStr(gChannelNo) & "," & CInt(DalsaVel2SeriesOutputAudioPanel1.OutputMute)
+            sndMsg = "@SAM," & CStr(gChannelNo) & "," & DalsaVel2SeriesOutputAudioPanel1.OutputMute
             If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
 
             If IsScanConverterBoardChannel(gChannelNo) Then
 
-                sndMsg = "@SFA," & CStr(gChannelNo) & "," & CInt(cmbFadeOutIn.SelectedIndex)
+                sndMsg = "@SFA," & CStr(gChannelNo) & "," & cmbFadeOutIn.SelectedIndex
                 If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
 
 
