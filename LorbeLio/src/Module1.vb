@@ -35,12 +35,12 @@ Partial Module Module1
     Public gPresetMemoryMax As Integer = 32         'プリセットメモリ数最大"32"
     Public gCrossPointMemoryMax As Integer = 32     'クロスポイントメモリ数最大"32"
 
-    Public gConnectionMax As Integer = 1     'コネクション数最大"8" ###1099
+    Public gConnectionMax As Integer = 1     'コネクション数最大"8"
     Public gPowerMax As Integer = 2
     Public gFanMax As Integer = 10
     Public gRowMax As Integer = 2            'ステータスウィンドウの行数
 
-    Public gAudioBoardMax As Integer = 1   '@0001 
+    Public gAudioBoardMax As Integer = 1
 
     Public stClient As System.Net.Sockets.TcpClient
     Public stns As System.Net.Sockets.NetworkStream
@@ -82,7 +82,7 @@ Partial Module Module1
     Public stPasswardFlag As Boolean = False  '  パスワードを所持している場合TRUE
     Public stSetPassWardFlag As Boolean = False
 
-    Public stNameFlag As Boolean = False '@0001
+    Public stNameFlag As Boolean = False
     Public stName(NAME_MAX) As String
     Public stCheck(CHECK_MAX) As Boolean
 
@@ -297,7 +297,7 @@ Partial Module Module1
 
     Public Const INPUT_MAX As Integer = 64
     Public Const OUTPUT_MAX As Integer = 64
-    Public Const AUDIO_BOARD_MAX As Integer = 2 '@0001
+    Public Const AUDIO_BOARD_MAX As Integer = 2
     Public Const PRESETMEMORY_MAX As Integer = 64
     Public Const CROSSPOINTMEMORY_MAX As Integer = 64
     Public Const CONNECTION_MAX As Integer = 8
@@ -318,7 +318,7 @@ Partial Module Module1
     ''' </summary>
     Public gMemory(PRESETMEMORY_MAX) As tagMemory
 
-    'キーロック項目 min(0) max(5) @0001
+    'キーロック項目 min(0) max(5)
     Public Const KEYLOCK_ITEM_MAX As Integer = 6
     'Others
     Public gOthers As New tagOthers
