@@ -33,8 +33,10 @@ Partial Module Module1
                     Dim lKeep As Array = lStatus.Clone()
                     If lHeader = "GIS" Then GetInputSignal(lCode, lCh) Else GetMonitorStatus(lCode, lCh)
                     Array.Copy(lKeep, lStatus, lCh - 1)
-                    If lCount = 5 Then gStatus.Input(lCh - 1).Status4 = If(Choose(Val(lParamString(3)) + 1, My.Resources.STR_DISABLE, My.Resources.STR_HDCP1_4, My.Resources.STR_HDCP2_2), "---")
-                    If lCount = 5 Then gStatus.Input(lCh - 1).Status5 = If(lParamString(4) = "-1", "---", Mid(lParamString(4), 1, 2) & "." & Mid(lParamString(4), 3, 2) & " ゜C")
+                    If lCount = 5 Then
+                        gStatus.Input(lCh - 1).Status4 = If(Choose(Val(lParamString(3)) + 1, My.Resources.STR_DISABLE, My.Resources.STR_HDCP1_4, My.Resources.STR_HDCP2_2), "---")
+                        gStatus.Input(lCh - 1).Status5 = If(lParamString(4) = "-1", "---", Mid(lParamString(4), 1, 2) & "." & Mid(lParamString(4), 3, 2) & " ゜C")
+                    End If
                     Exit Sub
                 Case "GDG"
                     ' "@GDG,@BD,o,flag" is read as "@GBD,o,flag".
