@@ -176,6 +176,7 @@ Public Class AudioBoardSettingsEditForm
         cmd = "@GLO"
         buf = mSendMessage(cmd, True, 3000)
         ret = InStr(buf, cmd)
+        Return ret > 0
     End Function
     Private Function GetEmbeddedAudioFromUnit(ByVal pOutputNo As Integer) As Boolean
         Dim cmd As String, buf As String
@@ -184,6 +185,7 @@ Public Class AudioBoardSettingsEditForm
 
         buf = mSendMessage(cmd, True, 3000)
         ret = InStr(buf, cmd)
+        Return ret > 0
     End Function
 
 #End Region
