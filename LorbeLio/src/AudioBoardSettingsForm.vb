@@ -265,9 +265,9 @@ ExitSub:
             grdOutput.FirstDisplayedScrollingRowIndex = iRow2
         End If
 
-        SaveMe(iRow2 + 1)
-
-        MsgBox(My.Resources.STR116, vbInformation)
+        If SaveMe(iRow2 + 1) = True Then
+            MsgBox(My.Resources.STR116, vbInformation)
+        End If
         GoTo ExitSub
 
 ExitSub:
