@@ -107,10 +107,16 @@ Public Class DALSAVEL2SeriesOutputPictureAdjustmentPanel
 
     '------------------------------------------
     Private Sub NumBrightness_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles NumBrightness.KeyUp
-        ' Releasing the arrow clears the flag and sends the brightness value once.
+        ' Releasing the arrow clears the flag and sends the value of the box that was held once.
         If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Then
             NumericEventFlag = False
-            NumBrightness_Event()
+            If sender Is NumGamma Then
+                numGamma_Event()
+            ElseIf sender Is NumR Or sender Is NumG Or sender Is NumB Then
+                numContrast_Event()
+            Else
+                NumBrightness_Event()
+            End If
         End If
     End Sub
 
@@ -192,7 +198,7 @@ Public Class DALSAVEL2SeriesOutputPictureAdjustmentPanel
     '------------------------------------------
     Private Sub numGamma_Event()
         If (LoadFlag = 2) And (NumericEventFlag = False) Then
-            If CSng(NumGamma.Value) <> gInputTiming(gChannelNo - 1).Gamma Then
+            If CInt(NumGamma.Value * 10) <> gInputTiming(gChannelNo - 1).Gamma Then
                 NumGamma.Enabled = False
                 SendOutGamma()
                 NumGamma.Enabled = True
