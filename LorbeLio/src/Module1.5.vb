@@ -51,9 +51,9 @@ Partial Module Module1
                 Case 18
                     Resolution(0) = 720 : Resolution(1) = 480
                 Case 19
-                    Resolution(0) = 720 : Resolution(1) = 768
+                    Resolution(0) = 720 : Resolution(1) = 576
                 Case 20
-                    Resolution(0) = 720 : Resolution(1) = 768
+                    Resolution(0) = 720 : Resolution(1) = 576
                 Case 21
                     Resolution(0) = 1280 : Resolution(1) = 720
                 Case 22
