@@ -489,20 +489,21 @@ Partial Module Module1
             ' The host must answer ping before any TCP connect is tried. There are at most four
             ' attempts with a 500 ms timeout each, so about 2 s in the worst case.
             While (True)
-                Dim ping As System.Net.NetworkInformation.Ping = New System.Net.NetworkInformation.Ping()
-                If (ping.Send(strIP, 500).Status = System.Net.NetworkInformation.IPStatus.Success) Then
-                    System.Diagnostics.Trace.WriteLine(strIP & ":" & "○")
+                Using ping As System.Net.NetworkInformation.Ping = New System.Net.NetworkInformation.Ping()
+                    If (ping.Send(strIP, 500).Status = System.Net.NetworkInformation.IPStatus.Success) Then
+                        System.Diagnostics.Trace.WriteLine(strIP & ":" & "○")
 
-                    Exit While
-                Else
-                    System.Diagnostics.Trace.WriteLine(strIP & ":" & "×")
-                    ' Count is checked before it is incremented, so the fourth failed ping returns
-                    ' False with no socket opened.
-                    If (Count > 2) Then
-                        Exit Function
+                        Exit While
+                    Else
+                        System.Diagnostics.Trace.WriteLine(strIP & ":" & "×")
+                        ' Count is checked before it is incremented, so the fourth failed ping returns
+                        ' False with no socket opened.
+                        If (Count > 2) Then
+                            Exit Function
+                        End If
+                        Count = Count + 1
                     End If
-                    Count = Count + 1
-                End If
+                End Using
             End While
 
             ' The TcpClient constructor connects synchronously. A refused or unreachable port
