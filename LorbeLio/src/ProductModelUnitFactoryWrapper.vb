@@ -395,9 +395,9 @@ Public Class ProductModelUnitFactoryWrapper
         Dim count = IIf(GetModel = BRIVIRIO.ProductModel.DALSAVEL_S64 Or GetModel = BRIVIRIO.ProductModel.DALSAVEL_S64U, 64, 32)
         Dim max = 12
         For j = 1 To count
-            ' Lip sync is sent only while j + 1 <= 12, so only slots 1 to 11 get OUTPUT_LIP_SYNC.
+            ' Lip sync is sent only while j <= 12, so only slots 1 to 12 get OUTPUT_LIP_SYNC.
             ' De-embedded audio is sent for every slot up to count.
-            If j + 1 <= max Then
+            If j <= max Then
                 dispatcher.Dispatch(String.Format("{0},{1},OUTPUT_LIP_SYNC,{2}", unit.ProductID, prefix1, j), AudioSlotBoardStatus.OutputLipSync(j - 1))
             End If
 
