@@ -372,7 +372,7 @@ Public Class frmBmpList
             If col <> -1 Then
                 grdOutput.FirstDisplayedScrollingRowIndex = col
             Else
-                grdOutput.FirstDisplayedScrollingRowIndex = gChannelNo - 1
+                grdOutput.FirstDisplayedScrollingRowIndex = colR
             End If
         Catch ex As Exception
             Console.Write(ex.Message)
