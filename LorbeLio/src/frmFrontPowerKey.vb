@@ -151,13 +151,14 @@ Public Class frmFrontPowerKey
                     If InStr(stGIVMachineName, "DALSAVEL-16") = 0 Then
                         stMessage = "@GDS"
                         If InStr(mSendMessage(stMessage, True, 3000), stMessage) = 0 Then
+                            stTimerFlag = False
                             Exit Sub
                         End If
                     End If
                     DisplayFrontPowerKey(gStatus.FrontPowerKey)
-                    stTimerFlag = False
                 End If
             End If
+            stTimerFlag = False
         End If
     End Sub
 
