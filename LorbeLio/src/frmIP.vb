@@ -275,6 +275,7 @@ Public Class frmIP
                 End If
             End If
 
+            SwitchFlg = False
             _SCommand = "@S-R"
             For i As Integer = 0 To OutputTwistCount - 1
                 If TypeOf grdLANTransmission.Item(2, i).Value Is Boolean Then
