@@ -99,6 +99,9 @@ Partial Public Class frmMainPanel
                 Call frmPassward.ShowDialog()
                 Call frmPassward.Dispose()
                 If stSetPassWardFlag = False Then
+                    If stDemoFlag = False Then
+                        mfrmLedViewShow()
+                    End If
                     Exit Sub
                 End If
             End If
@@ -446,14 +449,18 @@ Partial Public Class frmMainPanel
     Private Sub ToolStripMenuOption_Click(sender As Object, e As EventArgs) Handles ToolStripMenuOption.Click
         Try
 
-            ' The connection is closed before the password check. A failed check exits with it
-            ' still closed.
+            ' The connection is closed before the password check. A failed check reopens it
+            ' before exiting.
             If stDemoFlag = False Then
                 mClose()
                 mfrmLedViewClose()
             End If
 
             If CheckPasswardConf() = False Then
+                If stDemoFlag = False Then
+                    mfrmLedViewShow()
+                    mOpen()
+                End If
                 Exit Sub
             End If
 
