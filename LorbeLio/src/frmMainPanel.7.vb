@@ -68,7 +68,7 @@ Partial Public Class frmMainPanel
 
                 ' With no connection, the data load runs on a worker thread and the dialog opens
                 ' from the completion handler.
-                AddHandler mWorker.DoWork, New DoWorkEventHandler(AddressOf LoadOutputTiming)
+                AddHandler mWorker.DoWork, Sub(workSender As Object, workArgs As DoWorkEventArgs) workArgs.Result = LoadOutputTiming()
                 AddHandler mWorker.RunWorkerCompleted, AddressOf OutThread_RunworkerCompleted
                 ' In demo mode the worker never starts, so the dialog never opens on this path.
                 If stDemoFlag = False Then mWorker.RunWorkerAsync()
@@ -93,6 +93,9 @@ Partial Public Class frmMainPanel
             pnlLoadPresetMemory.Enabled = True
             ' A failed load shows no dialog and leaves the connection and LED view as they were.
             If e.Error IsNot Nothing Then
+                Exit Sub
+            End If
+            If TypeOf e.Result Is Boolean AndAlso Not CBool(e.Result) Then
                 Exit Sub
             End If
             mClose()
