@@ -344,6 +344,7 @@ STR_EDIT:
 
         If MsgBox(My.Resources.STR034,
                   MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Cancel Then
+            mClose()
             Exit Sub
         End If
 
@@ -394,7 +395,7 @@ ST_SETTING:
 
         ' Here the reply is searched for inside the sent command, the other way round from
         ' LoadPreset. No match closes the connection and returns False.
-        If InStr(stCMD, stResult) = 0 Then
+        If stResult = "" OrElse InStr(stCMD, stResult) = 0 Then
             mClose()
             Exit Function
         End If
