@@ -52,6 +52,7 @@ Public Class frmRestore
                             ProgressBar1.Refresh()
                         End If
                     Else
+                        Call mClose()
                         pnl.Visible = False
                         Exit Function
                     End If
