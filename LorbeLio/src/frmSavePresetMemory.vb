@@ -69,9 +69,10 @@ Public Class frmSavePresetMemory
         SendMessage = "@SPM," & pNo
         ReceiveMessage = mSendMessage(SendMessage, True, 3000)
 
-        ' The save counts as done only when the reply text occurs inside the sent command.
+        ' The save counts as done only when the reply text is not empty and occurs inside the sent
+        ' command.
         ' Otherwise no message is shown and the dialog stays open so another slot can be tried.
-        If InStr(SendMessage, ReceiveMessage) Then
+        If ReceiveMessage <> "" AndAlso InStr(SendMessage, ReceiveMessage) Then
             MsgBox(My.Resources.STR038, MsgBoxStyle.Information, My.Resources.STR_PRESET_MEMORY & " " & pNo)
             Me.Close()
         End If
