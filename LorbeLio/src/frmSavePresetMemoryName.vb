@@ -130,9 +130,13 @@ Public Class frmSavePresetMemoryName
         Try
             ' Skips selection while the form is still loading.
             If LoadFlag <> 2 Then Exit Sub
-            ' Relies on the NumericUpDown's second child being its edit box; any failure is
-            ' ignored.
-            CType(ActiveControl.Controls(1), TextBox).SelectAll()
+            ' Selects the TextBox itself, or the NumericUpDown's second child, its edit box; any
+            ' failure is ignored.
+            If TypeOf ActiveControl Is TextBox Then
+                CType(ActiveControl, TextBox).SelectAll()
+            Else
+                CType(ActiveControl.Controls(1), TextBox).SelectAll()
+            End If
         Catch ex As Exception
         End Try
 
