@@ -816,14 +816,15 @@ Abort_Timer:
             ' commands at the same time.
             Timer1.Enabled = False
             If mLoadStatus(True) = False Then
+                Timer1.Enabled = True
                 Me.Enabled = True
             Else
                 Call DisplayFan()
                 Call DisplayPower()
 
-                ' The grids that only exist with the power key on are refreshed only when it reads
-                ' 1.
-                If stFrontPowerkey = 1 Or gStatus.FrontPowerKey = 1 Then
+                ' The grids that only exist with the power key on are refreshed only when both the
+                ' load-time copy and the live value read 1.
+                If stFrontPowerkey = 1 And gStatus.FrontPowerKey = 1 Then
                     Call DisplayBoardInput()
                     Call DisplayBoardOutput()
                     Call DisplayInput()
@@ -842,6 +843,9 @@ Abort_Timer:
                 Timer1.Enabled = False
             End If
         Catch ex As Exception
+            Console.WriteLine(ex.Message)
+            Timer1.Enabled = Not gTimeOutFlag
+            Me.Enabled = True
         End Try
 
     End Sub
