@@ -75,6 +75,7 @@ Public Class frmVideoEDID
                     ' A reply counts as accepted only when it contains the whole command just
                     ' sent.
                     If InStr(mSendMessage(stR, True, 3000), stR) = 0 Then
+                        mClose()
                         Exit Function
                     End If
                 Else
@@ -122,6 +123,7 @@ Public Class frmVideoEDID
                 If IsDALSAVEL2Series Then
                     stR = "@SHZ," & pNo & "," & gEDID.EDIDPort(pNo - 1).FrameRate
                     If InStr(mSendMessage(stR, True, 3000), stR) = 0 Then
+                        mClose()
                         Exit Function
                     End If
                 End If
@@ -672,8 +674,9 @@ Public Class frmVideoEDID
         End If
 
         ' SaveMe takes the 1-based input number.
-        SaveMe(SelectCellCount + 1)
-        MsgBox(My.Resources.STR116, MsgBoxStyle.Information, Nothing)
+        If SaveMe(SelectCellCount + 1) = True Then
+            MsgBox(My.Resources.STR116, MsgBoxStyle.Information, Nothing)
+        End If
 
     End Sub
 
