@@ -168,7 +168,7 @@ Public Class frmVideoEDIDEdit
 
             ' The reply must contain the full sent command, for example "@SDI,3,1", or the step
             ' counts as failed.
-            If (InStr(mSendMessage(SData, True, 3000), SData) = 0) Then GoTo ErrExit
+            If (InStr(mSendMessage(SData, True, 3000), SData) = 0) Then mClose() : GoTo ErrExit
 
             ' Skipped when no external channel is selected, either because the stored one was not
             ' listed or because no channel passed the checks at load.
@@ -176,7 +176,7 @@ Public Class frmVideoEDIDEdit
                 ' Sends the output channel number held at the selected position, not the combo
                 ' position.
                 SData = "@SEC," & gChannelNo & "," & stChannel(cmbExtCh.SelectedIndex)
-                If (InStr(mSendMessage(SData, True, 3000), SData) = 0) Then GoTo ErrExit
+                If (InStr(mSendMessage(SData, True, 3000), SData) = 0) Then mClose() : GoTo ErrExit
             End If
 
             SData = "@SDI," & gChannelNo & "," & cmbDeepColor.SelectedIndex
@@ -211,7 +211,7 @@ Public Class frmVideoEDIDEdit
             ' as the value.
             If (IsDALSAVEL2Series()) Then
                 SData = "@SHZ," & gChannelNo & "," & cmbFrameRate.SelectedIndex
-                If (InStr(mSendMessage(SData, True, 3000), SData) = 0) Then GoTo ErrExit
+                If (InStr(mSendMessage(SData, True, 3000), SData) = 0) Then mClose() : GoTo ErrExit
             End If
 
             mClose()
@@ -362,8 +362,8 @@ ErrExit:
         Else
             stAudioFormat(0, 5) = 7     ' 192Khz
         End If
-        ' Set for both branches, so the lookup searches six entries in either case.
-        stAudioCount(0) = 6
+        ' Set for both branches, so the lookup searches every entry filled above.
+        stAudioCount(0) = If(IsDALSAVEL2Series(), 7, 6)
         stAudioFormat(1, 0) = 0
         stAudioFormat(1, 1) = 1
         stAudioFormat(1, 2) = 2
