@@ -79,7 +79,7 @@ Public Class frmVideoInputSetting
                 ' @SIG is addressed by board number, not port number, so the 1-based port is
                 ' turned into a 1-based board: port 6 gives Fix(5 / 4) + 1 = 2.
                 Dim Chnnel As Double = Fix((pNo - 1) / 4) + 1
-                str = "@SIG," & Chnnel & "," & gInput.InputPort(pNo - 1).SDIInputGearBoxMode
+                str = "@SIG," & Chnnel & "," & gInput.InputPort(Fix((pNo - 1) / 4)).SDIInputGearBoxMode
                 If InStr(mSendMessage(str, True, 3000), str) = 0 Then
                     mClose()
                     Exit Function
