@@ -263,7 +263,8 @@ Public Class frmVideoInputSettingEdit
                 MsgBox(My.Resources.Resources.STR160, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
                 SdiInputSettingPanel1.SelectsInvalidSDIInputGroup()
 
-                Return True
+                mClose()
+                Return False
             End If
 
             'Equalizer Setting
@@ -517,7 +518,7 @@ Public Class frmVideoInputSettingEdit
 
         'Devices of DALSAVEL2 series check.
         '3G/HD/SD-SDI Extension Unit or Quad 3G-SDI Input Unit
-        If IsDALSAVEL2Series() And gStatus.OutWearing(Row \ 4) = 108 Then
+        If IsDALSAVEL2Series() And gStatus.InWearing(Row \ 4) = 108 Then
             grpSignalCheck.Enabled = False
         End If
 
