@@ -406,6 +406,7 @@ Public Class frmVideoInputTiming
             Next
             WkString = "@GII"
             If InStr(mSendMessage(WkString, True, 3000), WkString) = 0 Then
+                TimerEventFlag = False
                 Exit Sub
             End If
             For I = 0 To gInputChannelMax - 1
