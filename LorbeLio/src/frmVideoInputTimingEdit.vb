@@ -480,7 +480,9 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
         DropOpenFlag = False
         ' Sends even when the selection did not change, because this path has no check against the
         ' stored Aspect.
-        SendAspect()
+        If SendAspect() = False Then
+            ToolStripInputTimingEdit()
+        End If
     End Sub
     Private Sub cmbAspect_MouseWheel(sender As Object, e As MouseEventArgs) Handles cmbAspect.MouseWheel
         CType(e, HandledMouseEventArgs).Handled = True
@@ -746,7 +748,7 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
     Private Sub NumGamma_Event()
         If LoadFlag <> 2 Then Exit Sub
         If NumericEventFlag = True Then Exit Sub
-        If CType(NumGamma.Value, Single) = gInputTiming(gChannelNo - 1).Gamma Then Exit Sub
+        If CType(NumGamma.Value * 10, Single) = gInputTiming(gChannelNo - 1).Gamma Then Exit Sub
 
         'タイムアウトコントロール
         NumGamma.Enabled = False
@@ -930,11 +932,13 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
     Private Function SendInputCmd(ByVal wMsg As String) As Boolean
         Dim ret As Boolean = False
         Dim str_grep As String
+        Dim opened As Boolean = False
 
         Try
             If mOpen() = False Then
                 Exit Function
             End If
+            opened = True
 
             str_grep = mSendMessage(wMsg, True, 3000)
 
@@ -947,6 +951,8 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
             mClose()
         Catch ex As Exception
             Console.Write("SendInputCmd Error!:" & ex.Message & vbCrLf)
+            If opened Then mClose()
+            Return False
         End Try
         ' Marks that a setting was sent from this dialog.
         gSetFlag(TASK_INPUTTIMING_EDIT) = True
