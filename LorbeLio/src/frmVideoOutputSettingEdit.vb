@@ -354,12 +354,12 @@ Public Class frmVideoOutputSettingEdit
 
         If mOpen() = False Then Exit Function
 
-        ' When the SDI output group is invalid, nothing is sent. The offending group is selected
-        ' and True is returned, so callers treat the save as succeeded.
+        ' When the SDI output group is invalid, nothing is sent. The offending group is selected,
+        ' the link is closed and False is returned.
         If (Is12GSDIFirmVersion() And gStatus.OutWearing((gChannelNo - 1) \ 4) = ModuleType.MULTI_12G_SDI_OUT_BOARD) AndAlso OutputSDISettingsPanel1.IsInvalidSDIOutputGroup Then
             MsgBox(My.Resources.STR160, MsgBoxStyle.Critical)
             OutputSDISettingsPanel1.SelectsInvalidSDIOutputGroup()
-            SaveMe = True
+            mClose()
             Exit Function
         End If
 
@@ -371,19 +371,19 @@ Public Class frmVideoOutputSettingEdit
              And InStr(stGIVMachineName, "DALSAVEL-S08U") = 0 And InStr(stGIVMachineName, "DALSAVEL-S64U") = 0 Then
             If cmbEqualizer.Enabled = True Then
                 sndMsg = "@SEQ," & CStr(gChannelNo) & "," & cmbEqualizer.SelectedIndex
-                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
             End If
         End If
 
         If cmbOutputMode.Enabled = True Then
             sndMsg = "@SDM," & CStr(gChannelNo) & "," & cmbOutputMode.SelectedIndex
-            If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+            If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
         End If
 
 
         If cmbHDMI.Enabled = True Then
             sndMsg = "@SHM," & CStr(gChannelNo) & "," & cmbHDMI.SelectedIndex
-            If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+            If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
         End If
 
 
@@ -396,13 +396,13 @@ Public Class frmVideoOutputSettingEdit
                 itemp = numCount.Value
             End If
             sndMsg = "@SMK," & CStr(gChannelNo) & "," & CStr(itemp)
-            If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+            If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
         End If
 
         If IsDALSAVEL2Series() = False Then
             If cmbAudioDigitalOut.Enabled = True Then
                 sndMsg = "@SDO," & CStr(gChannelNo) & "," & cmbAudioDigitalOut.SelectedIndex
-                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
             End If
         End If
 
@@ -411,7 +411,7 @@ Public Class frmVideoOutputSettingEdit
             If CmbDeepColor.Enabled = True Then
                 sndMsg = "@SDC," & CStr(gChannelNo) & "," & CmbDeepColor.SelectedIndex
 
-                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
             End If
         End If
 
@@ -420,38 +420,38 @@ Public Class frmVideoOutputSettingEdit
 
             ' Mute is always sent on DALSAVEL2, with no Enabled check.
             sndMsg = "@SAM," & CStr(gChannelNo) & "," & DalsaVel2SeriesOutputAudioPanel1.OutputMute
-            If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+            If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
 
             If IsScanConverterBoardChannel(gChannelNo) Then
 
                 sndMsg = "@SFA," & CStr(gChannelNo) & "," & cmbFadeOutIn.SelectedIndex
-                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
 
 
                 ' Sends the bound value, not the index. DirectCast relies on ValueMember "Value"
                 ' holding an Integer.
                 sndMsg = "@SEN," & CStr(gChannelNo) & "," & DirectCast(cmbHDCP.SelectedValue, Integer)
-                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
 
                 sndMsg = "@SLO," & CStr(gChannelNo) & "," & CStr(DalsaVel2SeriesOutputAudioPanel1.LipSync)
-                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
             End If
 
             If IsAudioBoardFarmVersion() Then
                 sndMsg = "@SAS," & CStr(gChannelNo) & "," & DalsaVel2SeriesOutputAudioPanel1.EmbeddedAudio
-                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
             End If
 
 
             If IsNoSignalCommandFirmVersion() Then
                 sndMsg = "@SUY," & CStr(gChannelNo) & "," & DalsaVel2SeriesV300AddOutputSettingsMenuPanel1.SyncOutput
-                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
 
                 ' Video output is sent only for scan-converter channels that are not on a multi
                 ' board.
                 If Not IsMultiBoardChannel(gChannelNo) And IsScanConverterBoardChannelInDALSAVEL2Series(gChannelNo) Then
                     sndMsg = "@SBO," & CStr(gChannelNo) & "," & DalsaVel2SeriesV300AddOutputSettingsMenuPanel1.VideoOutput
-                    If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then Exit Function
+                    If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then mClose() : Exit Function
                 End If
             End If
 
