@@ -749,7 +749,7 @@ Partial Public Class frmMainPanel
                 bskBackThread.WorkerReportsProgress = True
 
                 'add handler
-                AddHandler bskBackThread.DoWork, AddressOf LoadInputTiming
+                AddHandler bskBackThread.DoWork, Sub(workSender As Object, workArgs As System.ComponentModel.DoWorkEventArgs) workArgs.Result = LoadInputTiming()
                 AddHandler bskBackThread.RunWorkerCompleted, AddressOf InThread_RunworkerCompleted
 
                 MenuStrip1.Enabled = False
@@ -775,7 +775,7 @@ Partial Public Class frmMainPanel
     ''' <summary>
     ''' Called on the UI thread that started the worker, so controls and dialogs can be used
     ''' directly. Controls are re-enabled in both outcomes, and the dialog opens only when the load
-    ''' raised no error.
+    ''' raised no error and returned True.
     ''' </summary>
     Private Sub InThread_RunworkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
 
@@ -785,7 +785,7 @@ Partial Public Class frmMainPanel
             grpAll.Enabled = True
             pnlLoadPresetMemory.Enabled = True
 
-            If e.Error IsNot Nothing Then
+            If e.Error IsNot Nothing OrElse Not CBool(e.Result) Then
                 'error
             Else
                 Call mClose()
