@@ -667,9 +667,13 @@ Public Class frmPresetMemoryEdit
     Private Sub MyControlSelect_Enter()
         Try
             If LoadFlag <> SubFormLoadFlag.Loaded Then Exit Sub
-            ' Selects all text only when the active control's second child is a TextBox, as in an
-            ' up-down control. For other controls the cast raises an exception, which is ignored.
-            CType(Me.ActiveControl.Controls(1), TextBox).SelectAll()
+            ' Selects all text of a TextBox, or of an up-down control's second child. For other
+            ' controls the cast raises an exception, which is ignored.
+            If TypeOf Me.ActiveControl Is TextBox Then
+                CType(Me.ActiveControl, TextBox).SelectAll()
+            Else
+                CType(Me.ActiveControl.Controls(1), TextBox).SelectAll()
+            End If
         Catch ex As Exception
             'Do nothing
         End Try

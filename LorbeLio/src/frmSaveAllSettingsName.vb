@@ -160,9 +160,9 @@ Public Class frmSaveAllSettingsName
         Try
             If LoadFlag <> 2 Then Exit Sub
 
-            ' Expects the active control's second child to be a TextBox, as inside the
+            ' Expects a TextBox, or an active control whose second child is a TextBox, as inside the
             ' NumericUpDown.
-            Dim txb As TextBox = CType(Me.ActiveControl.Controls(1), TextBox)
+            Dim txb As TextBox = If(TypeOf Me.ActiveControl Is TextBox, CType(Me.ActiveControl, TextBox), CType(Me.ActiveControl.Controls(1), TextBox))
             txb.SelectAll()
 
         Catch ex As Exception
