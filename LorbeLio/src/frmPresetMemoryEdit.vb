@@ -219,10 +219,10 @@ Public Class frmPresetMemoryEdit
             ' The connection is closed right after the single send, whatever the reply.
             mClose()
 
-            ' InStr returns the 1-based position of the reply inside stCommand, and any nonzero
-            ' position counts as success. Only then are the change flag and Apply cleared and the
+            ' InStr returns the 1-based position of the reply inside stCommand, and a nonempty reply at
+            ' any nonzero position counts as success. Only then are the change flag and Apply cleared and the
             ' preset marked as set.
-            If InStr(stCommand, Message) Then
+            If Message <> "" AndAlso InStr(stCommand, Message) Then
                 mClearDiffFlag(DiffFlag, btnApply)
                 gSetFlag(SettingFlags.PresetMemory) = True
                 SaveMe = True
