@@ -22,7 +22,7 @@ namespace BRIVIRIO.IO
                 if (hostName == null) { throw new ArgumentNullException(); }
 
                 //　Ping を実行
-                var p = new Ping();
+                using var p = new Ping();
                 // Waits at most 500 ms for each reply.
                 var reply = p.Send(hostName, 500);
 
