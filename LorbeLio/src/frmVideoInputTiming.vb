@@ -590,7 +590,7 @@ Public Class frmVideoInputTiming
             If WkSelectRowRoll <> -1 Then
                 grdInput.FirstDisplayedScrollingRowIndex = WkSelectRowRoll
             Else
-                grdInput.FirstDisplayedScrollingRowIndex = gChannelNo - 1
+                grdInput.FirstDisplayedScrollingRowIndex = WkSelectRow
             End If
         End If
     End Sub
