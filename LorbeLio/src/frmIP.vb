@@ -252,7 +252,7 @@ Public Class frmIP
             End If
         End If
 
-        ' The LAN channel lists are sent only over serial with LAN transmission available. This
+        ' The LAN channel lists are sent only over LAN with LAN transmission available. This
         ' matches the only case in which LoadMe subscribes grdLANTransmission.
         If IsEnableLANTransmissionMode And Not stConnectFlag Then
 
@@ -353,7 +353,7 @@ Public Class frmIP
         'パリティー
         cmbParity.SelectedIndex = gPort.ComPort.ParityBit
 
-        ' Over serial, the serial group is editable. The LAN group stays disabled unless LAN
+        ' Over LAN, the serial group is editable. The LAN group stays disabled unless LAN
         ' transmission is available, and even then only its transmission part is enabled.
         If Not stConnectFlag Then
             'LAN未接続状態
@@ -378,7 +378,7 @@ Public Class frmIP
 
                 grpLAN.Enabled = True
 
-                ' The address, port and timeout controls are switched off, so over serial only the
+                ' The address, port and timeout controls are switched off, so over LAN only the
                 ' LAN transmission settings can be edited.
                 DisableLANAddressControls()
 
