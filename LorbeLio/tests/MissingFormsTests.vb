@@ -175,6 +175,10 @@ Public Class MissingFormsTests
                                    Sub(ed)
                                        ed.cmbAspect.SelectedIndex = 5
                                        ed.NumBackG.Value = 77
+                                       Dim p = ed.DalsaVel2SeriesOutputPictureAdjustmentPanel1
+                                       StandIn.Invoke(p, "NumBrightness_KeyDown", p.NumGamma, New KeyEventArgs(Keys.Up))
+                                       p.NumGamma.Value = 2.5D
+                                       StandIn.Invoke(p, "NumBrightness_KeyUp", p.NumGamma, New KeyEventArgs(Keys.Up))
                                        strip = ed.OutputTimingStrip.Text
                                        ed.Close()
                                    End Sub)
@@ -189,6 +193,7 @@ Public Class MissingFormsTests
                        StandIn.Invoke(main, "LoadOutputTiming")
                        Assert.Equal(5, gOutputTiming(0).Aspect)
                        Assert.Equal(77, gOutputTiming(0).BackColorG)
+                       Assert.Equal("25", s.Values("@GGM,1")(0))
                    End Using
                End Sub)
     End Sub

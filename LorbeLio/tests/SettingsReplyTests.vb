@@ -152,10 +152,25 @@ Public Class SettingsReplyTests
     End Sub
 
     <Fact>
+    Public Sub StatusRefreshAfterPowerKeyTurnsOnKeepsFormUsable()
+        Job(Sub(s, main)
+                s.Ask("@SDS,0")
+                Assert.True(mLoadStatus(True))
+                Dim st As New frmStatus
+                st.Show()
+                st.Timer1.Enabled = False
+                s.Ask("@SDS,1")
+                StandIn.Click(st, "btnRefresh")
+                Assert.True(st.Enabled)
+            End Sub, "DALSAVEL-32")
+    End Sub
+
+    <Fact>
     Public Sub Job2_InputSettingsEditCopyReset()
         Job(Sub(s, main)
                 s.Ask("@SDT,1,5,2,5")
                 s.Ask("@SHE,1,2")
+                s.Ask("@SIG,2,3")
                 Assert.True(StandIn.Invoke(main, "LoadInput"))
                 Dim l As New frmVideoInputSetting
                 l.Show()
@@ -169,6 +184,10 @@ Public Class SettingsReplyTests
                 Press(l.grdInput, 2, l.btnPaste)
                 Press(l.grdInput, 1, l.btnDelete)
                 Assert.Equal("0,1,0|5,10,5", Row(s, "@GHE", 0, 3) & "|" & Row(s, "@GDT", 0, 3))
+                s.Ask("@SIG,2,1")
+                Press(l.grdInput, 4, l.btnCopy)
+                Press(l.grdInput, 5, l.btnPaste)
+                Assert.Equal("3", s.Values("@GIG")(1))
             End Sub)
     End Sub
 
@@ -253,7 +272,12 @@ Public Class SettingsReplyTests
                 Next
                 Assert.True(StandIn.Invoke(ed, "SaveMe"))
             End Sub,
-            Sub(ed, l) Assert.Equal(combos.Select(Function(c) c.Text), Enumerable.Range(5, 9).Select(Function(i) CStr(l.grdEdid.Item(i, 0).Value))))
+            Sub(ed, l)
+                Assert.Equal(combos.Select(Function(c) c.Text), Enumerable.Range(5, 9).Select(Function(i) CStr(l.grdEdid.Item(i, 0).Value)))
+                Dim again As New frmVideoEDIDEdit
+                again.Show()
+                Assert.Equal(ed.cmbFreq1.Text, again.cmbFreq1.Text)
+            End Sub)
     End Sub
 
     <Fact>
@@ -288,6 +312,9 @@ Public Class SettingsReplyTests
                 Press(l.grdOutput, 2, l.btnPaste)
                 Press(l.grdOutput, 3, l.btnDelete)
                 Assert.Equal("50,50,0|5,1", Row(s, "@GLO", 33, 3) & "|" & s.Values("@GAS,303")(0) & "," & s.Values("@GAS,304")(0))
+                s.Ask("@SAS,302,7")
+                ed.UpdateDisplay()
+                Assert.Equal(7, ed.cmbEmbeddedAudio.SelectedValue)
             End Sub)
     End Sub
 
@@ -302,6 +329,7 @@ Public Class SettingsReplyTests
                 f.numSub4.Value = 128
                 f.cmbBps.SelectedIndex = 2
                 Confirmed(Sub() f.RadioTrandmissionMode.Checked = True)
+                f.grdLANTransmission.Item(1, 0).Value = True
                 Assert.True(StandIn.Invoke(f, "SendMe"))
                 Assert.Equal("128|2|1", s.Values("@GSB")(3) & "|" & s.Values("@GCT")(0) & "|" & s.Values("@G+S")(0))
             End Sub)
