@@ -92,10 +92,7 @@ Partial Public Class frmMainPanel
             grpAll.Enabled = True
             pnlLoadPresetMemory.Enabled = True
             ' A failed load shows no dialog and leaves the connection and LED view as they were.
-            If e.Error IsNot Nothing Then
-                Exit Sub
-            End If
-            If TypeOf e.Result Is Boolean AndAlso Not CBool(e.Result) Then
+            If e.Error IsNot Nothing OrElse Not CBool(e.Result) Then
                 Exit Sub
             End If
             mClose()
