@@ -932,13 +932,11 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
     Private Function SendInputCmd(ByVal wMsg As String) As Boolean
         Dim ret As Boolean = False
         Dim str_grep As String
-        Dim opened As Boolean = False
 
         Try
             If mOpen() = False Then
                 Exit Function
             End If
-            opened = True
 
             str_grep = mSendMessage(wMsg, True, 3000)
 
@@ -951,7 +949,7 @@ Window:=System.Security.Permissions.UIPermissionWindow.AllWindows)>
             mClose()
         Catch ex As Exception
             Console.Write("SendInputCmd Error!:" & ex.Message & vbCrLf)
-            If opened Then mClose()
+            mClose()
             Return False
         End Try
         ' Marks that a setting was sent from this dialog.
