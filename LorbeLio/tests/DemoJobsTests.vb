@@ -154,7 +154,8 @@ Public Class DemoJobsTests
                    End With
                    Dim ended = False
                    OnForm(Of frmConnect)(Sub(c) c.Cancel_Button.PerformClick())
-                   OnForm(Function(x) TypeOf x Is frmMainPanel AndAlso CType(x, frmMainPanel).LoadFlag = 2,
+                   ' The first paint starts the poll timer after DisplayMe; acting earlier runs inside DisplayMe's DoEvents, where Mono loses the Exit's quit message.
+                   OnForm(Function(x) TypeOf x Is frmMainPanel AndAlso CType(x, frmMainPanel).LoadFlag = 2 AndAlso CType(x, frmMainPanel).Timer1.Enabled,
                           Sub(x)
                               Dim f As frmMainPanel = x
                               f.btnAudio.PerformClick()
