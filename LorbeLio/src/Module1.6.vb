@@ -10,7 +10,7 @@ Partial Module Module1
         Dim text4 As String
         ' Holds the six characters of the current code. Every iteration overwrites slots 0 to 5
         ' before reading them, so nothing carries over between inputs.
-        Dim array(mParam.Length) As String
+        Dim array(5) As String
 
         Try
             For i As Integer = 0 To mParamLength - 1

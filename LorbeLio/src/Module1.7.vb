@@ -20,7 +20,7 @@ Partial Module Module1
     Function GetMonitorStatus(ByVal mParam() As String, Optional ByVal mParamLength As Integer = 0) As Boolean
 
         Dim iIndex As Integer
-        Dim aryBuf(mParam.Length) As String
+        Dim aryBuf(4) As String
 
         Try
             For iIndex = 0 To mParamLength - 1

@@ -38,6 +38,17 @@ Public Class SettingsReplyTests
         Assert.Equal("old", gStatus.Monitor(1).Status1)
     End Sub
 
+    <Fact>
+    Public Sub CodeListShorterThanACodeIsDecoded()
+        UseModel("DALSAVEL-S32", "1.10.00")
+        gStatus.Input(0) = New tagInputStatus With {.Status2 = "old"}
+        gStatus.Monitor(0) = New tagMonitorStatus With {.Status2 = "old"}
+        GetInputSignal({"H04C23"}, 1)
+        GetMonitorStatus({"02004"}, 1)
+        Assert.Equal("1920x1080p @ 59.94/60Hz", gStatus.Input(0).Status2)
+        Assert.Equal("HDCP OK", gStatus.Monitor(0).Status2)
+    End Sub
+
     ' Bitmap position: one list before firmware 1.01, four slots per output from 1.01 on.
     <Theory>
     <InlineData("1.00.00", "@GZP", "3", 0, 3)>
