@@ -425,7 +425,7 @@ Public Class frmBmpList
             If IsBitmap4FarmVersion() Then
                 For index = 0 To 3
                     buf = index + 1
-                    msg = "@SBT," & pNo & "," & buf & "," & gBitmapConfig(pNo - 1, index).Aspect
+                    msg = "@SBT," & pNo & "," & buf & "," & gBitmapConfig(pNo - 1, 0).Aspect
                     If InStr(mSendMessage(msg, True, 3000), msg) = 0 Then
                         mClose()
                         Exit Function

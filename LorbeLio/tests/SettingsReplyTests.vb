@@ -296,6 +296,8 @@ Public Class SettingsReplyTests
         Job(Sub(s, main)
                 s.Ask("@SBB,1,1,10,20,30")
                 s.Ask("@SPB,1,1,3,1")
+                s.Ask("@SBT,1,1,2")
+                s.Ask("@SBT,2,2,1")
                 Assert.True(main.GetBitmapCommand())
                 Dim l As New frmBmpList
                 l.Show()
@@ -303,7 +305,7 @@ Public Class SettingsReplyTests
                 Press(l.grdOutput, 0, l.btnCopy)
                 Press(l.grdOutput, 1, l.btnPaste)
                 Press(l.grdOutput, 2, l.btnDelete)
-                Assert.Equal("10,20,30|1,1,0", Row(s, "@GBB,2", 9, 3) & "|" & Row(s, "@GPB", 0, 3))
+                Assert.Equal("10,20,30|1,1,0|2,2,2,2", Row(s, "@GBB,2", 9, 3) & "|" & Row(s, "@GPB", 0, 3) & "|" & Row(s, "@GBT,2", 0, 4))
             End Sub)
     End Sub
 
