@@ -38,13 +38,17 @@ Friend Class TransmissionChannelDataGridView
         Try
 
             Ret = False
+            ' A later call rebuilds the rows and keeps the two columns the first call added.
+            Me.Rows.Clear()
             Me.OutputTwistCount = OutputCount()
 
             ' These become columns 1 and 2, which assumes column 0 already exists.
-            For ColumnCount As Integer = 0 To 1
-                checkBoxColumns(ColumnCount) = New DataGridViewCheckBoxColumn()
-                Me.Columns.Add(checkBoxColumns(ColumnCount))
-            Next
+            If Me.Columns.Count = 1 Then
+                For ColumnCount As Integer = 0 To 1
+                    checkBoxColumns(ColumnCount) = New DataGridViewCheckBoxColumn()
+                    Me.Columns.Add(checkBoxColumns(ColumnCount))
+                Next
+            End If
 
             ' (2)Enabled Disable Change
             For row = 0 To Me.OutputTwistCount - 1

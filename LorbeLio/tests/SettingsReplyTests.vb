@@ -339,6 +339,8 @@ Public Class SettingsReplyTests
                 Dim f As New frmIP
                 f.Show()
                 Assert.Equal(6100D, f.numPortNo.Value)
+                f.grdLANTransmission.LoadFromSettings()
+                Assert.Equal({32, 3}, {f.grdLANTransmission.RowCount, f.grdLANTransmission.ColumnCount})
                 f.numSub4.Value = 128
                 f.cmbBps.SelectedIndex = 2
                 Confirmed(Sub() f.RadioTrandmissionMode.Checked = True)
