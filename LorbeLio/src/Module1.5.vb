@@ -27,7 +27,7 @@ Partial Module Module1
                 Case 6
                     Resolution(0) = 1280 : Resolution(1) = 960
                 Case 7
-                    Resolution(0) = 1280 : Resolution(1) = 940
+                    Resolution(0) = 1280 : Resolution(1) = 1024
                 Case 8
                     Resolution(0) = 1360 : Resolution(1) = 768
                 Case 9

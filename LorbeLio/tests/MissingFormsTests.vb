@@ -168,7 +168,7 @@ Public Class MissingFormsTests
         Ui.Run(Sub()
                    Using s As New StandIn()
                        Dim main = s.OpenMainPanel()
-                       Dim strip As String = Nothing, aspect As Object = Nothing
+                       Dim strip As String = Nothing, aspect As Object = Nothing, sxga As Object = Nothing
                        OnForm(Of frmVideoOutputTiming)(
                            Sub(l)
                                OnForm(Of frmVideoOutputTimingEdit)(
@@ -180,6 +180,7 @@ Public Class MissingFormsTests
                                        p.NumGamma.Value = 2.5D
                                        StandIn.Invoke(p, "NumBrightness_KeyUp", p.NumGamma, New KeyEventArgs(Keys.Up))
                                        strip = ed.OutputTimingStrip.Text
+                                       sxga = ed.cmbResolution.Items(6)
                                        ed.Close()
                                    End Sub)
                                l.btnEdit.PerformClick()
@@ -190,6 +191,7 @@ Public Class MissingFormsTests
                        WaitFor(Function() aspect IsNot Nothing)
                        Assert.Equal("", strip)
                        Assert.Equal("16:9", aspect)
+                       Assert.Equal("7: 1280x1024", sxga)
                        StandIn.Invoke(main, "LoadOutputTiming")
                        Assert.Equal(5, gOutputTiming(0).Aspect)
                        Assert.Equal(77, gOutputTiming(0).BackColorG)
