@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Globalization
 Imports System.Net.Sockets
 
 Partial Module Module1
@@ -200,9 +201,9 @@ Partial Module Module1
 
 
 
-            ' Every dot is kept here, so "1.2.3" makes CDbl throw and the result is False. An
+            ' Every dot is kept here, so "1.2.3" makes Double.Parse throw and the result is False. An
             ' empty version throws the same way.
-            VersionValue = CDbl(ScalerVersion)
+            VersionValue = Double.Parse(ScalerVersion, CultureInfo.InvariantCulture)
             ' Only versions from 1.0 up to the minimum are rejected. Unknown models keep a minimum
             ' of 0 and return True, and so does any version below 1.0.
             If 1.0# <= VersionValue And VersionValue < MinVersionValue Then
@@ -282,8 +283,8 @@ Partial Module Module1
                 Exit Function
             End If
 
-            ' An unlisted model keeps a minimum of 0 and returns True, unless CDbl throws.
-            VersionValue = CDbl(ScalerVersion)
+            ' An unlisted model keeps a minimum of 0 and returns True, unless Double.Parse throws.
+            VersionValue = Double.Parse(ScalerVersion, CultureInfo.InvariantCulture)
             If 1.0# <= VersionValue And VersionValue < MinVersionValue Then
                 Exit Function
             End If
@@ -336,7 +337,7 @@ Partial Module Module1
 
             ' Example: "1.0.1" becomes "1.01", which is 1.01 and passes. "1.00" is below the
             ' threshold.
-            If CDbl(ScalerVersion) >= 1.01 Then
+            If Double.Parse(ScalerVersion, CultureInfo.InvariantCulture) >= 1.01 Then
                 IsNoSignalCommandFirmVersion = True
 
             End If
@@ -383,7 +384,7 @@ Partial Module Module1
 
 
             ' Same parsing and threshold as IsNoSignalCommandFirmVersion.
-            If CDbl(ScalerVersion) >= 1.01 Then
+            If Double.Parse(ScalerVersion, CultureInfo.InvariantCulture) >= 1.01 Then
                 IsBitmap4FarmVersion = True
 
             End If
@@ -429,7 +430,7 @@ Partial Module Module1
             Next
 
             'Check farm version
-            If CDbl(ScalerVersion) >= 1.02 Then
+            If Double.Parse(ScalerVersion, CultureInfo.InvariantCulture) >= 1.02 Then
                 ' Needs 1.02 or later, so "1.01" fails and "1.0.2" (read as 1.02) passes.
                 IsAudioBoardFarmVersion = True
 

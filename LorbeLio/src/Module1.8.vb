@@ -55,10 +55,10 @@ Partial Module Module1
                 End Select
             Next
 
-            ' version is a String here, and with Option Strict Off it is converted to Double for
+            ' version is a String here, and it is parsed with a dot as the decimal point for
             ' this compare. For example, "V1.04" builds "1.04", which passes 1.03. If no digit was
             ' collected, the conversion throws and the Catch leaves the result False.
-            If version >= 1.03 Then '1.03 버전부터 4K 스케일러 지원
+            If Double.Parse(version, CultureInfo.InvariantCulture) >= 1.03 Then '1.03 버전부터 4K 스케일러 지원
                 Return True
             End If
 
@@ -104,7 +104,7 @@ Partial Module Module1
                         Continue For
                 End Select
             Next
-            If version >= 1.04 Then ' 1.04버전 부터 멀티윈도우 연동 기능
+            If Double.Parse(version, CultureInfo.InvariantCulture) >= 1.04 Then ' 1.04버전 부터 멀티윈도우 연동 기능
                 Return True
             End If
 
@@ -149,7 +149,7 @@ Partial Module Module1
                 End Select
             Next
             ' Firmware 1.05 or later passes. Parsing is the same as in Is4KScalerFarmVersion.
-            If version >= 1.05 Then
+            If Double.Parse(version, CultureInfo.InvariantCulture) >= 1.05 Then
                 Return True
             End If
 
@@ -196,7 +196,7 @@ Partial Module Module1
             Next
             ' Dots after the first are dropped before this compare, so "1.09.01" parses to exactly
             ' 1.0901.
-            If version >= 1.0901 Then
+            If Double.Parse(version, CultureInfo.InvariantCulture) >= 1.0901 Then
                 Return True
             End If
 

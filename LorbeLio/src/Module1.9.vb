@@ -1,4 +1,5 @@
 Imports System.ComponentModel.DataAnnotations
+Imports System.Globalization
 Imports System.Threading
 Imports BRIVIRIO.IdeaLinkSeries.Driver
 Imports System.Text
@@ -88,7 +89,7 @@ Partial Module Module1
     ''' <summary>
     ''' Builds a number from stGIVMachineVersion. It keeps digits, turns "x" into "3", keeps only
     ''' the first dot, and drops zeros that come before any kept character. For example, "1.07.01"
-    ''' gives "1.0701", which is 1.0701. Any other character is ignored. If nothing is kept, CDbl of
+    ''' gives "1.0701", which is 1.0701. Any other character is ignored. If nothing is kept, Double.Parse of
     ''' the empty string throws.
     ''' </summary>
     Public Function GetVersionValue()
@@ -122,7 +123,7 @@ Partial Module Module1
             End Select
         Next
 
-        Return CDbl(lstmpVer)
+        Return Double.Parse(lstmpVer, CultureInfo.InvariantCulture)
 
     End Function
 

@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports R = LorbeLio.My.Resources.Resources
 
-' The slips (parity, reply cutting, switch reply check, audio route, input labels) and the demo key job.
+' The slips (parity, reply cutting, switch reply check, audio route, input labels, version gates) and the demo key job.
 Public Class SlipTests
 
     <Theory>
@@ -82,6 +82,19 @@ Public Class SlipTests
     Public Sub InputSignalLabelMatchesItsCode(code As String, video As String, audio As String)
         GetInputSignal({code, "", "", "", "", ""}, 1)
         Assert.Equal(video & "|" & audio, gStatus.Input(0).Status2 & "|" & gStatus.Input(0).Status3)
+    End Sub
+
+    ''' <summary>Version gates read the dotted version the same under a culture with a decimal comma.</summary>
+    <Fact>
+    Public Sub VersionGatesReadTheDotUnderACommaCulture()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            stGIVMachineName = "DALSAVEL-S32" : stGIVMachineVersion = "1.04.00"
+            Assert.Equal("True,False,False", String.Join(",", IsBitmap4FarmVersion(), Is12GSDIFirmVersion(), IsEnableLANTransmissionMode))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     ''' <summary>Demo mode: F1 + H picks the DALSAVEL-S32, F2/F3 + 1 fit its boards, then a switch shows in the grid.</summary>
