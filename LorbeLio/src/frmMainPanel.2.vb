@@ -259,8 +259,8 @@ Partial Public Class frmMainPanel
                 If i > 32765 Then Exit Do
             Loop
             ToolStripStatusMsg(Color.Blue, My.Resources.STR001, 65535)
-            ' The form stays disabled while the unit is loading the memory. Each normal exit below
-            ' enables it again.
+            ' The form stays disabled while the unit is loading the memory. Each exit below, and
+            ' the Catch, enables it again.
             Me.Enabled = False
             Dim str As String = GetLoadMemoryFormat() & "," & pNo
             Dim ans As String
@@ -292,6 +292,7 @@ Partial Public Class frmMainPanel
             Me.Enabled = True
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Me.Enabled = True
         End Try
     End Sub
 
