@@ -456,7 +456,7 @@ Public Class frmVideoOutputSettingEdit
             End If
 
 
-            If Is12GSDIFirmVersion() And gStatus.OutWearing((gChannelNo - 1) \ 4) = ModuleType.MULTI_12G_SDI_OUT_BOARD Then
+            If Is12GSDIFirmVersion() And gStatus.OutWearing((gChannelNo - 1) \ 4) = ModuleType.MULTI_12G_SDI_OUT_BOARD AndAlso OutputSDISettingsPanel1.Enabled Then
                 sndMsg = "@SDF," & CStr(gChannelNo) & "," & OutputSDISettingsPanel1.SDIColorSpaceConv
 
                 If InStr(mSendMessage(sndMsg, True, 3000), sndMsg) = 0 Then
