@@ -200,12 +200,12 @@ namespace BRIVIRIO.Tests
         public void LoadAll_StoresTheDFSUnitsSettings()
         {
             var unit = ProductModelUnitFactory.Create("D1", ProductModel.DFS_01UHD, "1.00");
-            var settings = new[] { "@SSL,42", "@SAT,2,5", "@SSP,3", "@SOT,0,30", "@SAF,0,1,1,0,2,1,3,0,4,0,5,1,6,0" };
+            var settings = new[] { "@SSL,42", "@SAT,2,5", "@SSP,3", "@SOT,0,30", "@SAF,0,1,1,0,2,1,3,0,4,0,5,1,6,0", "@SDI,2" };
 
             LoadDFSUnit(unit, new Dispatcher(), settings);
 
             Assert.Equal(settings, new[] { OutputLevelCommand.Create(unit), TestToneCommand.Create(unit), SpeakerCommand.Create(unit),
-                OutputResolutionCommand.Create(unit), AudioFormatCommand.Create(unit) });
+                OutputResolutionCommand.Create(unit), AudioFormatCommand.Create(unit), DeepColorInputCommand.Create(unit) });
         }
 
         [Fact]

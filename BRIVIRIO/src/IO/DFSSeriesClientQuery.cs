@@ -97,9 +97,7 @@ namespace BRIVIRIO.IO
         protected void LoadEDIDToUnit()
         {
             Client.SendToUnit(EDIDDataCommand.CreateGetCommand(Model));
-            // DeepColorCommand is also queried in LoadOutputSettingToUnit, so a full load sends it
-            // twice.
-            Client.SendToUnit(DeepColorCommand.CreateGetCommand(Model));
+            Client.SendToUnit(DeepColorInputCommand.CreateGetCommand(Model));
             Client.SendToUnit(SpeakerCommand.CreateGetCommand(Model));
             Client.SendToUnit(AudioFormatCommand.CreateGetCommand(Model));
         }

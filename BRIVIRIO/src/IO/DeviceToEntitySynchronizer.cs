@@ -60,6 +60,7 @@ namespace BRIVIRIO.IO
             {
                 new GetDFSOutputResolutionResponse(unit, dispatcher),
                 new GetDFSSettingResponse(dispatcher, EDIDDataCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, EDIDMenu.EDIDData, 1)),
+                new GetDFSSettingResponse(dispatcher, DeepColorInputCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, EDIDMenu.DeepColorInput, 1)),
                 new GetDFSSettingResponse(dispatcher, SpeakerCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, EDIDMenu.Speaker, 1)),
                 new GetDFSAudioFormatResponse(unit, dispatcher),
                 new GetDFSSettingResponse(dispatcher, OutputLevelCommand.CreateGetCommand(model), BRIVIRIOAsidePath.CreatePath(unit.ProductID, AudioMenu.OutputLevel)),
