@@ -35,5 +35,5 @@ namespace BRIVIRIO {
 
     public enum VideoFunctionMenu { VideoFunctionMode }
 
-    public enum PresetMemoryMenu { PresetMemory }
+    public enum PresetMemoryMenu { PresetMemory, PresetMemoryName }
 }

@@ -95,9 +95,7 @@ public class GetPresetMemoryNameResponse : IResponse
             // The name is stored as it is. An empty field is passed on unchanged.
             string name = messageSpilit[1];
 
-            // This uses the same ToPath call as the preset data reply, so both replies write to
-            // the same path for a given preset number.
-            APIData apid = new APIData(PresetMemoryMenu.PresetMemory.ToPath(this.ProductID, number), name);
+            APIData apid = new APIData(PresetMemoryMenu.PresetMemoryName.ToPath(this.ProductID, number), name);
             Dispatcher.Dispatch(apid);
 
 	    return new ReceivedBRIVIRIOCommandResult(brivirioCommand, BRIVIRIOCommandErrorCode.Success);
