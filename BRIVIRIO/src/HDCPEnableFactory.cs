@@ -10,8 +10,6 @@ namespace BRIVIRIO {
         /// </summary>
         public static StoreNode CreateEntity(ProductModel model) {
             StoreNode entity = null;
-            // GetDefaultValue has no case for HDBaseT_TX or HDBaseT_RX and falls to its default
-            // branch, which throws ArgumentException.
             if (model == ProductModel.HDBaseT_TX ||
                 model == ProductModel.HDBaseT_RX
                 ) {
@@ -68,8 +66,8 @@ namespace BRIVIRIO {
         }
 
         /// <summary>
-        /// All switcher models and DFS_01HD default to 1; only DFS_01UHD defaults to 2; any other
-        /// model throws.
+        /// All switcher models, the HDBaseT models and DFS_01HD default to 1; only DFS_01UHD defaults
+        /// to 2; any other model throws.
         /// </summary>
         private static int GetDefaultValue(ProductModel model) {
             switch (model) {
@@ -83,6 +81,8 @@ namespace BRIVIRIO {
 				case ProductModel.DFS_FZS_665D:
 					return 1;
                 case ProductModel.DFS_01HD:
+                case ProductModel.HDBaseT_TX:
+                case ProductModel.HDBaseT_RX:
                     return 1;
                 case ProductModel.DFS_01UHD:
 					return 2;
