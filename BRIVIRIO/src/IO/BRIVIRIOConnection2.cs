@@ -127,21 +127,21 @@ namespace BRIVIRIO.IO
                 + "," + LANConnection.ToString();
         }
 
-        public static BRIVIRIOConnection Parse(string text,
+        public static BRIVIRIOConnection2 Parse(string text,
             SocketPool socketPool,
             SerialPortPool serialPortPool)
         {
             // Splits the fields the same way as BRIVIRIOConnection.Parse: the type, then six
-            // serial fields, then the LAN fields.
+            // serial fields, then the LAN fields, which rebuild the owned LAN connection.
             var split = text.Split(',');
 
-            return new BRIVIRIOConnection(socketPool,
-                serialPortPool)
+            var connection = new BRIVIRIOConnection2(serialPortPool)
             {
                 CurrentConnection = (ConnectionType)Enum.Parse(typeof(ConnectionType), split[1]),
-                RSConnectionSettings = RSConnectionSettings.Parse(string.Join(",", split.Skip(2).Take(6).ToArray())),
-                LANConnectionSettings = LANConnectionSettings.Parse(string.Join(",", split.Skip(8).ToArray()))
+                RSConnectionSettings = RSConnectionSettings.Parse(string.Join(",", split.Skip(2).Take(6).ToArray()))
             };
+            connection.ChangeLANSetting(LANConnectionSettings.Parse(string.Join(",", split.Skip(8).ToArray())));
+            return connection;
         }
 
         public void Dispose()
